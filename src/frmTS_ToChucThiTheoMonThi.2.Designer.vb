@@ -1,0 +1,57 @@
+Partial Class frmTS_ToChucThiTheoMonThi
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TreeView_TuyenSinh1 As TreeView_TuyenSinh
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents dtpNgay_thi As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtThoi_gian As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents chkRemove_KDK As System.Windows.Forms.CheckBox
+    Friend WithEvents chkRemove_MT As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdSave As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdAdd_TS As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmbID_mon As System.Windows.Forms.ComboBox
+    Friend WithEvents grcDanhSachPhongThi As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grvDanhSachPhongThi As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents colTen_phong_thi As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSo_giam_thi As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSo_thi_sinh As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents grcDanhSachThiChon As DevExpress.XtraGrid.GridControl
+    Friend WithEvents grvDanhSachThiChon As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn2 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn3 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn4 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn7 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colTen_phong_thi1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents colSo_bao_danh As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents cmbHinh_thuc_thi As System.Windows.Forms.ComboBox
+    Friend WithEvents cmdClose As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrint_DT_Anh As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrint As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdRemove As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrint_TheDT As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrint_All As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrintPhongThi As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrintThu_All As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrint_GiayBaoDT As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdExport As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrint_LenAnh As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtpNgay_du_thi As System.Windows.Forms.DateTimePicker
+    Friend WithEvents cmdPrint_GDT_HoSo As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrint_TheDT_Nhieu As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents cmdPrint_TheDT_NhieuP As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents colCMND As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents chkPrint_TenMon As CheckBox
+    Friend WithEvents cmdUpdate As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents txtCum_thi As TextBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents txtNgay_du_thi As TextBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents txtDia_diem_thi As TextBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents txtTieu_de_ten_bo As TextBox
+End Class
