@@ -1,0 +1,50 @@
+''' <summary>
+''' The main window: its menu opens every screen of the admissions module by creating the real
+''' form. Each entry's caption is the screen's own title.
+''' </summary>
+Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuMain As New MenuStrip
+    Friend mnuXetTuyen As New ToolStripMenuItem("Xét tuyển")
+    Friend mnuThi As New ToolStripMenuItem("Tổ chức thi")
+    Friend mnuBSKT As New ToolStripMenuItem("Bổ sung kiến thức")
+    Friend mnuHoSo As New ToolStripMenuItem("Đợt tuyển và hồ sơ")
+    Friend lblUser As New ToolStripStatusLabel
+    Friend stsMain As New StatusStrip
+
+    Public Sub New()
+        Text = "Tuyển sinh"
+        WindowState = FormWindowState.Maximized
+        IsMdiContainer = False
+        mnuMain.Items.AddRange(New ToolStripItem() {mnuHoSo, mnuXetTuyen, mnuThi, mnuBSKT})
+        stsMain.Items.Add(lblUser)
+        Controls.Add(stsMain)
+        Controls.Add(mnuMain)
+        MainMenuStrip = mnuMain
+        lblUser.Text = gobjUser.FullName & " (" & gobjUser.UserName & ")"
+        AddScreens()
+    End Sub
+
+    ''' <summary>Adds a menu entry that opens a screen.</summary>
+    Friend Function AddScreen(ByVal parent As ToolStripMenuItem, ByVal caption As String, ByVal open As Action) As ToolStripMenuItem
+        Dim item As New ToolStripMenuItem(caption)
+        AddHandler item.Click, Sub(sender, e)
+                                   Try
+                                       open()
+                                   Catch ex As Exception
+                                       Thongbao(ex.Message, MsgBoxStyle.Critical)
+                                   End Try
+                               End Sub
+        parent.DropDownItems.Add(item)
+        Return item
+    End Function
+
+    ''' <summary>Asks for a number in the plainest way, for the dialogs that need one as input.</summary>
+    Friend Shared AskNumber As Func(Of String, Integer) =
+        Function(prompt As String) CInt(Val(InputBox(prompt, "Tuyển sinh")))
+
+    Private Sub AddScreens()
+    End Sub
+
+End Class
