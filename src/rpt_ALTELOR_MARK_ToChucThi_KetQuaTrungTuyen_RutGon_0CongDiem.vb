@@ -1,0 +1,13 @@
+''' <summary>
+''' Admitted candidates without priority points (0 cộng điểm), shortened list.
+''' Built by frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen with the candidates' view,
+''' the subject view and its title lines; the layout, bindings and subject columns are those of
+''' rpt_ALTELOR_MARK_ToChucThi_KetQuaDiemTuyenSinh_RutGon.
+''' </summary>
+Public Class rpt_ALTELOR_MARK_ToChucThi_KetQuaTrungTuyen_RutGon_0CongDiem
+    Inherits rpt_ALTELOR_MARK_ToChucThi_KetQuaDiemTuyenSinh_RutGon
+
+    Public Sub New(ByVal dv As DataView, ByVal _dvMon As DataView, Optional ByVal Tieu_de1 As String = "", Optional ByVal Tieu_de2 As String = "", Optional ByVal Tieu_de3 As String = "", Optional ByVal Tieu_de4 As String = "", Optional ByVal Tieu_de5 As String = "", Optional ByVal Tieu_de6 As String = "", Optional ByVal Tieu_de7 As String = "")
+        MyBase.New(dv, _dvMon, Tieu_de1, Tieu_de2, Tieu_de3, Tieu_de4, Tieu_de5, Tieu_de6, Tieu_de7)
+    End Sub
+End Class
