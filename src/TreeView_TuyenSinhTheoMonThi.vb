@@ -38,28 +38,28 @@ Public Class TreeView_TuyenSinhTheoMonThi
         ' every field at 0.
         If arr.Length > 2 Then
             If arr.Length <= 3 Then
-                mNam_tuyen_sinh = arr(0)
-                mID_he = arr(1)
+                mID_he = arr(0)
+                mNam_tuyen_sinh = arr(1)
                 mID_dot_tuyen = arr(2)
             ElseIf arr.Length <= 4 Then
-                mNam_tuyen_sinh = arr(0)
-                mID_he = arr(1)
+                mID_he = arr(0)
+                mNam_tuyen_sinh = arr(1)
                 mID_dot_tuyen = arr(2)
                 mID_mon = arr(3)
             ElseIf arr.Length <= 5 Then
-                mNam_tuyen_sinh = arr(0)
-                mID_he = arr(1)
+                mID_he = arr(0)
+                mNam_tuyen_sinh = arr(1)
                 mID_dot_tuyen = arr(2)
                 mID_mon = arr(3)
                 ' TryParse leaves mID_phong_thi at 0 when the fifth part is not a whole number.
                 Integer.TryParse(arr(4), mID_phong_thi)
             End If
         ElseIf arr.Length >= 1 Then
-            mNam_tuyen_sinh = arr(0)
+            mID_he = arr(0)
             If arr.Length >= 2 Then
-                mID_he = arr(1)
+                mNam_tuyen_sinh = arr(1)
             Else
-                mID_he = 0
+                mNam_tuyen_sinh = 0
             End If
         End If
 
@@ -118,7 +118,7 @@ Public Class TreeView_TuyenSinhTheoMonThi
             If mKhoahoc <> drNganh("Dot_thi") Then
                 iCurKH += 1
                 trvLop.Nodes(iCurK).Nodes(iCurH).Nodes.Add("Đợt thi: " & drNganh("Dot_thi"))
-                trvLop.Nodes(iCurK).Nodes(iCurH).Nodes(iCurKH).Tag = drNganh("ID_he") & "#" & drNganh("Nam_tuyen_sinh") & "#" & drNganh("Dot_thi")
+                trvLop.Nodes(iCurK).Nodes(iCurH).Nodes(iCurKH).Tag = drNganh("ID_he") & "#" & drNganh("Nam_tuyen_sinh") & "#" & drNganh("ID_dot_tuyen")
                 trvLop.Nodes(iCurK).Nodes(iCurH).Nodes(iCurKH).ImageIndex = 1
                 trvLop.Nodes(iCurK).Nodes(iCurH).Nodes(iCurKH).SelectedImageIndex = 1
                 iCurCN = -1
@@ -126,9 +126,9 @@ Public Class TreeView_TuyenSinhTheoMonThi
             End If
             iCurCN += 1
             trvLop.Nodes(iCurK).Nodes(iCurH).Nodes(iCurKH).Nodes.Add("Môn thi: " & drNganh("Ten_mon"))
-            ' A subject tag has five parts, ID_he#Nam_tuyen_sinh#Dot_thi#ID_mon#Ten_mon, e.g.
-            ' 2#N#1#15#Toán.
-            trvLop.Nodes(iCurK).Nodes(iCurH).Nodes(iCurKH).Nodes(iCurCN).Tag = drNganh("ID_he") & "#" & drNganh("Nam_tuyen_sinh") & "#" & drNganh("Dot_thi") & "#" & drNganh("ID_mon") & "#" & drNganh("Ten_mon").ToString()
+            ' A subject tag has five parts, ID_he#Nam_tuyen_sinh#ID_dot_tuyen#ID_mon#Ten_mon, e.g.
+            ' 2#N#7#15#Toán.
+            trvLop.Nodes(iCurK).Nodes(iCurH).Nodes(iCurKH).Nodes(iCurCN).Tag = drNganh("ID_he") & "#" & drNganh("Nam_tuyen_sinh") & "#" & drNganh("ID_dot_tuyen") & "#" & drNganh("ID_mon") & "#" & drNganh("Ten_mon").ToString()
             trvLop.Nodes(iCurK).Nodes(iCurH).Nodes(iCurKH).Nodes(iCurCN).ImageIndex = 1
             trvLop.Nodes(iCurK).Nodes(iCurH).Nodes(iCurKH).Nodes(iCurCN).SelectedImageIndex = 1
             mHe = drNganh("ID_he")

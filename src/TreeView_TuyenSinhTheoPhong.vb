@@ -44,27 +44,27 @@ Public Class TreeView_TuyenSinhTheoPhong
             If aKeys.Length >= 1 Then
                 ' Parts go into Integer fields by implicit conversion, so a non-numeric part
                 ' throws InvalidCastException.
-                mNam_tuyen_sinh = aKeys(0)
+                mID_he = aKeys(0)
             End If
             If aKeys.Length >= 2 Then
-                mID_he = aKeys(1)
+                mNam_tuyen_sinh = aKeys(1)
             Else
-                mID_he = 0
+                mNam_tuyen_sinh = 0
             End If
 
         ElseIf aKeys.Length <= 3 Then
-            mNam_tuyen_sinh = aKeys(0)
-            mID_he = aKeys(1)
+            mID_he = aKeys(0)
+            mNam_tuyen_sinh = aKeys(1)
             mID_dot_tuyen = aKeys(2)
         ElseIf aKeys.Length <= 5 Then
-            mNam_tuyen_sinh = aKeys(0)
-            mID_he = aKeys(1)
+            mID_he = aKeys(0)
+            mNam_tuyen_sinh = aKeys(1)
             mID_dot_tuyen = aKeys(2)
             mID_mon = aKeys(3)
             mTen_mon = aKeys(4)
         ElseIf aKeys.Length <= 6 Then
-            mNam_tuyen_sinh = aKeys(0)
-            mID_he = aKeys(1)
+            mID_he = aKeys(0)
+            mNam_tuyen_sinh = aKeys(1)
             mID_dot_tuyen = aKeys(2)
             mID_mon = aKeys(3)
             mID_phong_thi = aKeys(4)
@@ -132,7 +132,7 @@ Public Class TreeView_TuyenSinhTheoPhong
             Else 'Thêm đối tượng Đợt thi thì:
                 iTen_mon += 1
                 trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes.Add("Đợt thi: " & dr("Dot_thi"))
-                trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Tag = dr("ID_he") & "#" & dr("Nam_tuyen_sinh") & "#" & dr("Dot_thi")
+                trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Tag = dr("ID_he") & "#" & dr("Nam_tuyen_sinh") & "#" & dr("ID_dot_tuyen")
                 trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).ImageIndex = 1
                 trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).SelectedImageIndex = 1
                 iIDChuyenNganh = -1
@@ -143,14 +143,14 @@ Public Class TreeView_TuyenSinhTheoPhong
 
                 iIDChuyenNganh += 1
                 trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Nodes.Add("Môn thi: " & dr("Ten_mon"))
-                trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Nodes(iIDChuyenNganh).Tag = dr("ID_he") & "#" & dr("Nam_tuyen_sinh") & "#" & dr("Dot_thi") & "#" & dr("ID_mon") & "#" & dr("Ten_mon").ToString
+                trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Nodes(iIDChuyenNganh).Tag = dr("ID_he") & "#" & dr("Nam_tuyen_sinh") & "#" & dr("ID_dot_tuyen") & "#" & dr("ID_mon") & "#" & dr("Ten_mon").ToString
                 trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Nodes(iIDChuyenNganh).ImageIndex = 1
                 trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Nodes(iIDChuyenNganh).SelectedImageIndex = 1
                 i_phong_thi = 0
             End If
             'Thêm đối tượng phòng thi thì:
             trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Nodes(iIDChuyenNganh).Nodes.Add("Phòng: " & dr("Ten_phong"))
-            trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Nodes(iIDChuyenNganh).Nodes(i_phong_thi).Tag = dr("ID_he") & "#" & dr("Nam_tuyen_sinh") & "#" & dr("Dot_thi") & "#" & dr("ID_mon") & "#" & dr("ID_phong_thi") & "#" & dr("Ten_mon").ToString
+            trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Nodes(iIDChuyenNganh).Nodes(i_phong_thi).Tag = dr("ID_he") & "#" & dr("Nam_tuyen_sinh") & "#" & dr("ID_dot_tuyen") & "#" & dr("ID_mon") & "#" & dr("ID_phong_thi") & "#" & dr("Ten_mon").ToString
             trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Nodes(iIDChuyenNganh).Nodes(i_phong_thi).ImageIndex = 1
             trvLop.Nodes(iIDKhoaHoc).Nodes(iIDLop).Nodes(iTen_mon).Nodes(iIDChuyenNganh).Nodes(i_phong_thi).SelectedImageIndex = 1
             ' Advanced after use, so the room just added sits at the old value.

@@ -34,12 +34,16 @@ Public Class TreeView_TuyenSinhTheoTuiThi
 
         e.Node.BackColor = Color.FromArgb(100, 0, 102, 204)
 
-        ' Only these four are reset. After a system or year node is selected, Dot_thi,
-        ' Dia_diem_TS, ID_dot_tuyen and Ten_mon still hold the values from the earlier selection.
+        ' All fields are reset, so a system or year node keeps no round values from the earlier
+        ' selection.
         mID_he = 0
         mNam_tuyen_sinh = 0
         mID_mon = 0
         mTui_so = 0
+        mDot_thi = 0
+        mID_dot_tuyen = 0
+        mDia_diem_TS = ""
+        mTen_mon = ""
 
         If arr.Length <= 2 Then
             If arr.Length >= 1 Then mID_he = CInt(arr(0))

@@ -17,7 +17,8 @@ Public Class frmESS_DanhSachNganhTuyenSinhKhac_ThietLap
         LoadDuLieu()
 
         Dim dt As New DataTable
-        dt.Columns.Add("ID_chuyen_nganh")
+        ' Integer keys, as IdChuyenNganhTotNghiep is, so saved choices show again on reopening.
+        dt.Columns.Add("ID_chuyen_nganh", GetType(Integer))
         dt.Columns.Add("Ma_chuyen_nganh")
         dt.Columns.Add("Chuyen_nganh")
 

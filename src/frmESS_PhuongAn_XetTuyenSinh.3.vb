@@ -114,7 +114,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
             Next
             If IsExistUpdate = True Then
                 cmbID_chuyen_nganh_SelectedIndexChanged(sender, e)
-                Thongbao("Khóa thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Thongbao("Mở khóa thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             Else
                 Thongbao("Bạn tích chọn Mã ngành tuyển sinh cần mở khóa!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             End If
@@ -222,7 +222,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
             & "   ORDER BY Tong_diem DESC"
             Dim dt As DataTable = mclsDM.LoadDanhMuc(strSQL)
             For i As Integer = 0 To dt.Rows.Count - 1
-                dt_Excel.DefaultView.RowFilter = "CMTND='" & dt.Rows(i)("CMND").ToString() & "'"
+                dt_Excel.DefaultView.RowFilter = "[" & cmbCot_CMTND.Text & "]='" & dt.Rows(i)("CMND").ToString() & "'"
                 If dt_Excel.DefaultView.Count > 0 Then
                     strSQL = "UPDATE TS_PhuongAn_TuyenSinh_ChiTiet SET Nganh_BGD=N'" & dt_Excel.DefaultView.Item(0)("Nganh_BGD").ToString().Replace("'", "''") & "' WHERE ID_chi_tieu=" & dt.Rows(i)("ID_chi_tieu").ToString() & " AND ID_thi_sinh=" & dt.Rows(i)("ID_thi_sinh").ToString() & ""
                     mclsDM.Execute(strSQL)

@@ -37,7 +37,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
 
     End Sub
 
-    Private Sub cmbLoai_Tuyen_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbLoai_Tuyen_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLoai_Tuyen.SelectedIndexChanged
         Try
             If Loader = True Then
                 If cmbDot_tuyen.Text.Trim = "" Or cmbNam_tuyen_sinh.Text.Trim = "" Or cmbPhuong_An.Text.Trim = "" Then

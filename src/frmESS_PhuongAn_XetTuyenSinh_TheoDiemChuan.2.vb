@@ -87,7 +87,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
             ' For a programme with no plan row this is 0, from the isnull in the programme query.
             Dim ID_chi_tieu As Integer = grvNganh_PhuongAn.GetFocusedDataRow.Item("ID_chi_tieu")
             ' Candidates come back highest Tong_diem first.
-            Dim strSQLSelect As String = "SELECT ID_chi_tieu,ID_thi_sinh,Da_nhap_hoc,b.ID,ID_Register Ma_ho_so,Ho_ten,Ngay_sinh,CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem,Nganh_BGD" _
+            Dim strSQLSelect As String = "SELECT ID_chi_tieu,ID_thi_sinh,Da_nhap_hoc,b.ID,ID_Register Ma_ho_so,Ho_ten,Ngay_sinh,CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_chenh_to_hop,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem,Nganh_BGD" _
             & " FROM TS_PhuongAn_TuyenSinh_ChiTiet a " _
             & " INNER JOIN TS_HS_Xettuyenhocba b ON a.ID_thi_sinh=b.ID" _
             & " LEFT JOIN TS_DH_Tohopmon c ON a.ID_to_hop_mon=c.ID WHERE ID_chi_tieu=" & ID_chi_tieu & " " _
@@ -133,15 +133,15 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                     ' year, plan, round and admission type.
                     If dt.Rows.Count > 0 Then
                         strGroup_SQLInsert = "UPDATE TS_PhuongAnTuyenSinh SET Lock=0 WHERE ID_chi_tieu=" & dtb(dr).Item("ID_chi_tieu")
+                        mclsDM.Execute(strGroup_SQLInsert)
+                        flagExist = True
                     End If
-                    mclsDM.Execute(strGroup_SQLInsert)
-                    flagExist = True
                 End If
             Next
             If flagExist Then
                 ' Reruns the year/plan handler, which refills the round combo from the database.
                 cmbID_chuyen_nganh_SelectedIndexChanged(sender, e)
-                Thongbao("Khóa thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Thongbao("Mở khóa thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             Else
                 Thongbao("Bạn tích chọn Mã ngành tuyển sinh cần mở khóa!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             End If
@@ -240,7 +240,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
             For dr As Integer = 0 To dtb.Rows.Count - 1
                 ' Matches the sheet's CMTND column against the database CMND as text. If several
                 ' sheet rows match, only the first one's Nganh_BGD is used.
-                dt_Excel.DefaultView.RowFilter = "CMTND='" & dtb.Rows(dr).Item("CMND").ToString() & "'"
+                dt_Excel.DefaultView.RowFilter = "[" & cmbCot_CMTND.Text & "]='" & dtb.Rows(dr).Item("CMND").ToString() & "'"
                 If dt_Excel.DefaultView.Count > 0 Then
                     ' Keyed on both ID_chi_tieu and ID_thi_sinh, so only this candidate's row in
                     ' this plan changes. Candidates not found in the sheet keep their current

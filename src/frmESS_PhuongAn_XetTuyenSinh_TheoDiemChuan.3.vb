@@ -169,9 +169,9 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                     ' The lock uses the grid row's ID_chi_tieu. It is only built when a plan row
                     ' exists for that programme and selection.
                     strSQL = "UPDATE TS_PhuongAnTuyenSinh SET Lock=1 WHERE ID_chi_tieu=" & dtvNguyenvong(intDong)("ID_chi_tieu")
+                    mclsDM.Execute(strSQL)
+                    blnkhoa = True
                 End If
-                mclsDM.Execute(strSQL)
-                blnkhoa = True
             End If
         Next
         If blnkhoa = True Then

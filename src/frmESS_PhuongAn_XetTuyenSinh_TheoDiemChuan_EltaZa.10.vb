@@ -5,7 +5,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
 
 
 #Region "Tiếp nhận hồ sơ từ THPT quốc gia"
-    Private Sub SimpleButton4_Click(sender As Object, e As EventArgs)
+    Private Sub SimpleButton4_Click(sender As Object, e As EventArgs) Handles cmdCapNhatExell.Click
         Try
             ' Only the user named ADMIN, compared case-insensitively, may run the import.
             If gobjUser.UserName.ToUpper <> "ADMIN" Then

@@ -6,7 +6,7 @@ Imports Spire.Xls
 Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmdOpen_Click(sender As Object, e As EventArgs)
+    Private Sub cmdOpen_Click(sender As Object, e As EventArgs) Handles cmdOpen.Click
         With dlgOpenFile
             .InitialDirectory = Application.StartupPath
             .Filter = "Tệp Excel Cũ (*.xls)|*.xls|Tệp Excel Mới (*.xlsx)|*.xlsx"
@@ -31,7 +31,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         End If
     End Sub
 
-    Private Sub cmbChonFile1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbChonFile1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbChonFile1.SelectedIndexChanged
         ' Items.Clear in the open handler leaves no selection, and this event then fires with
         ' index -1.
         If cmbChonFile1.SelectedIndex < 0 Then
@@ -62,7 +62,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Cursor = Cursors.Default
     End Sub
 
-    Private Sub cmdXetPhiChinhQuy_Click(sender As Object, e As EventArgs)
+    Private Sub cmdXetPhiChinhQuy_Click(sender As Object, e As EventArgs) Handles cmdXetPhiChinhQuy.Click
         Try
             If cmbDot_tuyen.Text.Trim = "" Or cmbNam_tuyen_sinh.Text.Trim = "" Or cmbPhuong_An.Text.Trim = "" Or cmbLoai_Tuyen.Text.Trim = "" Then Exit Sub
 
@@ -224,7 +224,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         End Try
     End Sub
 
-    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton2_Click(sender As Object, e As EventArgs) Handles cmdQuyetDinh.Click
         Try
             ' This passes the year as text and the round as its selected ID.
             Dim frm As New frmESS_QuyetDinh(cmbNam_tuyen_sinh.Text, cmbDot_tuyen.SelectedValue)
@@ -234,7 +234,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         End Try
     End Sub
 
-    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs)
+    Private Sub ToolStripButton1_Click(sender As Object, e As EventArgs) Handles cmdDiemMonUuTien.Click
         Try
             ' This does nothing until Loader is set.
             If Not Loader Then Exit Sub

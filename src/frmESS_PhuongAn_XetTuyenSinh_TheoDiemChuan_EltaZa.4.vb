@@ -95,8 +95,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             ' total is the choice score plus region points plus priority-group points, each null
             ' counted as 0. For example, 18.5 + 0.5 + 1 gives 20. The total is null when that
             ' choice's cutoff is null or 0, so the report shows no total where no cutoff is set.
-            ' P1 is matched only when Nguyen_vong_1 = 1 and the first-choice major equals the
-            ' quota row's major, within the same plan, round and type.
+            ' Each Pn (P1..P6) is matched only when Nguyen_vong_n = 1 and the n-th choice major
+            ' equals the quota row's major, within the same plan, round and type.
             Dim strSQL As String = "SELECT DISTINCT b.ID,b.ID_Register Ma_ho_so,Ho_ten,Ngay_sinh,CMND,Hoc_luc,b.Diem_xettotnghiep_THPT, " & _
                        "Dien_thoai_di_dong,Email, isnull(Diem_khu_vuc,0) Diem_uu_tien_khuvuc,isnull(d.Diem_uu_tien,0) Diem_uu_tien_doituong, " & _
                        "isnull(Diem_1,0) Diem_NV1,Ma_nganh_1,CASE WHEN isnull(P1.Diem_chuan,0)=0 THEN null else isnull(Diem_1,0)+isnull(Diem_khu_vuc,0)+isnull(d.Diem_uu_tien,0) END AS Tong_diem_NV1,P1.Diem_chuan Diem_chuan_NV1, " & _
@@ -110,6 +110,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                        " INNER JOIN TS_DH_Tohopmon e ON a.To_hop_mon_1=e.ID  LEFT JOIN TS_DH_xeploaihocluc l ON b.ID_hoc_luc=l.ID" & _
                        " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P1 ON Nguyen_vong_1=1  AND P1.ID_dot_tuyen=" & Dot_tuyen & "  " & _
                        " AND P1.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P1.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_1=P1.Ma_nganh " & _
+                       " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P2 ON Nguyen_vong_2=1 AND P2.ID_dot_tuyen=" & Dot_tuyen & " AND P2.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P2.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_2=P2.Ma_nganh " & _
+                       " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P3 ON Nguyen_vong_3=1 AND P3.ID_dot_tuyen=" & Dot_tuyen & " AND P3.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P3.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_3=P3.Ma_nganh " & _
+                       " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P4 ON Nguyen_vong_4=1 AND P4.ID_dot_tuyen=" & Dot_tuyen & " AND P4.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P4.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_4=P4.Ma_nganh " & _
+                       " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P5 ON Nguyen_vong_5=1 AND P5.ID_dot_tuyen=" & Dot_tuyen & " AND P5.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P5.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_5=P5.Ma_nganh " & _
+                       " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P6 ON Nguyen_vong_6=1 AND P6.ID_dot_tuyen=" & Dot_tuyen & " AND P6.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P6.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_6=P6.Ma_nganh " & _
                        " ORDER BY Ho_ten"
 
             ' Lists every candidate, admitted or not, ordered by name.
@@ -145,7 +150,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                             "INNER JOIN TS_PhuongAnTuyenSinh_LoaiTuyen c ON a.ID_chi_tieu=c.ID_chi_tieu INNER JOIN TS_DH_Nganhxettuyen d ON c.Ma_nganh=d.Ma_nganh " & _
                             "LEFT JOIN TS_DH_Tohopmon T ON a.ID_to_hop_mon=T.ID LEFT JOIN TS_DH_xeploaihocluc l ON b.ID_hoc_luc=l.ID " & _
                             "WHERE Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND ID_dot_tuyen=" & Dot_tuyen & " AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " " & _
-                            "GROUP BY d.Ma_nganh,Ten_nganh,ID_Register,Ho_ten,Ngay_sinh,CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem,NamTotNghiep_THPT,b.Diem_xettotnghiep_THPT,Hoc_luc,Hoc_luc,Dien_thoai_di_dong,Email,Dia_chi_bao_tin,Chi_tieu,So_thi_sinh_trung_tuyen ORDER BY Tong_diem DESC"
+                            "GROUP BY d.Ma_nganh,Ten_nganh,ID_Register,a.Ma_ho_so,Ho_ten,Ngay_sinh,CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem,NamTotNghiep_THPT,b.Diem_xettotnghiep_THPT,Hoc_luc,Hoc_luc,Dien_thoai_di_dong,Email,Dia_chi_bao_tin,Chi_tieu,So_thi_sinh_trung_tuyen ORDER BY Tong_diem DESC"
             Else
                 ' The graduation year and graduation score are aliased to the same column names as
                 ' the other branch, so one report layout serves both.
@@ -189,6 +194,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                        " INNER JOIN TS_DH_Tohopmon e ON a.To_hop_mon_1=e.ID  LEFT JOIN TS_DH_xeploaihocluc l ON b.ID_hoc_luc=l.ID" & _
                        " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P1 ON Nguyen_vong_1=1  AND P1.ID_dot_tuyen=" & Dot_tuyen & "  " & _
                        " AND P1.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P1.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_1=P1.Ma_nganh " & _
+                       " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P2 ON Nguyen_vong_2=1 AND P2.ID_dot_tuyen=" & Dot_tuyen & " AND P2.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P2.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_2=P2.Ma_nganh " & _
+                       " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P3 ON Nguyen_vong_3=1 AND P3.ID_dot_tuyen=" & Dot_tuyen & " AND P3.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P3.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_3=P3.Ma_nganh " & _
+                       " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P4 ON Nguyen_vong_4=1 AND P4.ID_dot_tuyen=" & Dot_tuyen & " AND P4.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P4.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_4=P4.Ma_nganh " & _
+                       " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P5 ON Nguyen_vong_5=1 AND P5.ID_dot_tuyen=" & Dot_tuyen & " AND P5.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P5.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_5=P5.Ma_nganh " & _
+                       " LEFT JOIN TS_PhuongAnTuyenSinh_LoaiTuyen P6 ON Nguyen_vong_6=1 AND P6.ID_dot_tuyen=" & Dot_tuyen & " AND P6.ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND P6.Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND Ma_nganh_6=P6.Ma_nganh " & _
                        " WHERE b.ID not in (SELECT ID_thi_sinh FROM TS_PhuongAn_TuyenSinh_ChiTiet a INNER JOIN TS_PhuongAnTuyenSinh_LoaiTuyen b ON a.ID_chi_tieu=b.ID_chi_tieu " & _
                        "WHERE Phuong_An=" & CInt(cmbPhuong_An.Text.Trim) & " AND ID_dot_tuyen=" & Dot_tuyen & "  AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & ") " & _
                        " ORDER BY Ho_ten"
@@ -219,7 +229,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                    "LEFT JOIN TS_DH_Tohopmon T ON a.ID_to_hop_mon=T.ID " & _
                                    "LEFT JOIN TS_DH_xeploaihocluc l ON b.ID_hoc_luc=l.ID" & _
                                    " WHERE Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & "   AND  ID_dot_tuyen=" & Dot_tuyen & "  AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " " & _
-                            "GROUP BY d.Ma_nganh,Ten_nganh,ID_Register,Ho_ten,Ngay_sinh,CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_Uu_tien_khuvuc," & _
+                            "GROUP BY d.Ma_nganh,Ten_nganh,ID_Register,a.Ma_ho_so,Ho_ten,Ngay_sinh,CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_Uu_tien_khuvuc," & _
                             "Diem_Uu_tien_doituong,Tong_diem,Diem,So_thi_sinh_trung_tuyen,Chi_tieu,NamTotNghiep_THPT,b.Diem_xettotnghiep_THPT,Hoc_luc ORDER BY Tong_diem DESC"
             Dim dv As DataView = mclsDM.LoadDanhMuc(strSQL).DefaultView
             ' This report takes only the view and the plan/year title.

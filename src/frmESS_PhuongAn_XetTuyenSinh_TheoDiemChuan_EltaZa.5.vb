@@ -1,7 +1,7 @@
 Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     Inherits System.Windows.Forms.Form
 
-    Private Sub cmbLoai_Tuyen_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbLoai_Tuyen_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLoai_Tuyen.SelectedIndexChanged
         Try
             If Loader Then
                 ' The grid is reloaded only when round, year and plan are all filled in.

@@ -18,7 +18,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     ''' first-choice applicant whose total reaches the major's cutoff, storing the score details and
     ''' a running admitted count per quota.
     ''' </summary>
-    Private Sub cmdCheck_Diem_Click(sender As Object, e As EventArgs)
+    Private Sub cmdCheck_Diem_Click(sender As Object, e As EventArgs) Handles cmdCheck_Diem.Click
         Try
 
         Catch ex As Exception
@@ -548,6 +548,20 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                 Next
                                 dt_Detail.Rows(j)("Diem") = Diem_Thanh_Phan
                                 dt_Detail.Rows(j)("Tong_diem") = dt_Detail.Rows(j)("Diem_uu_tien_khuvuc") + dt_Detail.Rows(j)("Diem_uu_tien_doituong") + Diem_Thanh_Phan
+                                If inDiemChuan <= dt_Detail.Rows(j)("Tong_diem") Then
+                                    intSTTTT = intSTTTT + 1
+                                    strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt(i)("ID_chi_tieu") & ",N'" & dt_Detail.Rows(j)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "',1," _
+                                    & dt_Detail.Rows(j)("Diem") & "," _
+                                    & dt_Detail.Rows(j)("Diem_uu_tien_khuvuc") & "," _
+                                    & dt_Detail.Rows(j)("Diem_uu_tien_doituong") & "," _
+                                    & Math.Round((dt_Detail.Rows(j)("Tong_diem")), 2) & "," _
+                                    & dt_Detail.Rows(j)("Diem_chenh_to_hop") & ",N'" _
+                                    & dt_Detail.Rows(j)("To_hop_mon_1") & "','" _
+                                    & Str_Diem_thanh_phan & "')"
+                                    mclsDM.Execute(strSql)
+                                    strSql = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & intSTTTT & " WHERE ID_chi_tieu=" & dt(i)("ID_chi_tieu")
+                                    mclsDM.Execute(strSql)
+                                End If
                             Next
                         End If
                     End If

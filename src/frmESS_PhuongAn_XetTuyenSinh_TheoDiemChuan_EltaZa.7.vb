@@ -4,7 +4,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
 
 #Region "Xét"
 
-    Private Sub cmdXoa_KQ_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdXoa_KQ_Click(sender As System.Object, e As System.EventArgs) Handles cmdXoa_KQ.Click
         Try
             If cmbNam_tuyen_sinh.Text.Trim = "" Or cmbPhuong_An.Text.Trim = "" Or cmbLoai_Tuyen.Text.Trim = "" Or cmbDot_tuyen.Text.Trim = "" Then Exit Sub
             Dim strSQL As String
@@ -22,7 +22,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub cmdXacNhanDenNhapHoc_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdXacNhanDenNhapHoc_Click(sender As System.Object, e As System.EventArgs) Handles cmdXacNhanDenNhapHoc.Click
         Try
             If cmbDot_tuyen.Text.Trim = "" Or cmbNam_tuyen_sinh.Text.Trim = "" Or cmbPhuong_An.Text.Trim = "" Or cmbLoai_Tuyen.Text.Trim = "" Then Exit Sub
             Dim strSQL As String
@@ -44,7 +44,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                     strSQL = "UPDATE STU_HoSoSinhVien SET STU_HoSoSinhVien.ID_tinh_ns = DBO.Get_ID_Tinh(Ma_tinh_HKTT) ,STU_HoSoSinhVien.TruongTHPT = DBO.Get_Ten_truong(Ma_truong_lop_12) ,STU_HoSoSinhVien.ID_tinh_tt = b.ID_tinh_thuongtru ,STU_HoSoSinhVien.ID_huyen_tt =  b.ID_huyen_thuongtru," _
                     & "STU_HoSoSinhVien.ID_gioi_tinh = b.ID_gioi_tinh ,STU_HoSoSinhVien.ID_dan_toc = b.ID_dan_toc,STU_HoSoSinhVien.CMND = b.CMND, STU_HoSoSinhVien.Dienthoai_canhan = b.Dien_thoai_di_dong ,STU_HoSoSinhVien.Ho_ten = b.Ho_ten ,STU_HoSoSinhVien.Ngay_sinh = b.Ngay_sinh " _
                     & ",STU_HoSoSinhVien.Email = b.Email,STU_HoSoSinhVien.Dia_chi_tt = b.Dia_chi_thuong_tru, STU_HoSoSinhVien.Dia_chi_bao_tin = b.Dia_chi_bao_tin, STU_HoSoSinhVien.ID_khu_vuc_TS = b.ID_khu_vuc, STU_HoSoSinhVien.Nam_tot_nghiep = b.Namtotnghiep_THPT " _
-                    & "From STU_HoSoSinhVien a JOIN TS_HS_Xettuyenhocba b ON a.Ma_ho_so = b.ID_Register AND a.ID_dot_tuyen_sinh=b.ID_dot_tuyensinh AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND b.Phuong_an=" & cmbPhuong_An.SelectedValue & "  AND b.ID_Register =N'" & tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "' AND ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue
+                    & "From STU_HoSoSinhVien a JOIN TS_HS_Xettuyenhocba b ON a.Ma_ho_so = b.ID_Register AND a.ID_dot_tuyen_sinh=b.ID_dot_tuyensinh AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND a.Phuong_an=" & cmbPhuong_An.Text & "  AND b.ID_Register =N'" & tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "' AND ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue
                     mclsDM.Execute(strSQL)
                 Next
             ElseIf intLoai_tuyen = 18 Then
@@ -63,7 +63,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                     strSQL = "UPDATE STU_HoSoSinhVien SET STU_HoSoSinhVien.ID_tinh_ns = DBO.Get_ID_Tinh(Ma_tinh_HKTT) ,STU_HoSoSinhVien.TruongTHPT = DBO.Get_Ten_truong(Ma_truong_lop_12) ,STU_HoSoSinhVien.ID_tinh_tt = b.Ma_tinh_tt ,STU_HoSoSinhVien.ID_huyen_tt =  b.Ma_huyen_tt," _
                     & "STU_HoSoSinhVien.ID_gioi_tinh = b.ID_gioi_tinh ,STU_HoSoSinhVien.ID_dan_toc = b.ID_dan_toc,STU_HoSoSinhVien.CMND = b.CMND, STU_HoSoSinhVien.Dienthoai_canhan = b.Dien_thoai_di_dong ,STU_HoSoSinhVien.Ho_ten = b.Ho_ten ,STU_HoSoSinhVien.Ngay_sinh = b.Ngay_sinh " _
                     & ",STU_HoSoSinhVien.Email = b.Email,STU_HoSoSinhVien.Dia_chi_tt = b.Thon_xom_lien_he, STU_HoSoSinhVien.Dia_chi_bao_tin = b.Dia_chi_bao_tin, STU_HoSoSinhVien.ID_khu_vuc_TS = b.ID_khu_vuc, STU_HoSoSinhVien.Nam_tot_nghiep = b.Nam_tot_nghiep_THPT " _
-                    & "From STU_HoSoSinhVien a JOIN TS_HoSoThiSinh b ON a.CMND = b.CMND AND a.ID_dot_tuyen_sinh=b.ID_dot_tuyen_sinh AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND b.Phuong_an=" & cmbPhuong_An.SelectedValue & " AND b.CMND =N'" & tblDanhSach.Rows(I)("CMND").ToString.Trim.Replace("'", "''") & "' AND ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue
+                    & "From STU_HoSoSinhVien a JOIN TS_HoSoThiSinh b ON a.CMND = b.CMND AND a.ID_dot_tuyen_sinh=b.ID_dot_tuyen_sinh AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND a.Phuong_an=" & cmbPhuong_An.Text & " AND b.CMND =N'" & tblDanhSach.Rows(I)("CMND").ToString.Trim.Replace("'", "''") & "' AND a.ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue
                     mclsDM.Execute(strSQL)
                 Next
             Else
@@ -82,7 +82,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                     strSQL = "UPDATE STU_HoSoSinhVien SET STU_HoSoSinhVien.ID_tinh_ns = DBO.Get_ID_Tinh(Ma_tinh_HKTT) ,STU_HoSoSinhVien.TruongTHPT = DBO.Get_Ten_truong(Ma_truong_lop_12) ,STU_HoSoSinhVien.ID_tinh_tt = b.Ma_tinh_tt ,STU_HoSoSinhVien.ID_huyen_tt =  b.Ma_huyen_tt," _
                     & "STU_HoSoSinhVien.ID_gioi_tinh = b.ID_gioi_tinh ,STU_HoSoSinhVien.ID_dan_toc = b.ID_dan_toc,STU_HoSoSinhVien.CMND = b.CMND, STU_HoSoSinhVien.Dienthoai_canhan = b.Dien_thoai_di_dong ,STU_HoSoSinhVien.Ho_ten = b.Ho_ten ,STU_HoSoSinhVien.Ngay_sinh = b.Ngay_sinh " _
                     & ",STU_HoSoSinhVien.Email = b.Email,STU_HoSoSinhVien.Dia_chi_tt = b.Thon_xom_lien_he, STU_HoSoSinhVien.Dia_chi_bao_tin = b.Dia_chi_bao_tin, STU_HoSoSinhVien.ID_khu_vuc_TS = b.ID_khu_vuc, STU_HoSoSinhVien.Nam_tot_nghiep = b.Nam_tot_nghiep_THPT " _
-                    & "From STU_HoSoSinhVien a JOIN TS_HoSoThiSinh b ON a.CMND = b.CMND AND a.ID_dot_tuyen_sinh=b.ID_dot_tuyen_sinh AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND b.Phuong_an=" & cmbPhuong_An.SelectedValue & " AND b.Ma_ho_so =N'" & tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "' AND ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue
+                    & "From STU_HoSoSinhVien a JOIN TS_HoSoThiSinh b ON a.CMND = b.CMND AND a.ID_dot_tuyen_sinh=b.ID_dot_tuyen_sinh AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND a.Phuong_an=" & cmbPhuong_An.Text & " AND b.Ma_ho_so =N'" & tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "' AND a.ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue
                     mclsDM.Execute(strSQL)
                 Next
             End If
@@ -90,14 +90,14 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub cmdBoXacNhanDenNhapHoc_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub cmdBoXacNhanDenNhapHoc_Click(sender As System.Object, e As System.EventArgs) Handles cmdBoXacNhanDenNhapHoc.Click
         Try
             Dim strSQL As String
             Dim dviewDanhSach As DataView = grcDanhSachChonThiSinh.DataSource
             For i As Integer = 0 To dviewDanhSach.Count - 1
                 If dviewDanhSach(i)("Chon") Then
                     strSQL = ""
-                    strSQL = "UPDATE TS_PhuongAn_TuyenSinh_ChiTiet SET Da_nhap_hoc=0 WHERE ID_chi_tieu=" & dviewDanhSach(i)("ID_chi_tieu") & " AND Ma_ho_so=N'" & dviewDanhSach(i)("ID_thi_sinh").ToString.Replace("'", "''") & "'"
+                    strSQL = "UPDATE TS_PhuongAn_TuyenSinh_ChiTiet SET Da_nhap_hoc=0 WHERE ID_chi_tieu=" & dviewDanhSach(i)("ID_chi_tieu") & " AND Ma_ho_so=N'" & dviewDanhSach(i)("Ma_ho_so").ToString.Replace("'", "''") & "'"
                     mclsDM.Execute(strSQL)
                 End If
             Next

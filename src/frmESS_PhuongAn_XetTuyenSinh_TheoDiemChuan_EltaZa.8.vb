@@ -14,7 +14,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     ''' Prints the admitted list for the chosen plan, round and method, grouped by major and
     ''' ranked by total score within each major.
     ''' </summary>
-    Private Sub cmdMau3_Click(sender As Object, e As EventArgs)
+    Private Sub cmdMau3_Click(sender As Object, e As EventArgs) Handles cmdDanhSach_TrungTuyen_HocLuc_Diem.Click
         Try
             ' All four boxes must hold text; if any is blank, the click does nothing and shows
             ' no message.
@@ -94,7 +94,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     ''' Prints the considered list. It uses the same method split and score ranking as the
     ''' admitted list above.
     ''' </summary>
-    Private Sub cmdInXetTuyen_HocLuc_Click(sender As Object, e As EventArgs)
+    Private Sub cmdInXetTuyen_HocLuc_Click(sender As Object, e As EventArgs) Handles cmdInXetTuyen_HocLuc.Click
         Try
             If cmbDot_tuyen.Text.Trim() = "" Or cmbNam_tuyen_sinh.Text.Trim() = "" Or cmbPhuong_An.Text.Trim() = "" Or cmbLoai_Tuyen.Text.Trim() = "" Then Exit Sub
             Dim iID_Kieu_tuyen_sinh As Integer = cmbLoai_Tuyen.SelectedValue
@@ -162,7 +162,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     ''' Prints the admitted list ordered by name within each major. It also adds a note on
     ''' weighted aptitude subjects.
     ''' </summary>
-    Private Sub cmdDanhSach_TrungTuyen_HocBa_ABC_Click(sender As Object, e As EventArgs)
+    Private Sub cmdDanhSach_TrungTuyen_HocBa_ABC_Click(sender As Object, e As EventArgs) Handles cmdDanhSach_TrungTuyen_HocBa_ABC.Click
         Try
             If cmbDot_tuyen.Text.Trim() = "" Or cmbNam_tuyen_sinh.Text.Trim() = "" Or cmbPhuong_An.Text.Trim() = "" Or cmbLoai_Tuyen.Text.Trim() = "" Then Exit Sub
             Dim iID_Kieu_tuyen_sinh As Integer = cmbLoai_Tuyen.SelectedValue

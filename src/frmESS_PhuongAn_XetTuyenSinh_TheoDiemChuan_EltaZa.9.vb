@@ -7,7 +7,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     ''' Prints the admitted applicants for the chosen plan, round and method, sorted by major, with
     ''' the admission decision text for that year and round.
     ''' </summary>
-    Private Sub cmdDanhSach_TrungTuyen_HocLuc_ABC_Click(sender As Object, e As EventArgs)
+    Private Sub cmdDanhSach_TrungTuyen_HocLuc_ABC_Click(sender As Object, e As EventArgs) Handles cmdDanhSach_TrungTuyen_HocLuc_ABC.Click
         Try
             ' All four boxes must hold text, because the CLng and CInt conversions below read
             ' them.

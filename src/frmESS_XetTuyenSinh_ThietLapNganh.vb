@@ -155,8 +155,9 @@ Public Class frmESS_XetTuyenSinh_ThietLapNganh
             Exit Sub
         End If
         ' The round's ID and shown name are passed; ShowDialog blocks this form until the dialog
-        ' closes.
+        ' closes, then the round's methods are reloaded.
         Dim frm As New frmTS_HinhThucXetTuyen(CInt(Me.cmbDot_tuyen.SelectedValue), Me.cmbDot_tuyen.Text)
         frm.ShowDialog()
+        cmbDot_tuyen_SelectedIndexChanged(Nothing, Nothing)
     End Sub
 End Class

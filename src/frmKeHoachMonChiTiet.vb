@@ -11,12 +11,12 @@ Partial Public Class frmKeHoachMonChiTietList_New
     Private Sub UpdateGiaoVienChoLopTinChiSuKien(dr As DataRow)
         Try
             _khTuan = New KeHoachTuan_BLL(mID_kh)
-            ' Loads every class of the term once. Matching by course and major is then done in
+            ' Loads every class of the open round once. Matching by course and major is then done in
             ' memory with DataTable.Select.
             Dim sqlLocLTC As String = " Select ltc.ID_lop_bskt,mtc.ID_mon, mtc.ID_chuyen_nganh " _
                 & " FROM BSKT_Mon mtc " _
                 & " JOIN BSKT_Lop ltc ON ltc.ID_mon_bskt = mtc.ID_mon_bskt " _
-                & " AND mtc.Ky_dang_ky = " & Ky_dang_ky
+                & " AND mtc.ID_dot_tuyen = " & mID_dot_tuyen
             Dim dtLocLTC = Connect.SelectTable(sqlLocLTC)
 
             Dim _id_chuyen_nganh As Integer = dr("ID_chuyen_nganh")
@@ -48,7 +48,7 @@ Partial Public Class frmKeHoachMonChiTietList_New
             Dim sqlLocLTC As String = " Select ltc.ID_lop_bskt,mtc.ID_mon, mtc.ID_chuyen_nganh " _
                 & " FROM BSKT_Mon mtc " _
                 & " JOIN BSKT_Lop ltc ON ltc.ID_mon_bskt = mtc.ID_mon_bskt " _
-                & " AND mtc.Ky_dang_ky = " & Ky_dang_ky
+                & " AND mtc.ID_dot_tuyen = " & mID_dot_tuyen
             Dim dtLocLTC = Connect.SelectTable(sqlLocLTC)
 
             Dim _id_chuyen_nganh As Integer = dr("ID_chuyen_nganh")

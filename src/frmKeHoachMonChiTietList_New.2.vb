@@ -204,8 +204,8 @@ Partial Public Class frmKeHoachMonChiTietList_New
                     ' stays False.
                     If dtLop_tin_chi IsNot Nothing Then
                         ' A subject is flagged when any loaded credit class has the same subject
-                        ' and system, and its ID_chuyen_nganhs text contains this major's ID.
-                        Dim arr As DataRow() = dtLop_tin_chi.Select("ID_mon=" & dr("ID_mon") & " AND ID_he = " & dr("ID_he") & " AND ID_chuyen_nganhs LIKE '%" & dr("ID_chuyen_nganh") & "%'")
+                        ' and system, and its comma list ID_chuyen_nganhs holds this major's ID.
+                        Dim arr As DataRow() = dtLop_tin_chi.Select("ID_mon=" & dr("ID_mon") & " AND ID_he = " & dr("ID_he") & " AND ',' + ID_chuyen_nganhs + ',' LIKE '%," & dr("ID_chuyen_nganh") & ",%'")
                         If arr.Length > 0 Then
                             dr("isCheckGen") = True
                         End If
@@ -318,7 +318,7 @@ Partial Public Class frmKeHoachMonChiTietList_New
                     End If
 
                 ElseIf grvDanhSach.FocusedColumn.FieldName = "So_lop_LT" Then
-                    If MessageBox.Show("Xác nhận cập nhập số lớp thực hành", "Xác nhận", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+                    If MessageBox.Show("Xác nhận cập nhập số lớp lý thuyết", "Xác nhận", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                         ESSConnect.Connect.Execute("UPDATE BSKT_KehoachMon SET So_lop_LT = " & CByte(e.KeyChar.ToString()) & " WHERE ID_kh_mon = " & grvDanhSach.GetFocusedDataRow()("ID_kh_mon"))
                         grvDanhSach.SetRowCellValue(grvDanhSach.FocusedRowHandle, "So_lop_LT", CByte(e.KeyChar.ToString()))
                     End If

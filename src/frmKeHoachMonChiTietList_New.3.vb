@@ -166,14 +166,14 @@ Partial Public Class frmKeHoachMonChiTietList_New
                             mkhMonCT.SetGiaoVien(ID_kh_mon, ID_cb, Ho_ten)
                             SaveLog(160156, LoaiSuKien.Sua, gobjUser.UserName & " kéo giáo viên " & Ma_cb & " cho chuyên ngành ts " & grvDanhSach.GetRowCellValue(rH, "Chuyen_nganh") & " môn " & grvDanhSach.GetRowCellValue(rH, "Ten_mon") & " - ID " & ID_kh_mon)
                             If MessageBox.Show("Bạn vừa kéo giáo viên! Bạn có muốn cập nhập lại các lịch học của lớp này theo giáo viên vừa kéo ?" & vbCrLf & "Nhấn Yes để update, sẽ tiến hành kiểm tra, nếu đã có lịch học sẽ update theo!", "Xác nhận", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                                UpdateGiaoVienChoLopTinChiSuKien(Me.grvDanhSach.GetFocusedDataRow)
+                                UpdateGiaoVienChoLopTinChiSuKien(Me.grvDanhSach.GetDataRow(rH))
                             End If
                         End If
                         If r.Table.Columns.Contains("ID_phong_hoc") Then
                             Dim ID_phong_hoc As Integer = r("ID_phong_hoc")
                             Dim So_phong As String = r("So_phong")
                             Dim rH As Integer = hit.RowHandle
-                            Dim colName As String = hit.Column.FieldName
+                            Dim colName As String = If(hit.Column Is Nothing, "", hit.Column.FieldName)
                             Dim ID_kh_mon As Integer = grvDanhSach.GetRowCellValue(rH, "ID_kh_mon")
                             ' A room is written only when the drop lands on the So_phong column.
                             If colName.ToLower = "so_phong" Then
@@ -186,7 +186,7 @@ Partial Public Class frmKeHoachMonChiTietList_New
                             End If
                             SaveLog(160156, LoaiSuKien.Sua, gobjUser.UserName & " kéo phòng " & So_phong & " chuyên ngành ts " & grvDanhSach.GetRowCellValue(rH, "Chuyen_nganh") & " môn " & grvDanhSach.GetRowCellValue(rH, "Ten_mon") & " - ID " & ID_kh_mon)
                             If MessageBox.Show("Bạn vừa kéo phòng học! Bạn có muốn cập nhập lại các lịch học của lớp này theo phòng học vừa kéo ?" & vbCrLf & "Nhấn Yes để update, sẽ tiến hành kiểm tra, nếu đã có lịch học sẽ update theo!", "Xác nhận", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
-                                UpdatePhongHocChoLopTinChiSuKien(Me.grvDanhSach.GetFocusedDataRow)
+                                UpdatePhongHocChoLopTinChiSuKien(Me.grvDanhSach.GetDataRow(rH))
                             End If
                         End If
                     End If
@@ -239,7 +239,7 @@ Partial Public Class frmKeHoachMonChiTietList_New
                         ' The filter is set on the table's shared DefaultView and stays in place
                         ' until the next focus change.
                         Dim dv As DataView = dtLop_tin_chi.DefaultView
-                        dv.RowFilter = "ID_mon=" & ID_mon & " AND ID_he = " & ID_he & " AND ID_chuyen_nganhs LIKE '%" & ID_chuyen_nganh & "%'"
+                        dv.RowFilter = "ID_mon=" & ID_mon & " AND ID_he = " & ID_he & " AND ',' + ID_chuyen_nganhs + ',' LIKE '%," & ID_chuyen_nganh & ",%'"
                         ' Number of credit classes already opened for this course, subject and
                         ' major.
                         lbDaMo.Text = dv.Count
@@ -391,26 +391,27 @@ Partial Public Class frmKeHoachMonChiTietList_New
                     Dim tu_tuan_temp As Integer = khTuan.KeHoachTuan(i).Tuan_thu
                     If IsNumeric(dR(0)("T." & khTuan.KeHoachTuan(i).ID_kh_tuan)) Or dR(0)("T." & khTuan.KeHoachTuan(i).ID_kh_tuan).ToString.Split("/").Length = 2 Then
                         tu_tuan = tu_tuan_temp
+                        ' The last week starts and ends its own stage when it is planned.
+                        If i = khTuan.Count - 1 Then dsGiaiDoan.Add(New Giai_doan(tu_tuan, tu_tuan, dR(0)("T." & khTuan.KeHoachTuan(i).ID_kh_tuan)))
                         For j = i + 1 To khTuan.Count - 1
                             If source.Columns.Contains("T." & khTuan.KeHoachTuan(j).ID_kh_tuan) Then
                                 Dim den_tuan_temp = khTuan.KeHoachTuan(j).Tuan_thu
-                                If IsNumeric(dR(0)("T." & khTuan.KeHoachTuan(j).ID_kh_tuan)) Or dR(0)("T." & khTuan.KeHoachTuan(i).ID_kh_tuan).ToString.Split("/").Length = 2 _
-                                    Or j = khTuan.Count - 1 Or dR(0)("T." & khTuan.KeHoachTuan(j).ID_kh_tuan).ToString <> dR(0)("T." & khTuan.KeHoachTuan(i).ID_kh_tuan).ToString Then
+                                Dim khac As Boolean = dR(0)("T." & khTuan.KeHoachTuan(j).ID_kh_tuan).ToString <> dR(0)("T." & khTuan.KeHoachTuan(i).ID_kh_tuan).ToString
+                                If j = khTuan.Count - 1 Or khac Then
                                     ' The stage closes one week before j, because week j starts a
-                                    ' new value, unless j is the last week, which is then
-                                    ' included.
-                                    den_tuan = IIf(j = khTuan.Count - 1, den_tuan_temp, den_tuan_temp - 1)
+                                    ' new value, unless j is the last week with the same value,
+                                    ' which is then included.
+                                    den_tuan = IIf(j = khTuan.Count - 1 And Not khac, den_tuan_temp, den_tuan_temp - 1)
                                     dsGiaiDoan.Add(New Giai_doan(tu_tuan, den_tuan, dR(0)("T." & khTuan.KeHoachTuan(i).ID_kh_tuan)))
                                     tu_tuan = 0
                                     den_tuan = 0
                                     ' Setting i to j - 1 makes the outer Next resume at week j, so
                                     ' the weeks just grouped are not scanned again.
-                                    i = j - 1
+                                    i = IIf(j = khTuan.Count - 1 And Not khac, j, j - 1)
                                     Exit For
 
                                 End If
                             End If
-                            i = j - 1
                         Next
                     End If
                 End If

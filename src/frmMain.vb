@@ -15,6 +15,7 @@ Public Class frmMain
 
     Public Sub New()
         Text = "Tuyển sinh"
+        Size = New Size(1100, 700)
         WindowState = FormWindowState.Maximized
         IsMdiContainer = False
         mnuMain.Items.AddRange(New ToolStripItem() {mnuHoSo, mnuXetTuyen, mnuThi, mnuBSKT})

@@ -1,7 +1,7 @@
 Imports C1.Win.C1FlexGrid
 Imports TELVILIO_Utility.CDuLieu
 
-Partial Public Class frmTELVILIO_PhuongAn_XetTuyenSinh
+Partial Public Class frmESS_PhuongAn_XetTuyenSinh
     Inherits Form
 
     ''' <summary>
@@ -212,7 +212,7 @@ Partial Public Class frmTELVILIO_PhuongAn_XetTuyenSinh
                     Dim So_thi_sinh_trung_tuyen As Integer = 0
                     Dim Diem_chuan As Double = 0
                     sSQL = "Select * FROM (" _
-                        + "Select DISTINCT b.ID_Register,t.Ma_ho_so,t.ID_thi_sinh,b.ID_hoc_luc,b.Diem_xettotnghiep_THPT,isnull(Diem_2,0) Diem," _
+                        + "Select DISTINCT b.ID,b.ID_Register,t.Ma_ho_so,t.ID_thi_sinh,b.ID_hoc_luc,b.Diem_xettotnghiep_THPT,isnull(Diem_2,0) Diem," _
                         + "isnull(Diem_khu_vuc,0) Diem_uu_tien_khuvuc,isnull(d.Diem_uu_tien,0) Diem_uu_tien_doituong," _
                         + "isnull(Diem_chenh_to_hop,0) Diem_chenh_to_hop,a.To_hop_mon_2,isnull(Diem_chenh_to_hop,0)+isnull(Diem_2,0)+isnull(Diem_khu_vuc,0)+isnull(d.Diem_uu_tien,0) Tong_diem " _
                         + " FROM TS_DH_Dangky_nguyenvong a INNER JOIN TS_HS_Xettuyenhocba b On a.ID_HSXT_Hocba=b.ID_Register" _
@@ -357,7 +357,7 @@ Partial Public Class frmTELVILIO_PhuongAn_XetTuyenSinh
                     ' Same ranking as pass 2, using Diem_3, To_hop_mon_3 and Ma_nganh_3.
                     ' Applicants placed in passes 1 and 2 are already excluded.
                     sSQL = "Select * FROM (" _
-                        + "Select DISTINCT b.ID_Register,t.Ma_ho_so,t.ID_thi_sinh,b.ID_hoc_luc,b.Diem_xettotnghiep_THPT,isnull(Diem_3,0) Diem," _
+                        + "Select DISTINCT b.ID,b.ID_Register,t.Ma_ho_so,t.ID_thi_sinh,b.ID_hoc_luc,b.Diem_xettotnghiep_THPT,isnull(Diem_3,0) Diem," _
                         + "isnull(Diem_khu_vuc,0) Diem_uu_tien_khuvuc,isnull(d.Diem_uu_tien,0) Diem_uu_tien_doituong," _
                         + "isnull(Diem_chenh_to_hop,0) Diem_chenh_to_hop,a.To_hop_mon_3,isnull(Diem_chenh_to_hop,0)+isnull(Diem_3,0)+isnull(Diem_khu_vuc,0)+isnull(d.Diem_uu_tien,0) Tong_diem " _
                         + " FROM TS_DH_Dangky_nguyenvong a INNER JOIN TS_HS_Xettuyenhocba b On a.ID_HSXT_Hocba=b.ID_Register" _
@@ -481,7 +481,7 @@ Partial Public Class frmTELVILIO_PhuongAn_XetTuyenSinh
                     ' Same ranking using Diem_4, To_hop_mon_4 and Ma_nganh_4. Applicants placed in
                     ' passes 1 to 3 are already excluded.
                     sSQL = "Select * FROM (" _
-                        + "Select DISTINCT b.ID_Register,t.Ma_ho_so,t.ID_thi_sinh,b.ID_hoc_luc,b.Diem_xettotnghiep_THPT,isnull(Diem_4,0) Diem," _
+                        + "Select DISTINCT b.ID,b.ID_Register,t.Ma_ho_so,t.ID_thi_sinh,b.ID_hoc_luc,b.Diem_xettotnghiep_THPT,isnull(Diem_4,0) Diem," _
                         + "isnull(Diem_khu_vuc,0) Diem_uu_tien_khuvuc,isnull(d.Diem_uu_tien,0) Diem_uu_tien_doituong," _
                         + "isnull(Diem_chenh_to_hop,0) Diem_chenh_to_hop,a.To_hop_mon_4,isnull(Diem_chenh_to_hop,0)+isnull(Diem_4,0)+isnull(Diem_khu_vuc,0)+isnull(d.Diem_uu_tien,0) Tong_diem " _
                         + " FROM TS_DH_Dangky_nguyenvong a INNER JOIN TS_HS_Xettuyenhocba b On a.ID_HSXT_Hocba=b.ID_Register" _
@@ -603,7 +603,7 @@ Partial Public Class frmTELVILIO_PhuongAn_XetTuyenSinh
                     ' Same ranking using Diem_5, To_hop_mon_5 and Ma_nganh_5. Applicants placed in
                     ' passes 1 to 4 are already excluded.
                     sSQL = "Select * FROM (" _
-                        + "Select DISTINCT b.ID_Register,t.Ma_ho_so,t.ID_thi_sinh,b.ID_hoc_luc,b.Diem_xettotnghiep_THPT,isnull(Diem_5,0) Diem," _
+                        + "Select DISTINCT b.ID,b.ID_Register,t.Ma_ho_so,t.ID_thi_sinh,b.ID_hoc_luc,b.Diem_xettotnghiep_THPT,isnull(Diem_5,0) Diem," _
                         + "isnull(Diem_khu_vuc,0) Diem_uu_tien_khuvuc,isnull(d.Diem_uu_tien,0) Diem_uu_tien_doituong," _
                         + "isnull(Diem_chenh_to_hop,0) Diem_chenh_to_hop,a.To_hop_mon_5,isnull(Diem_chenh_to_hop,0)+isnull(Diem_5,0)+isnull(Diem_khu_vuc,0)+isnull(d.Diem_uu_tien,0) Tong_diem " _
                         + " FROM TS_DH_Dangky_nguyenvong a INNER JOIN TS_HS_Xettuyenhocba b On a.ID_HSXT_Hocba=b.ID_Register" _
@@ -722,7 +722,7 @@ Partial Public Class frmTELVILIO_PhuongAn_XetTuyenSinh
                     ' Same ranking using Diem_6, To_hop_mon_6 and Ma_nganh_6. Applicants placed in
                     ' passes 1 to 5 are already excluded.
                     sSQL = "Select * FROM (" _
-                        + "Select DISTINCT b.ID_Register,t.Ma_ho_so,t.ID_thi_sinh,b.ID_hoc_luc,b.Diem_xettotnghiep_THPT,isnull(Diem_6,0) Diem," _
+                        + "Select DISTINCT b.ID,b.ID_Register,t.Ma_ho_so,t.ID_thi_sinh,b.ID_hoc_luc,b.Diem_xettotnghiep_THPT,isnull(Diem_6,0) Diem," _
                         + "isnull(Diem_khu_vuc,0) Diem_uu_tien_khuvuc,isnull(d.Diem_uu_tien,0) Diem_uu_tien_doituong," _
                         + "isnull(Diem_chenh_to_hop,0) Diem_chenh_to_hop,a.To_hop_mon_6,isnull(Diem_chenh_to_hop,0)+isnull(Diem_6,0)+isnull(Diem_khu_vuc,0)+isnull(d.Diem_uu_tien,0) Tong_diem " _
                         + " FROM TS_DH_Dangky_nguyenvong a INNER JOIN TS_HS_Xettuyenhocba b On a.ID_HSXT_Hocba=b.ID_Register" _

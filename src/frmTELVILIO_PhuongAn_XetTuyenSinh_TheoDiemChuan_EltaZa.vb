@@ -1,19 +1,13 @@
 Imports TELVILIO.Bussines
 Imports TELVILIO.DataAccess
-Partial Public Class frmTELVILIO_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
+Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     Inherits System.Windows.Forms.Form
-
-    Dim mclsDM As DanhMuc_Bussines
-    Friend WithEvents cmbPhuong_An As ComboBox
-    Friend WithEvents cmbNam_tuyen_sinh As ComboBox
-    Friend WithEvents cmbDot_tuyen As ComboBox
-    Friend WithEvents cmbLoai_Tuyen As ComboBox
 
     ''' <summary>
     ''' Prints the admitted list for the chosen plan, ordered by total score. The source tables
     ''' depend on the admission method.
     ''' </summary>
-    Private Sub cmdIn_theo_nganh_TS_Click(sender As Object, e As EventArgs)
+    Private Sub cmdIn_theo_nganh_TS_Click(sender As Object, e As EventArgs) Handles cmdIn_theo_nganh_TS.Click
         Try
             ' All four selections are needed to build the title and the filters. If any is blank,
             ' the click prints nothing.
@@ -37,7 +31,7 @@ Partial Public Class frmTELVILIO_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                 ' So_trung_tuyen shows admitted over quota. For example, 45 admitted against a
                 ' quota of 50 prints "45/50". GROUP BY covers every selected column, so identical
                 ' rows from the joins collapse into one.
-                STRSQL = "Select NamTotNghiep_THPT,Hoc_luc,Dien_thoai_di_dong,convert(nvarchar(5),So_thi_sinh_trung_tuyen) + '/' + convert(nvarchar(5),c.Chi_tieu) AS So_trung_tuyen,Email,Dia_chi_bao_tin,b.Diem_xettotnghiep_THPT,Hoc_luc,Ten_nganh +' - ' + d.Ma_nganh AS Ten_nganh,a.Ma_ho_so,Ho_ten,Ngay_sinh,CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem" & " FROM TS_PhuongAn_TuyenSinh_ChiTiet a INNER JOIN TS_HS_Xettuyenhocba b ON b.ID_Register=A.Ma_ho_so INNER JOIN TS_PhuongAnTuyenSinh_LoaiTuyen c ON a.ID_chi_tieu=c.ID_chi_tieu INNER JOIN TS_DH_Nganhxettuyen d ON c.Ma_nganh=d.Ma_nganh LEFT JOIN TS_DH_Tohopmon T ON a.ID_to_hop_mon=T.ID" & " LEFT JOIN TS_DH_xeploaihocluc l ON b.ID_hoc_luc=l.ID" & " INNER JOIN TS_HinhThuc_TuyenSinh h ON c.ID_hinh_thuc_tuyen_sinh=h.ID_hinh_thuc_tuyen_sinh WHERE Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND ID_dot_tuyen=" & ID_Dot & " AND ID_hinh_thuc_tuyen_sinh=" & ID_loaiTS & " GROUP BY d.Ma_nganh,Ten_nganh,ID_Register,Ho_ten,Ngay_sinh,CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem,NamTotNghiep_THPT,b.Diem_xettotnghiep_THPT,Hoc_luc,Hoc_luc,Dien_thoai_di_dong,Email,Dia_chi_bao_tin,c.Chi_tieu,So_thi_sinh_trung_tuyen ORDER BY Tong_diem DESC"
+                STRSQL = "Select NamTotNghiep_THPT,Hoc_luc,Dien_thoai_di_dong,convert(nvarchar(5),So_thi_sinh_trung_tuyen) + '/' + convert(nvarchar(5),c.Chi_tieu) AS So_trung_tuyen,Email,Dia_chi_bao_tin,b.Diem_xettotnghiep_THPT,Hoc_luc,Ten_nganh +' - ' + d.Ma_nganh AS Ten_nganh,a.Ma_ho_so,Ho_ten,Ngay_sinh,CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem" & " FROM TS_PhuongAn_TuyenSinh_ChiTiet a INNER JOIN TS_HS_Xettuyenhocba b ON b.ID_Register=A.Ma_ho_so INNER JOIN TS_PhuongAnTuyenSinh_LoaiTuyen c ON a.ID_chi_tieu=c.ID_chi_tieu INNER JOIN TS_DH_Nganhxettuyen d ON c.Ma_nganh=d.Ma_nganh LEFT JOIN TS_DH_Tohopmon T ON a.ID_to_hop_mon=T.ID" & " LEFT JOIN TS_DH_xeploaihocluc l ON b.ID_hoc_luc=l.ID" & " INNER JOIN TS_HinhThuc_TuyenSinh h ON c.ID_hinh_thuc_tuyen_sinh=h.ID_hinh_thuc_tuyen_sinh WHERE Phuong_an=" & CInt(cmbPhuong_An.Text.Trim) & " AND ID_dot_tuyen=" & ID_Dot & " AND c.ID_hinh_thuc_tuyen_sinh=" & ID_loaiTS & " GROUP BY d.Ma_nganh,Ten_nganh,ID_Register,a.Ma_ho_so,Ho_ten,Ngay_sinh,CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem,NamTotNghiep_THPT,b.Diem_xettotnghiep_THPT,Hoc_luc,Hoc_luc,Dien_thoai_di_dong,Email,Dia_chi_bao_tin,c.Chi_tieu,So_thi_sinh_trung_tuyen ORDER BY Tong_diem DESC"
             Else
                 ' Columns are aliased to the names the first query returns (NamTotNghiep_THPT,
                 ' Diem_xettotnghiep_THPT), so one report class can bind either result. Keep the
@@ -62,7 +56,7 @@ Partial Public Class frmTELVILIO_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     ''' Prints the transcript-based list for the chosen plan, round and method. It adds the
     ''' admission decision text and a note on weighted aptitude subjects.
     ''' </summary>
-    Private Sub cmdMau1_Click(sender As Object, e As EventArgs)
+    Private Sub cmdMau1_Click(sender As Object, e As EventArgs) Handles cmdXetTuyen_HocBa.Click
         Try
             If ((cmbDot_tuyen.Text.Trim = "") Or (cmbNam_tuyen_sinh.Text.Trim = "") Or (cmbPhuong_An.Text.Trim = "") Or (cmbLoai_Tuyen.Text.Trim = "")) Then
                 Exit Sub
@@ -130,7 +124,7 @@ Partial Public Class frmTELVILIO_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     ''' Fetches the same rows, decision text and aptitude note as cmdMau1_Click, but prints them
     ''' with the admitted-list report layout.
     ''' </summary>
-    Private Sub cmdMau2_Click(sender As Object, e As EventArgs)
+    Private Sub cmdMau2_Click(sender As Object, e As EventArgs) Handles cmdDanhSach_TrungTuyen_HocBa_Diem.Click
         Try
             If ((cmbDot_tuyen.Text.Trim = "") Or (cmbNam_tuyen_sinh.Text.Trim = "") Or (cmbPhuong_An.Text.Trim = "") Or (cmbLoai_Tuyen.Text.Trim = "")) Then
                 Exit Sub

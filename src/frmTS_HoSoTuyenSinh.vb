@@ -34,12 +34,12 @@ Public Class frmTS_HoSoTuyenSinh
         txtMa_ho_so.Text = dr("Ma_ho_so").ToString
         txtHo_ten.Text = dr("Ho_ten").ToString
         dtmNgay_sinh.Value = dr("Ngay_sinh")
-        ' ID_gioi_tinh 0 checks optNam; on save, any state other than optNam checked is written as
-        ' 1.
+        ' ID_gioi_tinh 0 checks optNam, any other value optNu; on save, any state other than optNam
+        ' checked is written as 1.
         If dr("ID_gioi_tinh") = 0 Then
             optNam.Checked = True
         Else
-            optNam.Checked = False
+            optNu.Checked = True
         End If
         If dr("ID_dan_toc").ToString <> "" Then
             cmbID_dan_toc.SelectedValue = dr("ID_dan_toc")
@@ -92,13 +92,14 @@ Public Class frmTS_HoSoTuyenSinh
                 Dim huyen As String = ""
                 Dim khuvuc As Integer = 0
                 Dim email As String = ""
+                Dim dantoc As Object = DBNull.Value
 
                 If optNam.Checked = True Then
                     gt = 0
                 Else
                     gt = 1
                 End If
-                ' An empty selection saves an empty province or district code and area 0.
+                ' An empty selection saves an empty province or district code, area 0 and no ethnicity.
                 If cmbID_tinh.Text <> "" Then
                     tinh = cmbID_tinh.SelectedValue
                 End If
@@ -109,6 +110,9 @@ Public Class frmTS_HoSoTuyenSinh
                 If cmbMa_kv.Text <> "" Then
                     khuvuc = cmbMa_kv.SelectedValue
                 End If
+                If cmbID_dan_toc.Text <> "" Then
+                    dantoc = CInt(cmbID_dan_toc.SelectedValue)
+                End If
                 If txtEmail.Text <> "" Then
                     email = txtEmail.Text
                 End If
@@ -116,6 +120,7 @@ Public Class frmTS_HoSoTuyenSinh
                 ' The birth date is sent as month/day/year text, so the server must read dates in
                 ' that order. Text values are built into the statement with single quotes doubled.
                 clsDM.Execute("UPDATE TS_HoSoThiSinh SET Ho_ten=N'" & txtHo_ten.Text.Trim().Replace("'", "''") & "' ,Ma_ho_so=N'" & txtMa_ho_so.Text.Trim().Replace("'", "''") & "' ,ID_gioi_tinh=" & gt & " ,ID_khu_vuc=" & khuvuc & " ,Ngay_sinh='" & dtmNgay_sinh.Value.Month & "/" & dtmNgay_sinh.Value.Day & "/" & dtmNgay_sinh.Value.Year & "' ,Dia_chi_tt=N'" & txt_Dia_chi_tt.Text.Trim().Replace("'", "''") & "' ,Dien_thoai_di_dong=N'" & txtDien_thoai_DD.Text.Trim().Replace("'", "''") & "' ,Ma_tinh_tt=N'" & tinh.Replace("'", "''") & "' ,Email=N'" & email.Replace("'", "''") & "' ,Ma_huyen_tt=N'" & huyen.Replace("'", "''") & "' ,CMND=N'" & txtCMND.Text.Trim().Replace("'", "''") & "' WHERE ID_thi_sinh=" & mID_thi_sinh)
+                ESSConnect.Connect.Execute("UPDATE TS_HoSoThiSinh SET ID_dan_toc=@ID_dan_toc WHERE ID_thi_sinh=@ID_thi_sinh", New SqlClient.SqlParameter("@ID_dan_toc", SqlDbType.Int) With {.Value = dantoc}, New SqlClient.SqlParameter("@ID_thi_sinh", mID_thi_sinh))
                 Me.Tag = 1
                 Me.Close()
             End If

@@ -23,7 +23,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
         If dt.Rows.Count > 0 Then cmbID_mon.SelectedIndex = 0
         dt = clsDM.DanhMuc_Load("SELECT ID_hinh_thuc_thi,Hinh_thuc_thi FROM TS_HinhThucThiTuyenSinh")
     End Sub
-    Private Sub TreeView_TuyenSinh1_Selected()
+    Private Sub TreeView_TuyenSinh1_Selected() Handles TreeView_TuyenSinh1.TreeNodeSelected_
         If TreeView_TuyenSinh1.Dot_thi > 0 Then
             mNam_tuyen_sinh = TreeView_TuyenSinh1.Nam_tuyen_sinh
             mID_he = TreeView_TuyenSinh1.ID_he
@@ -49,27 +49,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
             gTieu_de_ten_truong = "HĐTS HỆ ĐẠI HỌC CHÍNH QUY 2021"
         End If
     End Sub
-    Private Sub cmdAdd_TS_Click(sender As Object, e As EventArgs)
-        If mLoader = False Then Exit Sub
-        If TreeView_TuyenSinh1.Dot_thi > 0 Then
-            If cmbID_mon.Text <> "" Then
-                mNam_tuyen_sinh = TreeView_TuyenSinh1.Nam_tuyen_sinh
-                mID_he = TreeView_TuyenSinh1.ID_he
-                mDot_thi = TreeView_TuyenSinh1.Dot_thi
-                objDanhSach = New DanhSachThiSinh_Bussines
-                mdtDanhSachPhongThi_DotThi = objDanhSach.Load_DanhSachPhongThi_DotThi(mNam_tuyen_sinh, mID_he, mDot_thi)
-                Me.grcDanhSachTuiThi.DataSource = mdtDanhSachPhongThi_DotThi.DefaultView
-
-                ''2.Load danh sach thi sinh du thi trong dot
-                mdtDanhSachThiSinh_DotThi = objDanhSach.Load_DanhSachThiSinh_DuThi_DotThi(mNam_tuyen_sinh, mID_he, mDot_thi)
-                Me.grcDanhSachThiChon.DataSource = mdtDanhSachThiSinh_DotThi.DefaultView
-            Else
-                Thongbao("Bạn hãy chọn môn thi", MsgBoxStyle.Information, "Thông báo", System.Drawing.ContentAlignment.MiddleCenter)
-            End If
-        End If
-
-    End Sub
-    Private Sub cmbID_mon_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub cmbID_mon_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbID_mon.SelectedIndexChanged
         If mLoader = False Then Exit Sub
         If cmbID_mon.Text <> "" Then
             Dim dtTS As DataTable
@@ -123,7 +103,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
         End If
     End Sub
 
-    Private Sub grvDanhSachPhongThi_SelectionChanged(sender As Object, e As DevExpress.Data.SelectionChangedEventArgs)
+    Private Sub grvDanhSachTuiThi_SelectionChanged(sender As Object, e As DevExpress.Data.SelectionChangedEventArgs) Handles grvDanhSachTuiThi.SelectionChanged
         Try
             ' The unbagged list is reloaded on every selection change, but only while a bag row is
             ' focused and a subject is chosen.
@@ -149,7 +129,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
         End Try
 
     End Sub
-    Private Sub cmdSave_Click(sender As Object, e As EventArgs)
+    Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles cmdSave.Click
         Try
             If mLoader = False Then Exit Sub
             If cmbID_mon.Text = "" Then Exit Sub
@@ -185,7 +165,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
             ' When checked, the randomised routine is used and it also receives txtSo_sv_cat.
             ' Otherwise the routine receives no cut value.
             If chkRondom_SP.Checked = True Then
-                DongTuiThi_Automatic_New2(mdtDanhSachPhongThi_DotThi, dv_chon.ToTable, ID_thi_ts, txtSo_sinhvien_Max.Text, txtSo_sv_cat.Text, txtSophach_tu.Text, txtTien_to.Text, txtTu_tui.Text)
+                DongTuiThi_Automatic_ZENRITIX(mdtDanhSachPhongThi_DotThi, dv_chon.ToTable, ID_thi_ts, txtSo_sinhvien_Max.Text, txtSo_sv_cat.Text, txtSophach_tu.Text, txtTien_to.Text, txtTu_tui.Text)
             Else
                 DongTuiThi_Automatic_ALTELOR(mdtDanhSachPhongThi_DotThi, dv_chon.ToTable, ID_thi_ts, txtSo_sinhvien_Max.Text, txtSophach_tu.Text, txtTien_to.Text, txtTu_tui.Text)
             End If

@@ -161,7 +161,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
                             stt_dstrong_tui_dau = tui_so_thu + stt_dstrong_tui
                             stt_dstrong_tui_cuoi = dt_phong.Rows(i)("So_thi_sinh") + stt_dstrong_tui - 1
                             For j = stt_dstrong_tui_dau To stt_dstrong_tui_cuoi
-                                If j <= dt_dsthi.Rows.Count Then
+                                If j < dt_dsthi.Rows.Count Then
                                     dt_dsthi.Rows(j)("Tui_so") = tui
                                     Dim dr As DataRow = lst_dstrong_tui.NewRow
                                     dr.ItemArray = dt_dsthi.Rows(j).ItemArray
@@ -389,7 +389,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
                             stt_dstrong_tui_dau = tui_so_thu + stt_dstrong_tui
                             stt_dstrong_tui_cuoi = dt_phong.Rows(i)("So_thi_sinh") + stt_dstrong_tui - 1
                             For j = stt_dstrong_tui_dau To stt_dstrong_tui_cuoi
-                                If j <= dt.Rows.Count Then
+                                If j < dt.Rows.Count Then
 
                                     If dt.DefaultView.Count = SoSVMot_Tui_temp Then
                                         Exit For
@@ -604,7 +604,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
                     ' Chạy tui dư:
                     ' Nếu còn đầy đủ mới add vào tui
                     '------------------------------------------
-                    If tui = tong_so_tui And (so_du > 0) Then
+                    If tui = tong_so_tui + Tu_tui - 1 And (so_du > 0) Then
                         SoSVMot_Tui_temp = so_du
                     End If
                     If lst_dsthi_New.DefaultView.Count > SoSVMot_Tui_temp Then
@@ -640,7 +640,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
                             stt_dstrong_tui_dau = tui_so_thu + stt_dstrong_tui
                             stt_dstrong_tui_cuoi = dt_new.Rows(i)("So_thi_sinh") + stt_dstrong_tui - 1
                             For j = stt_dstrong_tui_dau To stt_dstrong_tui_cuoi
-                                If j <= lst_dsthi_New.Rows.Count Then
+                                If j < lst_dsthi_New.Rows.Count Then
                                     If lst_dsthi_New.DefaultView.Count = SoSVMot_Tui_temp Then
                                         Exit For
                                     End If

@@ -114,7 +114,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
     ''' </summary>
     Dim mdtDanhSachThiSinh_Du As DataTable
     Dim mdtDanhSachThiSinh_KhongDu As DataTable
-    Dim objDanhSach As TELVILIO.Bussines.DanhSachThiSinh_Bussines
+    Dim objDanhSach As ESS.Bussines.DanhSachThiSinh_Bussines
     Dim mdtDanhSachPhongThi_DotThi As DataTable
     Dim mdvDanhSachPhongThi_DotThi As DataView
     Dim mdtDanhSachTuiThi_DotThi As DataTable

@@ -19,6 +19,7 @@ Public Class frmXepThoiKhoaBieu
     Dim Nam_hoc As Integer
     Dim ID_dot_tuyen As Integer = 0
     Dim Tuan_thu As Integer
+    Dim mID_kh_tuan_curent As Integer
     Dim dtSouce As DataTable
     Dim mID_kh As Integer
     Dim mdtKeHoachTuan As DataTable
@@ -168,6 +169,9 @@ Public Class frmXepThoiKhoaBieu
             End If
 
         Next
+        ' The week containing today is the week the list and the scheduler show.
+        mID_kh_tuan_curent = ID_kh_tuan_curent
+        Tuan_thu = GetTuanThu(ID_kh_tuan_curent)
     End Sub
 
     ''' <summary>
@@ -209,7 +213,7 @@ Public Class frmXepThoiKhoaBieu
             frm.ID_dot_tuyen = ID_dot_tuyen
             frm.Nam_hoc = cmbNamHoc.Text
             Dim Ngay_bat_dau_tuan, Ngay_ket_thuc_tuan As Date
-            frm.Tuan_thu = GetTuanThu(ID_kh_tuan:=0, Ngay_bat_dau_tuan:=Ngay_bat_dau_tuan, Ngay_ket_thuc_tuan:=Ngay_ket_thuc_tuan)
+            frm.Tuan_thu = GetTuanThu(ID_kh_tuan:=mID_kh_tuan_curent, Ngay_bat_dau_tuan:=Ngay_bat_dau_tuan, Ngay_ket_thuc_tuan:=Ngay_ket_thuc_tuan)
             frm.Tuan_bat_dau_ky = mTu_tuan
             frm.Tuan_ket_thuc_ky = mDen_tuan
             frm.Ngay_bat_dau_dot = mNgay_bat_dau_dot

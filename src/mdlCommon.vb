@@ -146,4 +146,5 @@ Public Class NguoiDung
     Public Property FullName As String = ""
     Public Property ID_dv As Integer
     Public Property ID_Bomon As Integer
+    Public Property ID_khoa As Integer
 End Class
