@@ -46,6 +46,8 @@ Public Class frmMain
         Function(prompt As String) CInt(Val(InputBox(prompt, "Tuyển sinh")))
 
     Private Sub AddScreens()
+        AddScreen(mnuXetTuyen, "XÉT DUYỆT PHƯƠNG ÁN TUYỂN SINH (theo chỉ tiêu)", Sub() Call New frmESS_PhuongAn_XetTuyenSinh().Show())
+        AddScreen(mnuXetTuyen, "XÉT DUYỆT PHƯƠNG ÁN TUYỂN SINH (theo điểm chuẩn)", Sub() Call New frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan().Show())
     End Sub
 
 End Class
