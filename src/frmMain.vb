@@ -48,6 +48,7 @@ Public Class frmMain
     Private Sub AddScreens()
         AddScreen(mnuXetTuyen, "XÉT DUYỆT PHƯƠNG ÁN TUYỂN SINH (theo chỉ tiêu)", Sub() Call New frmESS_PhuongAn_XetTuyenSinh().Show())
         AddScreen(mnuXetTuyen, "XÉT DUYỆT PHƯƠNG ÁN TUYỂN SINH (theo điểm chuẩn)", Sub() Call New frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan().Show())
+        AddScreen(mnuXetTuyen, "XÉT DUYỆT PHƯƠNG ÁN TUYỂN SINH", Sub() Call New frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa().Show())
         AddScreen(mnuThi, "TỔ CHỨC THI MÔN THI", Sub() Call New frmTS_ToChucThiTheoMonThi().Show())
         AddScreen(mnuThi, "TỔ CHỨC THI MÔN THI - ĐÓNG TÚI", Sub() Call New frmTS_ToChucThiTheoMonThi_DongTui_ThuCong().Show())
         AddScreen(mnuThi, "Nhập số lượng", Sub() frmESS_ChonPhong_DongTui.MoVoiPhongThi_MonThi())
