@@ -692,6 +692,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler g.CurrentCellDirtyStateChanged, AddressOf OnDirtyStateChanged
             AddHandler g.CellClick, AddressOf OnGridCellClick
             AddHandler g.CellMouseClick, AddressOf OnGridCellMouseClick
+            AddHandler g.CellParsing, AddressOf OnCellParsing
             AddHandler g.KeyDown, AddressOf OnGridKeyDown
             AddHandler g.CellFormatting, AddressOf OnCellFormatting
             AddHandler g.CellPainting, AddressOf OnCellPainting
@@ -792,6 +793,22 @@ Namespace DevExpress.XtraGrid.Views.Grid
             ToggleCheck(e.RowIndex, e.ColumnIndex)
         End Sub
 
+        ''' <summary>A look-up cell stores the key its editor chose, not the text it shows.</summary>
+        Private Sub OnCellParsing(sender As Object, e As DataGridViewCellParsingEventArgs)
+            If Not Mine(sender) Then Return
+            Dim ctl = TryCast(Grid.EditingControl, LookUpEditingControl)
+            If ctl Is Nothing OrElse e.ColumnIndex < 0 OrElse Not TypeOf Grid.Columns(e.ColumnIndex) Is LookUpGridColumn Then Return
+            Dim v = ctl.EditValue
+            If v Is Nothing Then
+                e.Value = DBNull.Value
+            ElseIf e.DesiredType IsNot Nothing AndAlso e.DesiredType IsNot GetType(Object) AndAlso Not e.DesiredType.IsInstanceOfType(v) Then
+                e.Value = Convert.ChangeType(v, If(Nullable.GetUnderlyingType(e.DesiredType), e.DesiredType))
+            Else
+                e.Value = v
+            End If
+            e.ParsingApplied = True
+        End Sub
+
         Private Sub OnGridKeyDown(sender As Object, e As KeyEventArgs)
             If Not Mine(sender) OrElse e.KeyCode <> Keys.Space OrElse e.Modifiers <> Keys.None Then Return
             Dim g = Grid
@@ -875,7 +892,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Private Sub OnDataError(sender As Object, e As DataGridViewDataErrorEventArgs)
             e.ThrowException = False
-            Console.Error.WriteLine("DEVXDBG DataError: " & e.Context.ToString() & " " & Convert.ToString(e.Exception))
             If (e.Context And DataGridViewDataErrorContexts.Commit) <> 0 OrElse (e.Context And DataGridViewDataErrorContexts.Parsing) <> 0 Then
                 Dim g = TryCast(sender, DataGridView)
                 If g IsNot Nothing AndAlso e.RowIndex >= 0 Then g.Rows(e.RowIndex).ErrorText = e.Exception.Message
@@ -1224,6 +1240,32 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Return Convert.ChangeType(formattedValue, If(Nullable.GetUnderlyingType(vt), vt))
             End If
             Return formattedValue
+        End Function
+
+        ''' <summary>Stores a key: the chosen value of the open editor, or the key of a shown text.</summary>
+        Protected Overrides Function SetValue(rowIndex As Integer, value As Object) As Boolean
+            Dim repo = Repository
+            Dim ctl As LookUpEditingControl = Nothing
+            If DataGridView IsNot Nothing Then ctl = TryCast(DataGridView.EditingControl, LookUpEditingControl)
+            If ctl IsNot Nothing AndAlso DataGridView.CurrentCell Is Me Then
+                value = ctl.EditValue
+            ElseIf TypeOf value Is String AndAlso repo IsNot Nothing AndAlso repo.SourceView() IsNot Nothing AndAlso repo.DisplayMember <> "" AndAlso repo.ValueMember <> "" Then
+                For Each r As DataRowView In repo.SourceView()
+                    If Convert.ToString(r(repo.DisplayMember)) = DirectCast(value, String) Then
+                        value = r(repo.ValueMember)
+                        Exit For
+                    End If
+                Next
+            End If
+            If value Is Nothing Then value = DBNull.Value
+            Dim vt = ValueType
+            If Not IsDBNull(value) AndAlso vt IsNot Nothing AndAlso vt IsNot GetType(Object) AndAlso Not vt.IsInstanceOfType(value) Then
+                Try
+                    value = Convert.ChangeType(value, If(Nullable.GetUnderlyingType(vt), vt))
+                Catch ex As Exception
+                End Try
+            End If
+            Return MyBase.SetValue(rowIndex, value)
         End Function
 
         Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
