@@ -462,7 +462,9 @@ Public Class SetupTests
 
     <Fact>
     Public Sub HoSoTuyenSinh_ShowsFemaleRecord_SavesEdits_WithEthnicity()
-        Dim frm = Open(New frmTS_HoSoTuyenSinh(HoSo(102)))
+        ' opened as the main window does: the record code typed in
+        Assert.Null(mdlCommon.HoSoThiSinh_TheoMa("HS999"))
+        Dim frm = Open(New frmTS_HoSoTuyenSinh(mdlCommon.HoSoThiSinh_TheoMa(" HS102 ")))
         Assert.Equal("Trần Thị Bình", Ctl(Of TextBox)(frm, "txtHo_ten").Text)
         Assert.True(Ctl(Of RadioButton)(frm, "optNu").Checked)
         Assert.False(Ctl(Of RadioButton)(frm, "optNam").Checked)
