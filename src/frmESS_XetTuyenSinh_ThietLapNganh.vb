@@ -53,6 +53,7 @@ Public Class frmESS_XetTuyenSinh_ThietLapNganh
             FillCombo(Me.cmbNam_tuyen_sinh, dt_Data)
 
             Loader = True
+            cmbID_chuyen_nganh_SelectedIndexChanged(sender, e)
         Catch ex As Exception
         End Try
     End Sub

@@ -614,6 +614,8 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
         dt.AcceptChanges()
 
         ' These detail columns come after the score columns, continuing the same index counter.
+        ' They are added on the first click only; later clicks keep them where they are.
+        If grvDanhSachThiChon.Columns("Co_quan_cong_tac") Is Nothing Then
         Dim colCo_quan_cong_tac As New GridColumn()
         colCo_quan_cong_tac.AppearanceCell.BackColor = Color.FromArgb(225, 225, 255)
         colCo_quan_cong_tac.AppearanceCell.Options.UseBackColor = True
@@ -869,6 +871,7 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
         coNam_tot_nghiep.VisibleIndex = _position_col
         coNam_tot_nghiep.Width = 120
         grvDanhSachThiChon.Columns.Add(coNam_tot_nghiep)
+        End If
 
         ' Tong_diem holds only non-language subjects, so the minimum total ignores the language
         ' score. Once this is set, candidates with no Tong_diem are filtered out.

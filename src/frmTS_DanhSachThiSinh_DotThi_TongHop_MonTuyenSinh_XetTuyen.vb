@@ -14,7 +14,14 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
     ''' </summary>
     Dim Loader As Boolean
     Dim mID_he, mDot_thi, mNam_tuyen_sinh As Integer
-    Private Sub frmTS_DanhSachThiSinh_DotThi_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private objDanhSach As ESS.Bussines.DanhSachThiSinh_Bussines
+    Private clsDM As New ESS.Bussines.DanhMuc_Bussines
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub frmTS_DanhSachThiSinh_DotThi_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TreeView_TuyenSinh1.HienThi_ESSTreeView_TuyenSinh()
         Loader = True
     End Sub
