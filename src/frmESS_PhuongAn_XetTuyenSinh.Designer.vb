@@ -81,11 +81,11 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.grcDanhSachChonThiSinh.EmbeddedNavigator.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
-        Me.grcDanhSachChonThiSinh.Location = New System.Drawing.Point(1, 506)
+        Me.grcDanhSachChonThiSinh.Location = New System.Drawing.Point(1, 560)
         Me.grcDanhSachChonThiSinh.MainView = Me.grvDanhSachChonThiSinh
         Me.grcDanhSachChonThiSinh.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.grcDanhSachChonThiSinh.Name = "grcDanhSachChonThiSinh"
-        Me.grcDanhSachChonThiSinh.Size = New System.Drawing.Size(1611, 298)
+        Me.grcDanhSachChonThiSinh.Size = New System.Drawing.Size(1611, 244)
         Me.grcDanhSachChonThiSinh.TabIndex = 156
         Me.grcDanhSachChonThiSinh.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grvDanhSachChonThiSinh})
         '
@@ -438,13 +438,12 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.SimpleButton3.Appearance.Options.UseFont = True
         Me.SimpleButton3.Image = Global.Admission_TuyenSinh.My.Resources.Resources.DangNhap
         Me.SimpleButton3.ImageIndex = 0
-        Me.SimpleButton3.Location = New System.Drawing.Point(1209, 120)
+        Me.SimpleButton3.Location = New System.Drawing.Point(320, -1)
         Me.SimpleButton3.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.SimpleButton3.Name = "SimpleButton3"
         Me.SimpleButton3.Size = New System.Drawing.Size(174, 46)
         Me.SimpleButton3.TabIndex = 233
         Me.SimpleButton3.Text = "Mở phương án"
-        Me.SimpleButton3.Visible = False
         '
         'cmdXuatExcel
         '
@@ -453,13 +452,12 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.cmdXuatExcel.Appearance.Options.UseFont = True
         Me.cmdXuatExcel.Image = Global.Admission_TuyenSinh.My.Resources.Resources.Excel
         Me.cmdXuatExcel.ImageIndex = 0
-        Me.cmdXuatExcel.Location = New System.Drawing.Point(1375, 120)
+        Me.cmdXuatExcel.Location = New System.Drawing.Point(1112, 506)
         Me.cmdXuatExcel.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cmdXuatExcel.Name = "cmdXuatExcel"
         Me.cmdXuatExcel.Size = New System.Drawing.Size(156, 41)
         Me.cmdXuatExcel.TabIndex = 234
         Me.cmdXuatExcel.Text = "Xuất Excel"
-        Me.cmdXuatExcel.Visible = False
         '
         'cmdUpdate_ChiTieu
         '
@@ -488,7 +486,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.cmdPrinThongKe.Size = New System.Drawing.Size(138, 41)
         Me.cmdPrinThongKe.TabIndex = 236
         Me.cmdPrinThongKe.Text = "In thống kê"
-        Me.cmdPrinThongKe.Visible = False
         '
         'cmdPrint_DanhSachThiSinh_TheoNganh
         '
@@ -497,13 +494,12 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.cmdPrint_DanhSachThiSinh_TheoNganh.Appearance.Options.UseFont = True
         Me.cmdPrint_DanhSachThiSinh_TheoNganh.Image = Global.Admission_TuyenSinh.My.Resources.Resources.Print
         Me.cmdPrint_DanhSachThiSinh_TheoNganh.ImageIndex = 0
-        Me.cmdPrint_DanhSachThiSinh_TheoNganh.Location = New System.Drawing.Point(1240, 171)
+        Me.cmdPrint_DanhSachThiSinh_TheoNganh.Location = New System.Drawing.Point(1272, 506)
         Me.cmdPrint_DanhSachThiSinh_TheoNganh.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cmdPrint_DanhSachThiSinh_TheoNganh.Name = "cmdPrint_DanhSachThiSinh_TheoNganh"
         Me.cmdPrint_DanhSachThiSinh_TheoNganh.Size = New System.Drawing.Size(318, 41)
         Me.cmdPrint_DanhSachThiSinh_TheoNganh.TabIndex = 237
         Me.cmdPrint_DanhSachThiSinh_TheoNganh.Text = "In thí sinh theo Ngành tuyển sinh"
-        Me.cmdPrint_DanhSachThiSinh_TheoNganh.Visible = False
         '
         'cmdImportExcell
         '
@@ -517,7 +513,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.cmdImportExcell.Size = New System.Drawing.Size(231, 41)
         Me.cmdImportExcell.TabIndex = 238
         Me.cmdImportExcell.Text = "Import KQ thi THPT QG"
-        Me.cmdImportExcell.Visible = False
         '
         'cmdFolder
         '
@@ -531,7 +526,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.cmdFolder.Size = New System.Drawing.Size(55, 41)
         Me.cmdFolder.TabIndex = 239
         Me.cmdFolder.Text = "..."
-        Me.cmdFolder.Visible = False
         '
         'cmbChonFile
         '
@@ -541,7 +535,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.cmbChonFile.Name = "cmbChonFile"
         Me.cmbChonFile.Size = New System.Drawing.Size(158, 28)
         Me.cmbChonFile.TabIndex = 240
-        Me.cmbChonFile.Visible = False
         '
         'lblBang_tinh
         '
@@ -552,7 +545,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.lblBang_tinh.TabIndex = 241
         Me.lblBang_tinh.Text = "Chọn Sheet:"
         Me.lblBang_tinh.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.lblBang_tinh.Visible = False
         '
         'cmbCot_CMTND
         '
@@ -562,7 +554,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.cmbCot_CMTND.Name = "cmbCot_CMTND"
         Me.cmbCot_CMTND.Size = New System.Drawing.Size(127, 28)
         Me.cmbCot_CMTND.TabIndex = 242
-        Me.cmbCot_CMTND.Visible = False
         '
         'Label1
         '
@@ -573,7 +564,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.Label1.TabIndex = 243
         Me.Label1.Text = "CMTND"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Label1.Visible = False
         '
         'ErrorProvider1
         '
@@ -592,7 +582,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.cmdPrint_Full.Size = New System.Drawing.Size(132, 41)
         Me.cmdPrint_Full.TabIndex = 244
         Me.cmdPrint_Full.Text = "In data Đỗ"
-        Me.cmdPrint_Full.Visible = False
         '
         'cmdFull
         '
@@ -607,7 +596,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.cmdFull.Size = New System.Drawing.Size(111, 41)
         Me.cmdFull.TabIndex = 245
         Me.cmdFull.Text = "In Full data"
-        Me.cmdFull.Visible = False
         '
         'SimpleButton1
         '
@@ -646,13 +634,12 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.cmdNhapHoc.Appearance.Options.UseFont = True
         Me.cmdNhapHoc.Image = Global.Admission_TuyenSinh.My.Resources.Resources.RaTruong
         Me.cmdNhapHoc.ImageIndex = 0
-        Me.cmdNhapHoc.Location = New System.Drawing.Point(587, 508)
+        Me.cmdNhapHoc.Location = New System.Drawing.Point(806, 508)
         Me.cmdNhapHoc.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cmdNhapHoc.Name = "cmdNhapHoc"
         Me.cmdNhapHoc.Size = New System.Drawing.Size(194, 41)
         Me.cmdNhapHoc.TabIndex = 248
         Me.cmdNhapHoc.Text = "Xác nhận nhập học"
-        Me.cmdNhapHoc.Visible = False
         '
         'SimpleButton2
         '
@@ -661,13 +648,12 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.SimpleButton2.Appearance.Options.UseFont = True
         Me.SimpleButton2.Image = Global.Admission_TuyenSinh.My.Resources.Resources.Print
         Me.SimpleButton2.ImageIndex = 0
-        Me.SimpleButton2.Location = New System.Drawing.Point(782, 506)
+        Me.SimpleButton2.Location = New System.Drawing.Point(1004, 506)
         Me.SimpleButton2.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.SimpleButton2.Name = "SimpleButton2"
         Me.SimpleButton2.Size = New System.Drawing.Size(104, 41)
         Me.SimpleButton2.TabIndex = 249
         Me.SimpleButton2.Text = "CheckIn"
-        Me.SimpleButton2.Visible = False
         '
         'optCheckNganh
         '

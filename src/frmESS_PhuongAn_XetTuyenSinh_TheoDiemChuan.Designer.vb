@@ -287,10 +287,10 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         '
         Me.grcNganh_PhuongAn.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.grcNganh_PhuongAn.Location = New System.Drawing.Point(1, 79)
+        Me.grcNganh_PhuongAn.Location = New System.Drawing.Point(1, 108)
         Me.grcNganh_PhuongAn.MainView = Me.grvNganh_PhuongAn
         Me.grcNganh_PhuongAn.Name = "grcNganh_PhuongAn"
-        Me.grcNganh_PhuongAn.Size = New System.Drawing.Size(953, 271)
+        Me.grcNganh_PhuongAn.Size = New System.Drawing.Size(953, 242)
         Me.grcNganh_PhuongAn.TabIndex = 227
         Me.grcNganh_PhuongAn.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.grvNganh_PhuongAn})
         '
@@ -394,12 +394,11 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         Me.SimpleButton3.Appearance.Options.UseFont = True
         Me.SimpleButton3.Image = My.Resources.Resources.DangNhap
         Me.SimpleButton3.ImageIndex = 0
-        Me.SimpleButton3.Location = New System.Drawing.Point(703, 128)
+        Me.SimpleButton3.Location = New System.Drawing.Point(695, 78)
         Me.SimpleButton3.Name = "SimpleButton3"
         Me.SimpleButton3.Size = New System.Drawing.Size(116, 30)
         Me.SimpleButton3.TabIndex = 233
         Me.SimpleButton3.Text = "Mở phương án"
-        Me.SimpleButton3.Visible = False
         '
         'cmdXuatExcel
         '
@@ -408,12 +407,11 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         Me.cmdXuatExcel.Appearance.Options.UseFont = True
         Me.cmdXuatExcel.Image = My.Resources.Resources.Excel
         Me.cmdXuatExcel.ImageIndex = 0
-        Me.cmdXuatExcel.Location = New System.Drawing.Point(813, 128)
+        Me.cmdXuatExcel.Location = New System.Drawing.Point(815, 80)
         Me.cmdXuatExcel.Name = "cmdXuatExcel"
         Me.cmdXuatExcel.Size = New System.Drawing.Size(104, 27)
         Me.cmdXuatExcel.TabIndex = 234
         Me.cmdXuatExcel.Text = "Xuất Excel"
-        Me.cmdXuatExcel.Visible = False
         '
         'cmdPrinThongKe
         '
@@ -422,7 +420,7 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         Me.cmdPrinThongKe.Appearance.Options.UseFont = True
         Me.cmdPrinThongKe.Image = My.Resources.Resources.Print
         Me.cmdPrinThongKe.ImageIndex = 0
-        Me.cmdPrinThongKe.Location = New System.Drawing.Point(861, -3)
+        Me.cmdPrinThongKe.Location = New System.Drawing.Point(861, 51)
         Me.cmdPrinThongKe.Name = "cmdPrinThongKe"
         Me.cmdPrinThongKe.Size = New System.Drawing.Size(92, 27)
         Me.cmdPrinThongKe.TabIndex = 236
@@ -434,7 +432,7 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         Me.cmdImportExcell.Appearance.Options.UseFont = True
         Me.cmdImportExcell.Image = My.Resources.Resources.Save
         Me.cmdImportExcell.ImageIndex = 0
-        Me.cmdImportExcell.Location = New System.Drawing.Point(366, 0)
+        Me.cmdImportExcell.Location = New System.Drawing.Point(366, 51)
         Me.cmdImportExcell.Name = "cmdImportExcell"
         Me.cmdImportExcell.Size = New System.Drawing.Size(174, 27)
         Me.cmdImportExcell.TabIndex = 238
@@ -446,7 +444,7 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         Me.cmdFolder.Appearance.Options.UseFont = True
         Me.cmdFolder.Image = My.Resources.Resources.Folder
         Me.cmdFolder.ImageIndex = 0
-        Me.cmdFolder.Location = New System.Drawing.Point(196, 0)
+        Me.cmdFolder.Location = New System.Drawing.Point(196, 51)
         Me.cmdFolder.Name = "cmdFolder"
         Me.cmdFolder.Size = New System.Drawing.Size(37, 27)
         Me.cmdFolder.TabIndex = 239
@@ -455,14 +453,14 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         'cmbChonFile
         '
         Me.cmbChonFile.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbChonFile.Location = New System.Drawing.Point(86, 4)
+        Me.cmbChonFile.Location = New System.Drawing.Point(86, 54)
         Me.cmbChonFile.Name = "cmbChonFile"
         Me.cmbChonFile.Size = New System.Drawing.Size(107, 21)
         Me.cmbChonFile.TabIndex = 240
         '
         'lblBang_tinh
         '
-        Me.lblBang_tinh.Location = New System.Drawing.Point(-12, 3)
+        Me.lblBang_tinh.Location = New System.Drawing.Point(-12, 53)
         Me.lblBang_tinh.Name = "lblBang_tinh"
         Me.lblBang_tinh.Size = New System.Drawing.Size(92, 24)
         Me.lblBang_tinh.TabIndex = 241
@@ -472,14 +470,14 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         'cmbCot_CMTND
         '
         Me.cmbCot_CMTND.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbCot_CMTND.Location = New System.Drawing.Point(280, 3)
+        Me.cmbCot_CMTND.Location = New System.Drawing.Point(280, 54)
         Me.cmbCot_CMTND.Name = "cmbCot_CMTND"
         Me.cmbCot_CMTND.Size = New System.Drawing.Size(86, 21)
         Me.cmbCot_CMTND.TabIndex = 242
         '
         'Label1
         '
-        Me.Label1.Location = New System.Drawing.Point(235, 1)
+        Me.Label1.Location = New System.Drawing.Point(235, 53)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(46, 24)
         Me.Label1.TabIndex = 243
@@ -497,7 +495,7 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         Me.cmdTrung_THPTQG.Appearance.Options.UseFont = True
         Me.cmdTrung_THPTQG.Image = My.Resources.Resources.Print
         Me.cmdTrung_THPTQG.ImageIndex = 0
-        Me.cmdTrung_THPTQG.Location = New System.Drawing.Point(739, -1)
+        Me.cmdTrung_THPTQG.Location = New System.Drawing.Point(739, 51)
         Me.cmdTrung_THPTQG.Name = "cmdTrung_THPTQG"
         Me.cmdTrung_THPTQG.Size = New System.Drawing.Size(122, 27)
         Me.cmdTrung_THPTQG.TabIndex = 247
@@ -523,7 +521,7 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         Me.SimpleButton2.Appearance.Options.UseFont = True
         Me.SimpleButton2.Image = My.Resources.Resources.Print
         Me.SimpleButton2.ImageIndex = 0
-        Me.SimpleButton2.Location = New System.Drawing.Point(671, -1)
+        Me.SimpleButton2.Location = New System.Drawing.Point(671, 51)
         Me.SimpleButton2.Name = "SimpleButton2"
         Me.SimpleButton2.Size = New System.Drawing.Size(69, 27)
         Me.SimpleButton2.TabIndex = 249

@@ -663,14 +663,12 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Me.btnTKBTuan.Name = "btnTKBTuan"
         Me.btnTKBTuan.Size = New System.Drawing.Size(371, 22)
         Me.btnTKBTuan.Text = "In danh sách đầy đủ (Đỗ và Trượt)"
-        Me.btnTKBTuan.Visible = False
         '
         'printDanhSachDo
         '
         Me.printDanhSachDo.Name = "printDanhSachDo"
         Me.printDanhSachDo.Size = New System.Drawing.Size(371, 22)
         Me.printDanhSachDo.Text = "In danh sách thí sinh đỗ"
-        Me.printDanhSachDo.Visible = False
         '
         'printChuaXacNhan_NhapHoc
         '
@@ -684,14 +682,12 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Me.printThiSinhTruot.Name = "printThiSinhTruot"
         Me.printThiSinhTruot.Size = New System.Drawing.Size(371, 22)
         Me.printThiSinhTruot.Text = "In danh sách thí sinh trượt"
-        Me.printThiSinhTruot.Visible = False
         '
         'btnPrint_DanhSachTheoNganh
         '
         Me.btnPrint_DanhSachTheoNganh.Name = "btnPrint_DanhSachTheoNganh"
         Me.btnPrint_DanhSachTheoNganh.Size = New System.Drawing.Size(371, 22)
         Me.btnPrint_DanhSachTheoNganh.Text = "In danh sách theo Ngành tuyển sinh"
-        Me.btnPrint_DanhSachTheoNganh.Visible = False
         '
         'cmdMauTuyenSinh_BGD
         '
@@ -705,7 +701,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Me.cmdIn_theo_nganh_TS.Name = "cmdIn_theo_nganh_TS"
         Me.cmdIn_theo_nganh_TS.Size = New System.Drawing.Size(371, 22)
         Me.cmdIn_theo_nganh_TS.Text = "In danh sách trúng tuyển theo ngành"
-        Me.cmdIn_theo_nganh_TS.Visible = False
         '
         'cmdXetTuyen_HocBa
         '
@@ -718,7 +713,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Me.cmdInXetTuyen_HocLuc.Name = "cmdInXetTuyen_HocLuc"
         Me.cmdInXetTuyen_HocLuc.Size = New System.Drawing.Size(371, 22)
         Me.cmdInXetTuyen_HocLuc.Text = "In danh sách Xét tuyển - Học lực"
-        Me.cmdInXetTuyen_HocLuc.Visible = False
         '
         'cmdDanhSach_TrungTuyen_HocBa_Diem
         '
@@ -731,7 +725,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Me.cmdDanhSach_TrungTuyen_HocLuc_Diem.Name = "cmdDanhSach_TrungTuyen_HocLuc_Diem"
         Me.cmdDanhSach_TrungTuyen_HocLuc_Diem.Size = New System.Drawing.Size(371, 22)
         Me.cmdDanhSach_TrungTuyen_HocLuc_Diem.Text = "In danh sách Trúng tuyển - Học lực  (sắp xếp theo Điểm)"
-        Me.cmdDanhSach_TrungTuyen_HocLuc_Diem.Visible = False
         '
         'cmdDanhSach_TrungTuyen_HocBa_ABC
         '
@@ -744,7 +737,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Me.cmdDanhSach_TrungTuyen_HocLuc_ABC.Name = "cmdDanhSach_TrungTuyen_HocLuc_ABC"
         Me.cmdDanhSach_TrungTuyen_HocLuc_ABC.Size = New System.Drawing.Size(371, 22)
         Me.cmdDanhSach_TrungTuyen_HocLuc_ABC.Text = "In danh sách Trúng tuyển - Học lực  (sắp xếp theo ABC"
-        Me.cmdDanhSach_TrungTuyen_HocLuc_ABC.Visible = False
         '
         'cmdXoa_KQ
         '
@@ -785,7 +777,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Me.cmdBoXacNhanDenNhapHoc.Name = "cmdBoXacNhanDenNhapHoc"
         Me.cmdBoXacNhanDenNhapHoc.Size = New System.Drawing.Size(266, 22)
         Me.cmdBoXacNhanDenNhapHoc.Text = "Cập nhật Bỏ xác nhận đến nhập học"
-        Me.cmdBoXacNhanDenNhapHoc.Visible = False
         '
         'btnXoaPhuongAn
         '
@@ -832,7 +823,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Me.cmdCheck_Diem.Size = New System.Drawing.Size(144, 24)
         Me.cmdCheck_Diem.Text = "Kiểm tra dữ liệu điểm"
         Me.cmdCheck_Diem.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.cmdCheck_Diem.Visible = False
         '
         'cmdQuyetDinh
         '
@@ -884,13 +874,12 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         '
         Me.optXetTheo_TrungHocPTQG.AutoSize = True
         Me.optXetTheo_TrungHocPTQG.ForeColor = System.Drawing.SystemColors.Highlight
-        Me.optXetTheo_TrungHocPTQG.Location = New System.Drawing.Point(572, 205)
+        Me.optXetTheo_TrungHocPTQG.Location = New System.Drawing.Point(140, 81)
         Me.optXetTheo_TrungHocPTQG.Name = "optXetTheo_TrungHocPTQG"
         Me.optXetTheo_TrungHocPTQG.Size = New System.Drawing.Size(245, 17)
         Me.optXetTheo_TrungHocPTQG.TabIndex = 292
         Me.optXetTheo_TrungHocPTQG.Text = "Xét theo điểm THPT Quốc gia (danh sách đủ)"
         Me.optXetTheo_TrungHocPTQG.UseVisualStyleBackColor = True
-        Me.optXetTheo_TrungHocPTQG.Visible = False
         '
         'cmdCapNhatExell
         '
@@ -903,7 +892,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Me.cmdCapNhatExell.Size = New System.Drawing.Size(154, 27)
         Me.cmdCapNhatExell.TabIndex = 293
         Me.cmdCapNhatExell.Text = "Import KQ thi THPT QG"
-        Me.cmdCapNhatExell.Visible = False
         '
         'cmdOpen
         '
@@ -915,17 +903,15 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Me.cmdOpen.Name = "cmdOpen"
         Me.cmdOpen.Size = New System.Drawing.Size(34, 24)
         Me.cmdOpen.TabIndex = 302
-        Me.cmdOpen.Visible = False
         '
         'Label6
         '
-        Me.Label6.Location = New System.Drawing.Point(53, 57)
+        Me.Label6.Location = New System.Drawing.Point(47, 57)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(92, 24)
         Me.Label6.TabIndex = 303
         Me.Label6.Text = "Chọn Sheet:"
         Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.Label6.Visible = False
         '
         'cmbChonFile1
         '
@@ -934,7 +920,6 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         Me.cmbChonFile1.Name = "cmbChonFile1"
         Me.cmbChonFile1.Size = New System.Drawing.Size(107, 21)
         Me.cmbChonFile1.TabIndex = 304
-        Me.cmbChonFile1.Visible = False
         '
         'optTrungHB
         '
