@@ -22,10 +22,6 @@ Partial Public Class frmKeHoachMonChiTietList_New
         grvDanhSach.Bands.Clear()
         grvDanhSach.Columns.Clear()
         grvDanhSach.GroupSummary.Clear()
-        For Each f As String In {"ID_kh_mon", "ID_mon", "ID_he", "ID_chuyen_nganh", "ID_bo_mon", "ID_cb", "Ma_cb", "ID_phong_hoc", "Changed", "isCheckGen"}
-            Dim col As New BandedGridColumn With {.FieldName = f, .Name = "col_" & f, .Caption = f, .Visible = False}
-            grvDanhSach.Columns.Add(col)
-        Next
         Dim bMon As GridBand = CreatGridBand("Học phần")
         grvDanhSach.Bands.Add(bMon)
         CreateGridColumn("Chuyên ngành", "Chuyen_nganh", grvDanhSach, bMon, HorzAlignment.Near, False).Width = 160

@@ -72,6 +72,11 @@ Public Class frmMain
                                                       If frm.Tag IsNot Nothing Then Thongbao("Chuyên cần " & frm.Phan_tram_diem_cc & "%, kiểm tra " & frm.Phan_tram_diem_kt & "%, thành phần " & frm.Phan_tram_tp & "%")
                                                   End Sub)
         AddScreen(mnuXetTuyen, "XÉT TUYỂN SINH", Sub() Call New frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen().Show())
+        AddScreen(mnuBSKT, "KẾ HOẠCH CHI TIẾT MÔN THEO ĐỢT TS", Sub()
+                                                                     gFunctionID = 160156
+                                                                     Call New frmKeHoachMonChiTietList_New().Show()
+                                                                 End Sub)
+        AddScreen(mnuBSKT, "THỜI KHÓA BIỂU BỔ SUNG KIẾN THỨC", Sub() Call New frmXepThoiKhoaBieu().Show())
         AddScreen(mnuThi, "DANH SÁCH THÍ SINH THEO NHÓM THI (điểm thi)", Sub() Call New frmTS_DanhSachThiSinh_DotThi_TongHop().Show())
         AddScreen(mnuThi, "TỔ CHỨC THI MÔN THI", Sub() Call New frmTS_ToChucThiTheoMonThi().Show())
         AddScreen(mnuThi, "TỔ CHỨC THI MÔN THI - ĐÓNG TÚI", Sub() Call New frmTS_ToChucThiTheoMonThi_DongTui_ThuCong().Show())

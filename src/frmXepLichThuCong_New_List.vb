@@ -105,14 +105,14 @@ Public Class frmXepLichThuCong_New_List
         grdSuKien.Columns.Add(New DataGridViewTextBoxColumn With {.Name = "So_tiet", .DataPropertyName = "So_tiet", .HeaderText = "Số tiết", .Width = 55, .ReadOnly = True})
         Dim dtThu As New DataTable
         dtThu.Columns.Add("Thu", GetType(Integer)) : dtThu.Columns.Add("Ten", GetType(String))
-        dtThu.Rows.Add(-1, "")
+        dtThu.Rows.Add(-1, "(chưa xếp)")
         For t As Integer = 0 To 6
             dtThu.Rows.Add(t, ThoiKhoaBieu_OISP.ThuText(t))
         Next
         grdSuKien.Columns.Add(New DataGridViewComboBoxColumn With {.Name = "Thu", .DataPropertyName = "Thu", .HeaderText = "Thứ", .Width = 100, .DataSource = dtThu, .ValueMember = "Thu", .DisplayMember = "Ten"})
         Dim dtTiet As New DataTable
         dtTiet.Columns.Add("Tiet", GetType(Integer)) : dtTiet.Columns.Add("Ten", GetType(String))
-        dtTiet.Rows.Add(-1, "")
+        dtTiet.Rows.Add(-1, "(chưa xếp)")
         For t As Integer = 0 To 14
             dtTiet.Rows.Add(t, "Tiết " & (t + 1))
         Next
@@ -128,9 +128,17 @@ Public Class frmXepLichThuCong_New_List
         If Not mLoader Then Exit Sub
         Dim Tuan As Integer = If(IsNumeric(cmbTuan.SelectedValue), CInt(cmbTuan.SelectedValue), 0)
         Dim ID_cn As String = If(IsNumeric(cmbID_chuyen_nganh.SelectedValue), cmbID_chuyen_nganh.SelectedValue.ToString(), "0")
-        mdtSuKien = mTKB.LoadSuKien(Tuan, ID_cn)
-        If mID_lop_bskt > 0 Then mdtSuKien.DefaultView.RowFilter = "ID_lop_bskt = " & mID_lop_bskt
-        grdSuKien.DataSource = mdtSuKien.DefaultView
+        Dim dt As DataTable = mTKB.LoadSuKien(Tuan, ID_cn)
+        If mdtSuKien Is Nothing Then
+            mdtSuKien = dt
+            If mID_lop_bskt > 0 Then mdtSuKien.DefaultView.RowFilter = "ID_lop_bskt = " & mID_lop_bskt
+            grdSuKien.DataSource = mdtSuKien.DefaultView
+        Else
+            ' The list keeps its table (rebinding it while a cell is current fails under Mono): its rows are replaced.
+            mdtSuKien.Clear()
+            mdtSuKien.Merge(dt)
+            mdtSuKien.AcceptChanges()
+        End If
         If Tuan = Tuan_thu AndAlso Tuan > 0 Then
             Me.Text = "XẾP LỊCH HỌC THEO DANH SÁCH - TUẦN " & Tuan & " (" & mTKB.Ngay_bat_dau_tuan.ToString("dd/MM/yyyy") & " - " & mTKB.Ngay_ket_thuc_tuan.ToString("dd/MM/yyyy") & ")"
         Else
@@ -152,6 +160,7 @@ Public Class frmXepLichThuCong_New_List
     Private Sub GiuThayDoi()
         If mdtSuKien Is Nothing Then Exit Sub
         grdSuKien.EndEdit()
+        BindingContext(mdtSuKien.DefaultView).EndCurrentEdit()
         For Each dr As DataRow In mdtSuKien.Rows
             If dr.RowState = DataRowState.Modified Then
                 mTKB.SetSuKien(dr("ID"), If(IsDBNull(dr("Thu")), -1, dr("Thu")), If(IsDBNull(dr("Tiet")), -1, dr("Tiet")), dr("ID_phong"), dr("ID_cb"))
@@ -174,6 +183,19 @@ Public Class frmXepLichThuCong_New_List
 
     Private Sub btnThoat_Click(sender As Object, e As EventArgs) Handles btnThoat.Click
         Me.Close()
+    End Sub
+
+    ''' <summary>A choice made in a list cell goes into the row at once.</summary>
+    Private Sub grdSuKien_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles grdSuKien.EditingControlShowing
+        Dim cmb As ComboBox = TryCast(e.Control, ComboBox)
+        If cmb Is Nothing Then Exit Sub
+        RemoveHandler cmb.SelectionChangeCommitted, AddressOf ChonGiaTri
+        AddHandler cmb.SelectionChangeCommitted, AddressOf ChonGiaTri
+    End Sub
+
+    Private Sub ChonGiaTri(sender As Object, e As EventArgs)
+        Dim cmb As ComboBox = CType(sender, ComboBox)
+        If grdSuKien.CurrentCell IsNot Nothing AndAlso cmb.SelectedValue IsNot Nothing Then grdSuKien.CurrentCell.Value = cmb.SelectedValue
     End Sub
 
     ''' <summary>A stored value a list does not hold (a removed room) shows empty rather than failing.</summary>

@@ -11,6 +11,8 @@ Partial Public Module mdlCommon
     Public gobjUser As New NguoiDung
     ''' <summary>The function whose rights and log entries the open screen uses.</summary>
     Public gFunctionID As Integer
+    ''' <summary>The admissions subsystem, under which its log entries are written and read (frmESS_TraLog).</summary>
+    Public Const ID_phan_he As Integer = 32
 
     Public Enum LoaiSuKien
         Xem = 0
@@ -60,7 +62,11 @@ Partial Public Module mdlCommon
         While TypeOf ctl Is ContainerControl AndAlso CType(ctl, ContainerControl).ActiveControl IsNot Nothing
             ctl = CType(ctl, ContainerControl).ActiveControl
         End While
-        If TypeOf ctl Is ComboBox Then CType(ctl, ComboBox).SelectedIndex = -1
+        If TypeOf ctl Is ComboBox Then
+            ' Under Mono one -1 on a bound combo lands on the first row; the second clears it.
+            CType(ctl, ComboBox).SelectedIndex = -1
+            CType(ctl, ComboBox).SelectedIndex = -1
+        End If
     End Sub
 
     Public Sub SetErrPro(ByVal ctl As Control, ByVal errPro As ErrorProvider, ByVal strMessage As String, ByVal Align As ErrorIconAlignment)
@@ -132,8 +138,8 @@ Partial Public Module mdlCommon
 
     ''' <summary>Writes a user event into the log that frmESS_TraLog shows.</summary>
     Public Sub SaveLog(ByVal ID_chuc_nang As Integer, ByVal Loai As LoaiSuKien, ByVal Noi_dung As String)
-        ESSConnect.Connect.Execute("INSERT INTO SYS_SuKienNguoiDung (UserName, Chuc_nang, May_tram, Noi_dung, Thoi_diem) VALUES (@UserName, @Chuc_nang, @May_tram, @Noi_dung, @Thoi_diem)",
-                                   New SqlParameter("@UserName", gobjUser.UserName), New SqlParameter("@Chuc_nang", ID_chuc_nang),
+        ESSConnect.Connect.Execute("INSERT INTO SYS_SuKienNguoiDung (UserName, Chuc_nang, ID_phan_he, May_tram, Noi_dung, Thoi_diem) VALUES (@UserName, @Chuc_nang, @ID_phan_he, @May_tram, @Noi_dung, @Thoi_diem)",
+                                   New SqlParameter("@UserName", gobjUser.UserName), New SqlParameter("@Chuc_nang", ID_chuc_nang), New SqlParameter("@ID_phan_he", ID_phan_he),
                                    New SqlParameter("@May_tram", Environment.MachineName), New SqlParameter("@Noi_dung", Noi_dung), New SqlParameter("@Thoi_diem", Now))
     End Sub
 

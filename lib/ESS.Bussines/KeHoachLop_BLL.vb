@@ -59,7 +59,7 @@ Namespace ESS.Bussines
                 PlanSql.Execute("INSERT INTO BSKT_KeHoachMon (ID_kh, ID_dot_tuyen, Nam_hoc, ID_mon, ID_he, ID_chuyen_nganh, So_lop_LT, So_top, So_tiet_ly_thuyet, So_tiet_thuc_hanh) " &
                                 "VALUES (@ID_kh, @ID_dot_tuyen, @Nam_hoc, @ID_mon, @ID_he, @ID_chuyen_nganh, 1, 0, 0, 0)",
                                 PlanSql.P("@ID_kh", ID_kh), PlanSql.P("@ID_dot_tuyen", ID_dot_tuyen), PlanSql.P("@Nam_hoc", Nam_hoc),
-                                PlanSql.P("@ID_mon", dr("ID_mon")), PlanSql.P("@ID_he", dr("ID_he")), PlanSql.P("@ID_chuyen_nganh", dr("ID_chuyen_nganh")))
+                                PlanSql.P("@ID_mon", dr("ID_mon"), SqlDbType.Int), PlanSql.P("@ID_he", dr("ID_he"), SqlDbType.Int), PlanSql.P("@ID_chuyen_nganh", dr("ID_chuyen_nganh"), SqlDbType.Int))
             Next
             Return ID_kh
         End Function

@@ -52,8 +52,11 @@ Namespace ESS.Bussines
 
     ''' <summary>The parameterised SQL these plan classes send, through ESSConnect.Connect.</summary>
     Friend Module PlanSql
-        Public Function P(ByVal name As String, ByVal value As Object) As SqlParameter
-            Return New SqlParameter(name, If(value, DBNull.Value))
+        ''' <summary>A parameter; give the type where the value may be DBNull, so that it reaches the server typed.</summary>
+        Public Function P(ByVal name As String, ByVal value As Object, Optional ByVal type As SqlDbType = SqlDbType.Variant) As SqlParameter
+            Dim prm As New SqlParameter(name, If(value, DBNull.Value))
+            If type <> SqlDbType.Variant Then prm.SqlDbType = type
+            Return prm
         End Function
 
         Public Function Table(ByVal sql As String, ByVal ParamArray params() As SqlParameter) As DataTable

@@ -179,10 +179,10 @@ Namespace ESS.Bussines
                                 PlanSql.P("@LT", kv.Value(0)), PlanSql.P("@TH", kv.Value(1)), PlanSql.P("@ID_kh_mon", kv.Key))
             Next
             For Each kv In mGiaoVien
-                PlanSql.Execute("UPDATE BSKT_KeHoachMon SET ID_cb = @ID_cb WHERE ID_kh_mon = @ID_kh_mon", PlanSql.P("@ID_cb", kv.Value), PlanSql.P("@ID_kh_mon", kv.Key))
+                PlanSql.Execute("UPDATE BSKT_KeHoachMon SET ID_cb = @ID_cb WHERE ID_kh_mon = @ID_kh_mon", PlanSql.P("@ID_cb", kv.Value, SqlDbType.Int), PlanSql.P("@ID_kh_mon", kv.Key))
             Next
             For Each kv In mPhong
-                PlanSql.Execute("UPDATE BSKT_KeHoachMon SET ID_phong = @ID_phong WHERE ID_kh_mon = @ID_kh_mon", PlanSql.P("@ID_phong", kv.Value), PlanSql.P("@ID_kh_mon", kv.Key))
+                PlanSql.Execute("UPDATE BSKT_KeHoachMon SET ID_phong = @ID_phong WHERE ID_kh_mon = @ID_kh_mon", PlanSql.P("@ID_phong", kv.Value, SqlDbType.Int), PlanSql.P("@ID_kh_mon", kv.Key))
             Next
             mTuan.Clear() : mSoTiet.Clear() : mGiaoVien.Clear() : mPhong.Clear()
         End Sub
@@ -203,11 +203,11 @@ Namespace ESS.Bussines
             If ID_cb Is Nothing OrElse Not IsNumeric(ID_cb) Then ID_cb = DBNull.Value
             If ID_phong Is Nothing OrElse Not IsNumeric(ID_phong) Then ID_phong = DBNull.Value
             ' The course of the round for this major (BSKT_Mon), made when the round has none yet.
-            Dim pMon() As SqlParameter = {PlanSql.P("@ID_dot_tuyen", drMon("ID_dot_tuyen")), PlanSql.P("@ID_mon", drMon("ID_mon")), PlanSql.P("@ID_chuyen_nganh", drMon("ID_chuyen_nganh"))}
+            Dim pMon() As SqlParameter = {PlanSql.P("@ID_dot_tuyen", drMon("ID_dot_tuyen")), PlanSql.P("@ID_mon", drMon("ID_mon")), PlanSql.P("@ID_chuyen_nganh", drMon("ID_chuyen_nganh"), SqlDbType.Int)}
             Dim oMon = PlanSql.Scalar("SELECT MIN(ID_mon_bskt) FROM BSKT_Mon WHERE ID_dot_tuyen = @ID_dot_tuyen AND ID_mon = @ID_mon AND ID_chuyen_nganh = @ID_chuyen_nganh", pMon)
             If oMon Is Nothing OrElse IsDBNull(oMon) Then
                 oMon = PlanSql.Scalar("INSERT INTO BSKT_Mon (ID_dot_tuyen, ID_mon, ID_chuyen_nganh, So_tin_chi, Ky_dang_ky) VALUES (@ID_dot_tuyen, @ID_mon, @ID_chuyen_nganh, @So_tin_chi, 0); SELECT SCOPE_IDENTITY()",
-                                      PlanSql.P("@ID_dot_tuyen", drMon("ID_dot_tuyen")), PlanSql.P("@ID_mon", drMon("ID_mon")), PlanSql.P("@ID_chuyen_nganh", drMon("ID_chuyen_nganh")), PlanSql.P("@So_tin_chi", drMon("So_hoc_trinh")))
+                                      PlanSql.P("@ID_dot_tuyen", drMon("ID_dot_tuyen")), PlanSql.P("@ID_mon", drMon("ID_mon")), PlanSql.P("@ID_chuyen_nganh", drMon("ID_chuyen_nganh"), SqlDbType.Int), PlanSql.P("@So_tin_chi", drMon("So_hoc_trinh")))
             End If
             Dim khTuan As New KeHoachTuan_BLL(CInt(drMon("ID_kh")))
             Dim soCo As Integer = CInt(PlanSql.Scalar("SELECT COUNT(*) FROM BSKT_Lop WHERE ID_mon_bskt = @ID_mon_bskt", PlanSql.P("@ID_mon_bskt", oMon)))
@@ -215,7 +215,7 @@ Namespace ESS.Bussines
                 Dim Ten_lop As String = drMon("Ky_hieu").ToString() & "-" & drMon("Ma_chuyen_nganh").ToString() & "-" & (soCo + n).ToString("00")
                 Dim oLop = PlanSql.Scalar("INSERT INTO BSKT_Lop (ID_mon_bskt, Ten_lop_hp, ID_chuyen_nganhs, ID_cb, ID_phong, Huy_lop) VALUES (@ID_mon_bskt, @Ten_lop_hp, @ID_chuyen_nganhs, @ID_cb, @ID_phong, @Huy_lop); SELECT SCOPE_IDENTITY()",
                                           PlanSql.P("@ID_mon_bskt", oMon), PlanSql.P("@Ten_lop_hp", Ten_lop), PlanSql.P("@ID_chuyen_nganhs", drMon("ID_chuyen_nganh").ToString()),
-                                          PlanSql.P("@ID_cb", ID_cb), PlanSql.P("@ID_phong", ID_phong), PlanSql.P("@Huy_lop", False))
+                                          PlanSql.P("@ID_cb", ID_cb, SqlDbType.Int), PlanSql.P("@ID_phong", ID_phong, SqlDbType.Int), PlanSql.P("@Huy_lop", False))
                 For g As Integer = 0 To Tu_tuan.Length - 1
                     Dim Tu_ngay As Object = DBNull.Value, Den_ngay As Object = DBNull.Value
                     For i As Integer = 0 To khTuan.Count - 1
@@ -223,8 +223,8 @@ Namespace ESS.Bussines
                         If khTuan.KeHoachTuan(i).Tuan_thu = Den_tuan(g) Then Den_ngay = khTuan.KeHoachTuan(i).Den_ngay
                     Next
                     PlanSql.Execute("INSERT INTO BSKT_Sukiens (ID_lop_bskt, Tu_tuan, Den_tuan, Tu_ngay, Den_ngay, Thu, Tiet, So_tiet, ID_cb, ID_phong) VALUES (@ID_lop_bskt, @Tu_tuan, @Den_tuan, @Tu_ngay, @Den_ngay, -1, -1, @So_tiet, @ID_cb, @ID_phong)",
-                                    PlanSql.P("@ID_lop_bskt", oLop), PlanSql.P("@Tu_tuan", Tu_tuan(g)), PlanSql.P("@Den_tuan", Den_tuan(g)), PlanSql.P("@Tu_ngay", Tu_ngay), PlanSql.P("@Den_ngay", Den_ngay),
-                                    PlanSql.P("@So_tiet", So_tiet(g)), PlanSql.P("@ID_cb", ID_cb), PlanSql.P("@ID_phong", ID_phong))
+                                    PlanSql.P("@ID_lop_bskt", oLop), PlanSql.P("@Tu_tuan", Tu_tuan(g)), PlanSql.P("@Den_tuan", Den_tuan(g)), PlanSql.P("@Tu_ngay", Tu_ngay, SqlDbType.DateTime), PlanSql.P("@Den_ngay", Den_ngay, SqlDbType.DateTime),
+                                    PlanSql.P("@So_tiet", So_tiet(g)), PlanSql.P("@ID_cb", ID_cb, SqlDbType.Int), PlanSql.P("@ID_phong", ID_phong, SqlDbType.Int))
                 Next
             Next
             Return So_lop

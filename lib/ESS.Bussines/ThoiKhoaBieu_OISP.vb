@@ -95,7 +95,7 @@ Namespace ESS.Bussines
         Public Sub SaveChanges(ByVal Nam_hoc As String)
             For Each kv In mSuKien
                 PlanSql.Execute("UPDATE BSKT_Sukiens SET Thu = @Thu, Tiet = @Tiet, ID_phong = @ID_phong, ID_cb = @ID_cb WHERE ID = @ID",
-                                PlanSql.P("@Thu", kv.Value(0)), PlanSql.P("@Tiet", kv.Value(1)), PlanSql.P("@ID_phong", kv.Value(2)), PlanSql.P("@ID_cb", kv.Value(3)), PlanSql.P("@ID", kv.Key))
+                                PlanSql.P("@Thu", kv.Value(0)), PlanSql.P("@Tiet", kv.Value(1)), PlanSql.P("@ID_phong", kv.Value(2), SqlDbType.Int), PlanSql.P("@ID_cb", kv.Value(3), SqlDbType.Int), PlanSql.P("@ID", kv.Key))
             Next
             mSuKien.Clear()
         End Sub
