@@ -76,6 +76,7 @@ Public Class frmMain
                                                                      gFunctionID = 160156
                                                                      Call New frmKeHoachMonChiTietList_New().Show()
                                                                  End Sub)
+        AddScreen(mnuBSKT, "MỞ LỚP VÀ PHÂN PHÒNG", Sub() Call New frmMoLopVaPhanPhong().Show())
         AddScreen(mnuBSKT, "THỜI KHÓA BIỂU BỔ SUNG KIẾN THỨC", Sub() Call New frmXepThoiKhoaBieu().Show())
         AddScreen(mnuThi, "DANH SÁCH THÍ SINH THEO NHÓM THI (điểm thi)", Sub() Call New frmTS_DanhSachThiSinh_DotThi_TongHop().Show())
         AddScreen(mnuThi, "TỔ CHỨC THI MÔN THI", Sub() Call New frmTS_ToChucThiTheoMonThi().Show())

@@ -78,19 +78,17 @@ Namespace ESS.Bussines
             Return dt.Rows(0)
         End Function
 
-        Private Function LopMoiNhat(ByVal ID_mon_bskt As Integer) As Integer
-            Dim dt As DataTable = LibSql.Table("SELECT MAX(ID_lop_bskt) AS ID_lop_bskt FROM BSKT_Lop WHERE ID_mon_bskt = @ID_mon_bskt",
-                                               LibSql.P("@ID_mon_bskt", ID_mon_bskt, SqlDbType.Int))
-            Return CInt(dt.Rows(0)(0))
+        ''' <summary>Runs an INSERT and returns the identity it made.</summary>
+        Private Function ThemVaLayID(ByVal Sql As String, ByVal ParamArray Params() As System.Data.SqlClient.SqlParameter) As Integer
+            Return CInt(ESSConnect.Connect.ExecuteScalar(Sql & "; SELECT SCOPE_IDENTITY()", Params))
         End Function
 
         ''' <summary>Opens a new class for the course, for the course's major; returns its ID.</summary>
         Public Function ThemLop(ByVal ID_mon_bskt As Integer) As Integer
             Dim Ten_lop As String = TenLopMoi(ID_mon_bskt)
-            LibSql.Exec("INSERT INTO BSKT_Lop (ID_mon_bskt, Ten_lop_hp, ID_chuyen_nganhs, Huy_lop) VALUES (@ID_mon_bskt, @Ten_lop, @ID_chuyen_nganhs, @Huy_lop)",
+            Return ThemVaLayID("INSERT INTO BSKT_Lop (ID_mon_bskt, Ten_lop_hp, ID_chuyen_nganhs, Huy_lop) VALUES (@ID_mon_bskt, @Ten_lop, @ID_chuyen_nganhs, @Huy_lop)",
                         LibSql.P("@ID_mon_bskt", ID_mon_bskt, SqlDbType.Int), LibSql.P("@Ten_lop", Ten_lop, SqlDbType.NVarChar),
                         LibSql.P("@ID_chuyen_nganhs", Mon(ID_mon_bskt)("ID_chuyen_nganh").ToString(), SqlDbType.NVarChar), LibSql.P("@Huy_lop", False, SqlDbType.Bit))
-            Return LopMoiNhat(ID_mon_bskt)
         End Function
 
         ''' <summary>A new class of the same course with the class's teacher, room, size and sessions; returns its ID.</summary>
@@ -99,10 +97,9 @@ Namespace ESS.Bussines
             If dt.Rows.Count = 0 Then Throw New Exception("Không tìm thấy lớp")
             Dim ID_mon_bskt As Integer = CInt(dt.Rows(0)("ID_mon_bskt"))
             Dim Ten_lop As String = TenLopMoi(ID_mon_bskt)
-            LibSql.Exec("INSERT INTO BSKT_Lop (ID_mon_bskt, Ten_lop_hp, ID_chuyen_nganhs, Huy_lop, ID_cb, ID_phong, Si_so) " &
+            Dim ID_lop_moi As Integer = ThemVaLayID("INSERT INTO BSKT_Lop (ID_mon_bskt, Ten_lop_hp, ID_chuyen_nganhs, Huy_lop, ID_cb, ID_phong, Si_so) " &
                         "SELECT ID_mon_bskt, @Ten_lop, ID_chuyen_nganhs, @Huy_lop, ID_cb, ID_phong, Si_so FROM BSKT_Lop WHERE ID_lop_bskt = @ID_lop_bskt",
                         LibSql.P("@Ten_lop", Ten_lop, SqlDbType.NVarChar), LibSql.P("@Huy_lop", False, SqlDbType.Bit), LibSql.P("@ID_lop_bskt", ID_lop_bskt, SqlDbType.Int))
-            Dim ID_lop_moi As Integer = LopMoiNhat(ID_mon_bskt)
             LibSql.Exec("INSERT INTO BSKT_Sukiens (ID_lop_bskt, ID_cb, ID_phong, So_tiet, Thu, Tiet, Tu_ngay, Den_ngay, Tu_tuan, Den_tuan) " &
                         "SELECT @ID_lop_moi, ID_cb, ID_phong, So_tiet, Thu, Tiet, Tu_ngay, Den_ngay, Tu_tuan, Den_tuan FROM BSKT_Sukiens WHERE ID_lop_bskt = @ID_lop_bskt",
                         LibSql.P("@ID_lop_moi", ID_lop_moi, SqlDbType.Int), LibSql.P("@ID_lop_bskt", ID_lop_bskt, SqlDbType.Int))
