@@ -33,6 +33,9 @@ Public Class frmMain
         AddHandler item.Click, Sub(sender, e)
                                    Try
                                        open()
+                                       For Each frm As Form In Application.OpenForms
+                                           If frm IsNot Me Then AlignRightToLeftToolStrips(frm)
+                                       Next
                                    Catch ex As Exception
                                        Thongbao(ex.Message, MsgBoxStyle.Critical)
                                    End Try

@@ -69,6 +69,21 @@ Partial Public Module mdlCommon
         End If
     End Sub
 
+    ''' <summary>
+    ''' Lays the items of right-to-left tool strips out from the right, as Windows does; Mono's tool
+    ''' strip ignores RightToLeft and would put them under the inputs on the left.
+    ''' </summary>
+    Public Sub AlignRightToLeftToolStrips(ByVal ctl As Control)
+        If TypeOf ctl Is ToolStrip AndAlso ctl.RightToLeft = RightToLeft.Yes Then
+            For Each item As ToolStripItem In CType(ctl, ToolStrip).Items
+                item.Alignment = ToolStripItemAlignment.Right
+            Next
+        End If
+        For Each child As Control In ctl.Controls
+            AlignRightToLeftToolStrips(child)
+        Next
+    End Sub
+
     Public Sub SetErrPro(ByVal ctl As Control, ByVal errPro As ErrorProvider, ByVal strMessage As String, ByVal Align As ErrorIconAlignment)
         errPro.SetIconAlignment(ctl, Align)
         errPro.SetError(ctl, strMessage)
