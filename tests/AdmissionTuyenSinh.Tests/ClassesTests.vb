@@ -57,37 +57,10 @@ Public Class ClassesTests
         mdlMsg.MessageAnswer = Nothing
     End Sub
 
-    ' Mono's Windows Forms shares unguarded caches between threads, and xunit runs each test on a
-    ' thread of its pool: every form of these tests is made, used and disposed on one thread.
-    Private Shared ReadOnly mUiQueue As New System.Collections.Concurrent.BlockingCollection(Of Action)
-    Private Shared mUiThread As Threading.Thread
-
+    ' Every form of the run is made, used and disposed on xunit's one worker thread
+    ' (xunit.runner.json): Mono's Windows Forms shares unguarded caches between threads.
     Private Shared Sub OnUi(body As Action)
-        SyncLock mUiQueue
-            If mUiThread Is Nothing Then
-                mUiThread = New Threading.Thread(Sub()
-                                                     For Each a In mUiQueue.GetConsumingEnumerable()
-                                                         a()
-                                                     Next
-                                                 End Sub) With {.IsBackground = True, .Name = "ClassesTests UI"}
-                mUiThread.SetApartmentState(Threading.ApartmentState.STA)
-                mUiThread.Start()
-            End If
-        End SyncLock
-        Dim err As Exception = Nothing
-        Using done As New Threading.ManualResetEventSlim()
-            mUiQueue.Add(Sub()
-                             Try
-                                 body()
-                             Catch ex As Exception
-                                 err = ex
-                             Finally
-                                 done.Set()
-                             End Try
-                         End Sub)
-            done.Wait()
-        End Using
-        If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
+        body()
     End Sub
 
     ' ------------------------------------------------------------------ data
