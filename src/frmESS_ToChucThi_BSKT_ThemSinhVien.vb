@@ -117,7 +117,8 @@ Public Class frmESS_ToChucThi_BSKT_ThemSinhVien
             ' as a message and Tag stays unset.
             dvSVDaDangKy.Sort = "Ma_ho_so"
 
-            Me.Tag = dvSVDaDangKy.Table
+            ' ToTable keeps the view's order, so the caller gets the list sorted by record code.
+            Me.Tag = dvSVDaDangKy.ToTable
 
             Me.Close()
 

@@ -108,8 +108,7 @@ Partial Public Class frmESS_ToChucThi_PhanPhong_BSKT
                         Connect.Execute("UPDATE BSKT_DotThi_DuKienMoPhong SET So_luong_phong = " & dtOld.Rows.Count & " WHERE ID_dot_thi_du_kien = " & CInt(r("ID_dot_thi_du_kien")))
                     End If
                 Else ''nếu không tồn tại phòng thi trước đó
-                    ' Rows inserted here are keyed by the grid row's ID_dot_tuyen and Dot_thi. The
-                    ' lookup above uses the combo box values instead.
+                    ' Rows inserted here are keyed by the combo box values, as the lookup above is.
                     Dim Total_ss As Integer = CInt(r("Tong_so"))
                     Dim add_ss = 0
                     ' Same rounding as above: 100 candidates over 3 rooms gives 33.33 and stores
@@ -117,9 +116,9 @@ Partial Public Class frmESS_ToChucThi_PhanPhong_BSKT
                     Dim ss_max_new As Integer = CInt(Total_ss / total_click)
                     For i As Integer = 0 To dt.Rows.Count - 1
                         If i = dt.Rows.Count - 1 Then
-                            Connect.Execute("INSERT INTO BSKT_DotThi_Phong(ID_dot_tuyen, Dot_thi, ID_mon, Ten_phong, Si_so, [Group], ID_phong) VALUES (" & CInt(r("ID_dot_tuyen")) & ", " & CInt(r("Dot_thi")) & ", " & CInt(r("ID_mon")) & ", N'" & dt.Rows(i)("Ten_phong_thi").ToString().Replace("'", "''") & "'," & (Total_ss - add_ss) & "," & CInt(r("Group")) & ", " & CInt(dt.Rows(i)("ID_phong")) & ")")
+                            Connect.Execute("INSERT INTO BSKT_DotThi_Phong(ID_dot_tuyen, Dot_thi, ID_mon, Ten_phong, Si_so, [Group], ID_phong) VALUES (" & CInt(cmbID_dot_tuyen.SelectedValue) & ", " & CInt(cmbDot_thi.Text) & ", " & CInt(r("ID_mon")) & ", N'" & dt.Rows(i)("Ten_phong_thi").ToString().Replace("'", "''") & "'," & (Total_ss - add_ss) & "," & CInt(r("Group")) & ", " & CInt(dt.Rows(i)("ID_phong")) & ")")
                         Else
-                            Connect.Execute("INSERT INTO BSKT_DotThi_Phong(ID_dot_tuyen, Dot_thi, ID_mon, Ten_phong, Si_so, [Group], ID_phong) VALUES (" & CInt(r("ID_dot_tuyen")) & ", " & CInt(r("Dot_thi")) & ", " & CInt(r("ID_mon")) & ", N'" & dt.Rows(i)("Ten_phong_thi").ToString().Replace("'", "''") & "'," & CInt(dt.Rows(i)("So_thi_sinh")) & "," & CInt(r("Group")) & "," & CInt(dt.Rows(i)("ID_phong")) & ")")
+                            Connect.Execute("INSERT INTO BSKT_DotThi_Phong(ID_dot_tuyen, Dot_thi, ID_mon, Ten_phong, Si_so, [Group], ID_phong) VALUES (" & CInt(cmbID_dot_tuyen.SelectedValue) & ", " & CInt(cmbDot_thi.Text) & ", " & CInt(r("ID_mon")) & ", N'" & dt.Rows(i)("Ten_phong_thi").ToString().Replace("'", "''") & "'," & CInt(dt.Rows(i)("So_thi_sinh")) & "," & CInt(r("Group")) & "," & CInt(dt.Rows(i)("ID_phong")) & ")")
                         End If
                         add_ss += dt.Rows(i)("So_thi_sinh")
                     Next

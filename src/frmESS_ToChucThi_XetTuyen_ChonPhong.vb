@@ -22,9 +22,9 @@ Public Class frmESS_ToChucThi_XetTuyen_ChonPhong
 
         GenPhong()
 
-        ' Closing through the window frame leaves Tag as False, so the caller gets a table only
+        ' Closing through the window frame leaves Tag as Nothing, so the caller gets a table only
         ' from cmdChon.
-        Me.Tag = False
+        Me.Tag = Nothing
     End Sub
 
     Private Sub GenPhong()
@@ -102,6 +102,8 @@ Public Class frmESS_ToChucThi_XetTuyen_ChonPhong
     Private Sub RepositoryItemLookUpEdit1_EditValueChanged(sender As Object, e As EventArgs) Handles RepositoryItemLookUpEdit1.EditValueChanged
         Dim src As DevExpress.XtraEditors.LookUpEdit = TryCast(sender, DevExpress.XtraEditors.LookUpEdit)
         Dim drv As DataRowView = TryCast(src.Properties.GetDataSourceRowByKeyValue(src.EditValue), DataRowView)
+        ' A cleared look-up has no row: the room name is left as it is.
+        If drv Is Nothing Then Exit Sub
         ' The room name is copied into the hidden column so the returned table carries it.
         Dim So_phong As String = drv("So_phong").ToString
         grvDanhSach.SetFocusedRowCellValue("So_phong", So_phong)

@@ -79,6 +79,11 @@ Public Class frmMain
                                                                      gFunctionID = 160156
                                                                      Call New frmKeHoachMonChiTietList_New().Show()
                                                                  End Sub)
+        AddScreen(mnuBSKT, "TỔ CHỨC THI BỔ SUNG KIẾN THỨC - CHIA PHÒNG", Sub() Call New frmESS_ToChucThi_PhanPhong_BSKT().Show())
+        AddScreen(mnuBSKT, "TỔ CHỨC THI BỔ SUNG KIẾN THỨC - ĐÓNG TÚI", Sub() Call New frmESS_ToChucThiDongTui_BSKT().Show())
+        AddScreen(mnuBSKT, "GÁN MÔN HỌC BỔ SUNG KIẾN THỨC CHO THÍ SINH", Sub() Call New frmESS_GanMonHocThiSinh_BSKT().Show())
+        AddScreen(mnuBSKT, "CHỌN THÍ SINH THUỘC HỌC MÔN HỌC BỔ SUNG KIẾN THỨC", Sub() frmESS_ChonSinhVienThuocMonBSKT.MoTuMenu())
+        AddScreen(mnuBSKT, "CHỌN SINH VIÊN LỚP BỔ SUNG KIẾN THỨC CHO KỲ THI", Sub() frmESS_ToChucThi_BSKT_ThemSinhVien.MoTuMenu())
         AddScreen(mnuBSKT, "MỞ LỚP VÀ PHÂN PHÒNG", Sub() Call New frmMoLopVaPhanPhong().Show())
         AddScreen(mnuBSKT, "THỜI KHÓA BIỂU BỔ SUNG KIẾN THỨC", Sub() Call New frmXepThoiKhoaBieu().Show())
         AddScreen(mnuThi, "DANH SÁCH THÍ SINH THEO NHÓM THI (điểm thi)", Sub() Call New frmTS_DanhSachThiSinh_DotThi_TongHop().Show())
