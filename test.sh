@@ -9,7 +9,7 @@ set +e
 xvfb-run -a dotnet test tests/AdmissionTuyenSinh.Tests --logger "console;verbosity=normal" 2>&1 | tee "$log"
 rc=${PIPESTATUS[0]}
 set -e
-passed=$(grep -oP '^\s*Passed:\s*\K[0-9]+' "$log" | tail -1)
-failed=$(grep -oP '^\s*Failed:\s*\K[0-9]+' "$log" | tail -1)
+passed=$(grep -oP '^\s*Passed:\s*\K[0-9]+' "$log" | tail -1 || true)
+failed=$(grep -oP '^\s*Failed:\s*\K[0-9]+' "$log" | tail -1 || true)
 echo "${passed:-0} passed, ${failed:-0} failed"
 exit $rc

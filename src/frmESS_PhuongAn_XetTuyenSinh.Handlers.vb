@@ -64,11 +64,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                                 " FROM TS_PhuongAn_TuyenSinh_ChiTiet a INNER JOIN TS_HS_Xettuyenhocba b ON a.ID_thi_sinh=b.ID LEFT JOIN TS_DH_Tohopmon c ON a.ID_to_hop_mon=c.ID" &
                                                                 " WHERE ID_chi_tieu=@ID_chi_tieu ORDER BY Tong_diem DESC",
                                                                 New SqlParameter("@ID_chi_tieu", ID_chi_tieu))
-            dt.Columns.Add("Chon", GetType(Boolean))
-            For i As Integer = 0 To dt.Rows.Count - 1
-                dt.Rows(i)("Chon") = False
-            Next
-            grcDanhSachChonThiSinh.DataSource = dt.DefaultView
+            HienDanhSachChon(dt, grcDanhSachChonThiSinh)
         Catch ex As Exception
         End Try
     End Sub
@@ -86,19 +82,13 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
 
     ''' <summary>"In data Đỗ": every admitted candidate of the plan, by major.</summary>
     Private Sub cmdPrint_Full_Click(sender As Object, e As EventArgs) Handles cmdPrint_Full.Click
-        Try
-            If ChuaChonPhuongAn() Then Exit Sub
-            Dim Title As String = "PHƯƠNG ÁN TUYỂN SINH " & cmbPhuong_An.Text & "  NĂM " & cmbNam_tuyen_sinh.Text
+        InBaoCao(ChuaChonPhuongAn(), Function()
             Dim SQL As String = "SELECT NamTotNghiep_THPT,Hoc_luc,Dien_thoai_di_dong,convert(nvarchar(5),So_thi_sinh_trung_tuyen) + '/' + convert(nvarchar(5),Chi_tieu) AS So_trung_tuyen,Email,Dia_chi_bao_tin,b.Diem_xettotnghiep_THPT,Ten_nganh +' - ' + d.Ma_nganh AS Ten_nganh,ID_Register Ma_ho_so,Ho_ten,Ngay_sinh,CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem " &
                  "FROM TS_PhuongAn_TuyenSinh_ChiTiet a INNER JOIN TS_HS_Xettuyenhocba b ON a.ID_thi_sinh=b.ID INNER JOIN TS_PhuongAnTuyenSinh_LoaiTuyen c ON a.ID_chi_tieu=c.ID_chi_tieu " &
                  "INNER JOIN TS_DH_Nganhxettuyen d ON c.Ma_nganh=d.Ma_nganh LEFT JOIN TS_DH_Tohopmon T ON a.ID_to_hop_mon=T.ID LEFT JOIN TS_DH_xeploaihocluc l ON b.ID_hoc_luc=l.ID " &
                  "WHERE c.Phuong_an=@Phuong_an AND c.ID_dot_tuyen=@ID_dot_tuyen AND c.ID_hinh_thuc_tuyen_sinh=@ID_hinh_thuc_tuyen_sinh ORDER BY d.Ma_nganh,Tong_diem DESC"
-            Dim dv As DataView = ESSConnect.Connect.SelectTable(SQL, ThamSoPhuongAn()).DefaultView
-            Dim rpt As New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full(dv, Title)
-            PrintXtraReport(rpt, False)
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        End Try
+            Return New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full(ESSConnect.Connect.SelectTable(SQL, ThamSoPhuongAn()).DefaultView, TieuDePhuongAn(cmbPhuong_An.Text, cmbNam_tuyen_sinh.Text))
+        End Function)
     End Sub
 
     ''' <summary>
@@ -124,26 +114,12 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
 
     ''' <summary>"In Full data": every candidate of the round, admitted or not.</summary>
     Private Sub cmdFull_Click(sender As Object, e As EventArgs) Handles cmdFull.Click
-        Try
-            If ChuaChonPhuongAn() Then Exit Sub
-            Dim Title As String = "PHƯƠNG ÁN TUYỂN SINH " & cmbPhuong_An.Text & "  NĂM " & cmbNam_tuyen_sinh.Text
-            Dim rpt As New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full_CaDoTruot(DanhSachDayDu(False), "DANH SÁCH THÍ SINH ĐẦY ĐỦ CHO XÉT TUYỂN THEO HỌC BẠ", Title)
-            PrintXtraReport(rpt, False)
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        End Try
+        InBaoCao(ChuaChonPhuongAn(), Function() New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full_CaDoTruot(DanhSachDayDu(False), "DANH SÁCH THÍ SINH ĐẦY ĐỦ CHO XÉT TUYỂN THEO HỌC BẠ", TieuDePhuongAn(cmbPhuong_An.Text, cmbNam_tuyen_sinh.Text)))
     End Sub
 
     ''' <summary>"In data Trượt": the candidates of the round admitted nowhere in the plan.</summary>
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
-        Try
-            If ChuaChonPhuongAn() Then Exit Sub
-            Dim Title As String = "PHƯƠNG ÁN TUYỂN SINH " & cmbPhuong_An.Text & "  NĂM " & cmbNam_tuyen_sinh.Text
-            Dim rpt As New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full_CaDoTruot(DanhSachDayDu(True), "DANH SÁCH THÍ SINH TRƯỢT XÉT TUYỂN THEO HỌC BẠ", Title)
-            PrintXtraReport(rpt, False)
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        End Try
+        InBaoCao(ChuaChonPhuongAn(), Function() New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full_CaDoTruot(DanhSachDayDu(True), "DANH SÁCH THÍ SINH TRƯỢT XÉT TUYỂN THEO HỌC BẠ", TieuDePhuongAn(cmbPhuong_An.Text, cmbNam_tuyen_sinh.Text)))
     End Sub
 
     ''' <summary>"Trùng data THPT": the admitted candidates of the plan whose ID-card number is also in the national-exam (THPT) files.</summary>
@@ -154,12 +130,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                                 " FROM TS_PhuongAn_TuyenSinh_ChiTiet a INNER JOIN TS_HS_Xettuyenhocba b ON a.ID_thi_sinh=b.ID INNER JOIN TS_PhuongAnTuyenSinh_LoaiTuyen p ON a.ID_chi_tieu=p.ID_chi_tieu LEFT JOIN TS_DH_Tohopmon c ON a.ID_to_hop_mon=c.ID" &
                                                                 " WHERE p.Phuong_an=@Phuong_an AND p.ID_dot_tuyen=@ID_dot_tuyen AND p.ID_hinh_thuc_tuyen_sinh=@ID_hinh_thuc_tuyen_sinh" &
                                                                 " AND EXISTS (SELECT 1 FROM TS_HoSoThiSinh t WHERE t.Theo_THPT=1 AND t.CMND=b.CMND) ORDER BY Tong_diem DESC", ThamSoPhuongAn())
-            dt.Columns.Add("Chon", GetType(Boolean))
-            For i As Integer = 0 To dt.Rows.Count - 1
-                dt.Rows(i)("Chon") = False
-            Next
-            grcDanhSachChonThiSinh.DataSource = dt.DefaultView
-            If dt.Rows.Count = 0 Then Thongbao("Không có dữ liệu !", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+            HienDanhSachChon(dt, grcDanhSachChonThiSinh, True)
         Catch ex As Exception
             Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
@@ -167,48 +138,12 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
 
     ''' <summary>"Xác nhận nhập học": marks the ticked candidates as enrolled (the CheckIn column).</summary>
     Private Sub cmdNhapHoc_Click(sender As Object, e As EventArgs) Handles cmdNhapHoc.Click
-        Try
-            Dim dv As DataView = grvDanhSachChonThiSinh.DataSource
-            Dim IsExistUpdate As Boolean = False
-            If dv IsNot Nothing Then
-                For i As Integer = 0 To dv.Count - 1
-                    If dv(i)("Chon") Then
-                        ESSConnect.Connect.Execute("UPDATE TS_PhuongAn_TuyenSinh_ChiTiet SET Da_nhap_hoc=1 WHERE ID_chi_tieu=@ID_chi_tieu AND ID_thi_sinh=@ID_thi_sinh",
-                                                   New SqlParameter("@ID_chi_tieu", dv(i)("ID_chi_tieu")), New SqlParameter("@ID_thi_sinh", dv(i)("ID_thi_sinh")))
-                        IsExistUpdate = True
-                    End If
-                Next
-            End If
-            If IsExistUpdate Then
-                grvNganh_PhuongAn_SelectionChanged(sender, New DevExpress.Data.SelectionChangedEventArgs())
-                Thongbao("Cập nhật thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-            Else
-                Thongbao("Bạn tích chọn thí sinh cần xác nhận nhập học!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-            End If
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        End Try
+        XacNhanNhapHoc(grvDanhSachChonThiSinh.DataSource, True, "Bạn tích chọn thí sinh cần xác nhận nhập học!", Sub() grvNganh_PhuongAn_SelectionChanged(sender, New DevExpress.Data.SelectionChangedEventArgs()))
     End Sub
 
-    ''' <summary>
-    ''' Loads the chosen sheet of the file picked with "..." into dt_Excel (every cell as text, the
-    ''' header row giving the column names) and lists its columns for the ID-number column.
-    ''' </summary>
+    ''' <summary>Loads the chosen sheet of the file picked with "..." and lists its columns for the ID-number column.</summary>
     Private Sub cmbChonFile_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbChonFile.SelectedIndexChanged
-        If Loader = False Or cmbChonFile.SelectedIndex < 0 Or xlsFileName.Trim = "" Then Exit Sub
-        Try
-            Me.Cursor = Cursors.WaitCursor
-            dt_Excel = DocSheet(xlsFileName, cmbChonFile.Text)
-            cmbCot_CMTND.Items.Clear()
-            For Each col As DataColumn In dt_Excel.Columns
-                cmbCot_CMTND.Items.Add(col.ColumnName)
-            Next
-            If dt_Excel.Columns.Contains("CMTND") Then cmbCot_CMTND.SelectedItem = dt_Excel.Columns("CMTND").ColumnName
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        Finally
-            Me.Cursor = Cursors.Default
-        End Try
+        ChonSheet(Me, Loader, xlsFileName, cmbChonFile, dt_Excel, cmbCot_CMTND)
     End Sub
 
 End Class

@@ -62,27 +62,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
 
     ''' <summary>Sets Da_nhap_hoc of the ticked candidates of the lower grid and shows the grid again.</summary>
     Private Sub CapNhatNhapHoc(ByVal Da_nhap_hoc As Boolean, ByVal sender As Object)
-        Try
-            Dim dv As DataView = grvDanhSachChonThiSinh.DataSource
-            Dim IsExistUpdate As Boolean = False
-            If dv IsNot Nothing Then
-                For i As Integer = 0 To dv.Count - 1
-                    If dv(i)("Chon") Then
-                        ESSConnect.Connect.Execute("UPDATE TS_PhuongAn_TuyenSinh_ChiTiet SET Da_nhap_hoc=@Da_nhap_hoc WHERE ID_chi_tieu=@ID_chi_tieu AND ID_thi_sinh=@ID_thi_sinh",
-                                                   New SqlParameter("@Da_nhap_hoc", Da_nhap_hoc), New SqlParameter("@ID_chi_tieu", dv(i)("ID_chi_tieu")), New SqlParameter("@ID_thi_sinh", dv(i)("ID_thi_sinh")))
-                        IsExistUpdate = True
-                    End If
-                Next
-            End If
-            If IsExistUpdate Then
-                grvNganh_PhuongAn_SelectionChanged(sender, New DevExpress.Data.SelectionChangedEventArgs())
-                Thongbao("Cập nhật thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-            Else
-                Thongbao("Bạn tích chọn thí sinh cần cập nhật!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-            End If
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        End Try
+        XacNhanNhapHoc(grvDanhSachChonThiSinh.DataSource, Da_nhap_hoc, "Bạn tích chọn thí sinh cần cập nhật!", Sub() grvNganh_PhuongAn_SelectionChanged(sender, New DevExpress.Data.SelectionChangedEventArgs()))
     End Sub
 
     Private Sub cmdXacNhanDenNhapHoc_Click(sender As Object, e As EventArgs) Handles cmdXacNhanDenNhapHoc.Click
@@ -128,47 +108,24 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         Return ESSConnect.Connect.SelectTable(SQL, ThamSoPhuongAn()).DefaultView
     End Function
 
-    Private Function TieuDe() As String
-        Return "PHƯƠNG ÁN TUYỂN SINH " & cmbPhuong_An.Text & "  NĂM " & cmbNam_tuyen_sinh.Text
-    End Function
-
     ''' <summary>"In danh sách chưa xác nhận nhập học": admitted candidates not (yet) confirmed for enrolment.</summary>
     Private Sub printChuaXacNhan_NhapHoc_Click(sender As Object, e As EventArgs) Handles printChuaXacNhan_NhapHoc.Click
-        Try
-            If ChuaChonPhuongAn() Then Exit Sub
-            Dim rpt As New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full(DanhSachTrungTuyen(" AND isnull(a.Da_nhap_hoc,0)=0"), TieuDe())
-            mdlCommon.PrintXtraReport(rpt, False)
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        End Try
+        InBaoCao(ChuaChonPhuongAn(), Function() New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full(DanhSachTrungTuyen(" AND isnull(a.Da_nhap_hoc,0)=0"), TieuDePhuongAn(cmbPhuong_An.Text, cmbNam_tuyen_sinh.Text)))
     End Sub
 
     ''' <summary>"CheckIn": admitted candidates confirmed for enrolment.</summary>
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
-        Try
-            If ChuaChonPhuongAn() Then Exit Sub
-            Dim rpt As New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full(DanhSachTrungTuyen(" AND isnull(a.Da_nhap_hoc,0)=1"), TieuDe())
-            mdlCommon.PrintXtraReport(rpt, False)
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        End Try
+        InBaoCao(ChuaChonPhuongAn(), Function() New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full(DanhSachTrungTuyen(" AND isnull(a.Da_nhap_hoc,0)=1"), TieuDePhuongAn(cmbPhuong_An.Text, cmbNam_tuyen_sinh.Text)))
     End Sub
 
     ''' <summary>"In danh sách theo Ngành tuyển sinh": the admitted candidates grouped by major.</summary>
     Private Sub btnPrint_DanhSachTheoNganh_Click(sender As Object, e As EventArgs) Handles btnPrint_DanhSachTheoNganh.Click
-        Try
-            If ChuaChonPhuongAn() Then Exit Sub
-            Dim rpt As New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa(DanhSachTrungTuyen(""), TieuDe())
-            mdlCommon.PrintXtraReport(rpt, False)
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        End Try
+        InBaoCao(ChuaChonPhuongAn(), Function() New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa(DanhSachTrungTuyen(""), TieuDePhuongAn(cmbPhuong_An.Text, cmbNam_tuyen_sinh.Text)))
     End Sub
 
     ''' <summary>"In báo cáo Tuyển sinh - Mẫu BGD": the admitted candidates in the ministry's layout; the ministry major is Nganh_BGD.</summary>
     Private Sub cmdMauTuyenSinh_BGD_Click(sender As Object, e As EventArgs) Handles cmdMauTuyenSinh_BGD.Click
-        Try
-            If ChuaChonPhuongAn() Then Exit Sub
+        InBaoCao(ChuaChonPhuongAn(), Function()
             Dim SQL As String = "SELECT dt.Ten_dot,CASE WHEN c.Hoc_ba=1 THEN N'Xét học bạ' ELSE N'Xét điểm thi THPT Quốc gia' END Phuong_thuc_xet,b.Ngay_sinh,t.So_bao_danh SBD,b.CMND,b.Ho_ten," &
                                 "CASE b.ID_gioi_tinh WHEN 0 THEN N'Nam' ELSE N'Nữ' END Gioi_tinh,dtoc.Dan_toc,b.Email,t.Ma_tinh_tt Ma_tinh,t.Ma_huyen_tt Ma_huyen,kv.Ten_kv,ut.Ten_doi_tuong Ten_dt,b.Ma_truong_lop_12 Ma_truong," &
                                 "c.Ma_nganh Ma_chuyen_nganh,d.Ten_nganh Chuyen_nganh,a.Nganh_BGD Ma_nganh_chuan,th.ID_tohopmon Ma_To_hop,th.To_hop_mon,a.Tong_diem,c.Diem_chuan,NULL Muc_tieu_chi_phu,NULL Thang_diem," &
@@ -179,12 +136,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                                 " LEFT JOIN TS_DH_DoiTuongUuTien ut ON b.TS_DoiTuongUuTien_ID=ut.ID LEFT JOIN TS_DH_Tohopmon th ON a.ID_to_hop_mon=th.ID LEFT JOIN TS_DH_xeploaihocluc l ON b.ID_hoc_luc=l.ID" &
                                 " LEFT JOIN TS_DH_xeploaihanhkiem hk ON b.ID_hanh_kiem_lop_12=hk.ID" &
                                 " WHERE" & DieuKienPhuongAn & " ORDER BY c.Ma_nganh,b.Ho_ten"
-            Dim dv As DataView = ESSConnect.Connect.SelectTable(SQL, ThamSoPhuongAn()).DefaultView
-            Dim rpt As New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_TheoMau_BGD(dv, TieuDe())
-            mdlCommon.PrintXtraReport(rpt, False)
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        End Try
+            Return New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_TheoMau_BGD(ESSConnect.Connect.SelectTable(SQL, ThamSoPhuongAn()).DefaultView, TieuDePhuongAn(cmbPhuong_An.Text, cmbNam_tuyen_sinh.Text))
+        End Function)
     End Sub
 
     ''' <summary>"Trùng data THPT": the admitted candidates of the plan whose ID-card number is also in the national-exam (THPT) files.</summary>
@@ -194,36 +147,15 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
             Dim dt As DataTable = ESSConnect.Connect.SelectTable("SELECT a.ID_chi_tieu,a.ID_thi_sinh,Da_nhap_hoc,b.ID,ID_Register Ma_ho_so,b.Ho_ten,b.Ngay_sinh,b.CMND,Nguyen_vong,To_hop_mon,Diem_chi_tiet,Diem_chenh_to_hop,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem,Nganh_BGD" &
                                                                 " FROM TS_PhuongAn_TuyenSinh_ChiTiet a INNER JOIN TS_HS_Xettuyenhocba b ON a.ID_thi_sinh=b.ID INNER JOIN TS_PhuongAnTuyenSinh c ON a.ID_chi_tieu=c.ID_chi_tieu LEFT JOIN TS_DH_Tohopmon h ON a.ID_to_hop_mon=h.ID" &
                                                                 " WHERE" & DieuKienPhuongAn & " AND EXISTS (SELECT 1 FROM TS_HoSoThiSinh t WHERE t.Theo_THPT=1 AND t.CMND=b.CMND) ORDER BY Tong_diem DESC", ThamSoPhuongAn())
-            dt.Columns.Add("Chon", GetType(Boolean))
-            For i As Integer = 0 To dt.Rows.Count - 1
-                dt.Rows(i)("Chon") = False
-            Next
-            grcDanhSachChonThiSinh.DataSource = dt.DefaultView
-            If dt.Rows.Count = 0 Then Thongbao("Không có dữ liệu !", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+            HienDanhSachChon(dt, grcDanhSachChonThiSinh, True)
         Catch ex As Exception
             Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Loads the chosen sheet of the file picked with "..." into dt_Excel (every cell as text, the
-    ''' header row giving the column names) and lists its columns for the ID-number column.
-    ''' </summary>
+    ''' <summary>Loads the chosen sheet of the file picked with "..." and lists its columns for the ID-number column.</summary>
     Private Sub cmbChonFile_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbChonFile.SelectedIndexChanged
-        If Loader = False Or cmbChonFile.SelectedIndex < 0 Or xlsFileName.Trim = "" Then Exit Sub
-        Try
-            Me.Cursor = Cursors.WaitCursor
-            dt_Excel = DocSheet(xlsFileName, cmbChonFile.Text)
-            cmbCot_CMTND.Items.Clear()
-            For Each col As DataColumn In dt_Excel.Columns
-                cmbCot_CMTND.Items.Add(col.ColumnName)
-            Next
-            If dt_Excel.Columns.Contains("CMTND") Then cmbCot_CMTND.SelectedItem = dt_Excel.Columns("CMTND").ColumnName
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        Finally
-            Me.Cursor = Cursors.Default
-        End Try
+        ChonSheet(Me, Loader, xlsFileName, cmbChonFile, dt_Excel, cmbCot_CMTND)
     End Sub
 
 End Class

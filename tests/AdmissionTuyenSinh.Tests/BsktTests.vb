@@ -7,16 +7,13 @@
 Imports ESSConnect
 
 Public Class BsktTests
-    Implements IDisposable
+    Inherits FormTest
 
-    Private ReadOnly mDb As TestDatabase
-    Private ReadOnly mMessages As New List(Of String)
     Private ReadOnly mInputs As New Queue(Of String)
     Private mBox As DialogResult = DialogResult.Yes
     Private ReadOnly mTimer As New Timer With {.Interval = 50}
 
     Public Sub New()
-        mDb = New TestDatabase()
         Connect.Execute(
             "INSERT INTO TS_DotTuyenSinh (ID_dot_tuyen, Nam_tuyen_sinh, ID_he, Ten_dot, isActive) VALUES (1, 2024, 2, N'Đợt 1 năm 2024', true);" &
             "INSERT INTO dmChuyenNganh (ID_chuyen_nganh, Chuyen_nganh, Ma_chuyen_nganh, Sort_TT) VALUES (1, N'Quản trị kinh doanh', 'QTKD', 1), (2, N'Kế toán', 'KT', 2);" &
@@ -36,10 +33,6 @@ Public Class BsktTests
                             P("@Nganh", If(i <= 4, 1, 2)), P("@KhongDu", i = 4), P("@Lop", If(i <= 4, 1, 2)))
         Next
         mdlCommon.LoadUser("admin")
-        mdlMsg.MessageAnswer = Function(m, s)
-                                   mMessages.Add(m)
-                                   Return If(s = MsgBoxStyle.YesNo, MsgBoxResult.Yes, MsgBoxResult.Ok)
-                               End Function
         ' Answers the framework's message boxes (MessageBox.Show) and the InputBox (a plain form with a
         ' text box) the room screen asks.
         AddHandler mTimer.Tick, Sub()
@@ -58,40 +51,9 @@ Public Class BsktTests
         mTimer.Start()
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         mTimer.Stop()
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            f.Close()
-        Next
-        mdlMsg.MessageAnswer = Nothing
-        mDb.Dispose()
-    End Sub
-
-    Private Shared Function P(name As String, value As Object) As SqlClient.SqlParameter
-        Return New SqlClient.SqlParameter(name, value)
-    End Function
-
-    Private Shared Function Q(sql As String) As DataTable
-        Return Connect.SelectTable(sql)
-    End Function
-
-    Private Shared Sub Pump()
-        For i = 1 To 10
-            Application.DoEvents()
-        Next
-    End Sub
-
-    ''' <summary>Acts on the dialog of type T once it shows (while the caller waits in ShowDialog).</summary>
-    Private Shared Sub OnDialog(Of T As Form)(act As Action(Of T))
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                If f Is Nothing Then Return
-                                tm.Stop()
-                                Pump()
-                                act(f)
-                            End Sub
-        tm.Start()
+        MyBase.Dispose()
     End Sub
 
     ''' <summary>The room screen as the main window opens it, on round 1, exam round 1, group KTH focused.</summary>
@@ -358,7 +320,7 @@ Public Class BsktTests
     End Function
 
     Private Shared Function Cot(grv As DevExpress.XtraGrid.Views.Grid.GridView, col As String) As String
-        Return String.Join(",", Enumerable.Range(0, grv.RowCount).Select(Function(i) Convert.ToString(grv.GetRowCellValue(i, col))))
+        Return String.Join(",", Column(grv, col))
     End Function
 
     <Fact>

@@ -26,35 +26,21 @@ Public Class ClassesDatabase
 End Class
 
 Public Class ClassesTests
-    Implements IClassFixture(Of ClassesDatabase), IDisposable
+    Inherits FormTest
+    Implements IClassFixture(Of ClassesDatabase)
 
     Private Shared mNam As Integer = 2050
-    Private ReadOnly mMessages As New List(Of String)
-    Private mAnswer As MsgBoxResult = MsgBoxResult.Yes
     Private mForm As frmMoLopVaPhanPhong
 
     ' The round made for the test
     Private Nam, ID_dot, ID_mon_toan, ID_mon_ly, ID_lop_toan, ID_gv1, ID_gv2, ID_phong1, ID_phong2 As Integer
 
     Public Sub New(fixture As ClassesDatabase)
+        MyBase.New(ownDatabase:=False)
         Connect.ConnectionString = fixture.Db.ConnectionString
         ID_gv1 = fixture.ID_gv1 : ID_gv2 = fixture.ID_gv2 : ID_phong1 = fixture.ID_phong1 : ID_phong2 = fixture.ID_phong2
         gobjUser = New NguoiDung With {.UserName = "tester", .FullName = "Người thử"}
-        mdlMsg.MessageAnswer = Function(msg As String, style As MsgBoxStyle)
-                                   mMessages.Add(msg)
-                                   Return If((style And MsgBoxStyle.YesNo) = MsgBoxStyle.YesNo, mAnswer, MsgBoxResult.Ok)
-                               End Function
         Seed()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        OnUi(Sub()
-                 If mForm IsNot Nothing AndAlso Not mForm.IsDisposed Then mForm.Dispose()
-                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                     If TypeOf f Is frmESS_TraLog Then f.Dispose()
-                 Next
-             End Sub)
-        mdlMsg.MessageAnswer = Nothing
     End Sub
 
     ' Every form of the run is made, used and disposed on xunit's one worker thread
@@ -64,16 +50,6 @@ Public Class ClassesTests
     End Sub
 
     ' ------------------------------------------------------------------ data
-
-    Private Shared Function P(name As String, value As Object) As SqlParameter
-        Return New SqlParameter(name, value)
-    End Function
-
-    Private Shared Function Scalar(sql As String, ParamArray prms() As SqlParameter) As Object
-        Dim dt = Connect.SelectTable(sql, prms)
-        If dt.Rows.Count = 0 Then Return Nothing
-        Return dt.Rows(0)(0)
-    End Function
 
     ''' <summary>Inserts one row straight through Npgsql and returns its new key.</summary>
     Friend Shared Function Ins(sql As String, ParamArray prms() As SqlParameter) As Integer
@@ -110,9 +86,7 @@ Public Class ClassesTests
 
     ''' <summary>Opens the screen as the main window does, chooses the test's year and round and loads.</summary>
     Private Function OpenAndLoad() As frmMoLopVaPhanPhong
-        mForm = New frmMoLopVaPhanPhong()
-        mForm.Show()
-        Application.DoEvents()
+        mForm = Open(New frmMoLopVaPhanPhong())
         mForm.cmbNam.SelectedValue = Nam
         mForm.cmbID_dot_tuyen.SelectedValue = ID_dot
         mForm.btnReload.PerformClick()
@@ -298,17 +272,10 @@ Public Class ClassesTests
     Public Sub Job5_ExportToExcel_EnlargeAndShrink()
         OnUi(Sub()
             OpenAndLoad()
-            Dim file = Path.Combine(Path.GetTempPath(), "lop-bskt-" & Guid.NewGuid().ToString("N") & ".xlsx")
-            Dim ask = mdlCommon.AskSaveFileName
-            Try
-                mdlCommon.AskSaveFileName = Function(filter) file
-                mForm.btnXuatExcel.PerformClick()
-                Assert.True(System.IO.File.Exists(file))
-                Assert.True(New FileInfo(file).Length > 0)
-            Finally
-                mdlCommon.AskSaveFileName = ask
-                If System.IO.File.Exists(file) Then System.IO.File.Delete(file)
-            End Try
+            Dim file = Path.Combine(Folder, "lop-bskt.xlsx")
+            SaveAs(file, Sub() mForm.btnXuatExcel.PerformClick())
+            Assert.True(System.IO.File.Exists(file))
+            Assert.True(New FileInfo(file).Length > 0)
 
             Dim before = mForm.grcDanhSach.Width
             Dim ViTri = mForm.SplitContainerControl2.SplitterPosition

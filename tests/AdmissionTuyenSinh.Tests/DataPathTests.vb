@@ -20,10 +20,6 @@ Public Class DataPathTests
         Connect.ConnectionString = fixture.Db.ConnectionString
     End Sub
 
-    Private Shared Function Q(sql As String) As DataTable
-        Return Connect.SelectTable(sql)
-    End Function
-
     ' ------------------------------------------------------------------ texts from the screens
 
     <Fact>

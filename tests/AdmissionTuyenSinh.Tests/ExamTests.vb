@@ -7,23 +7,15 @@ Imports System.Reflection
 Imports ESSConnect
 
 Public Class ExamTests
-    Implements IDisposable
-
-    Private ReadOnly mDb As TestDatabase
-    Private ReadOnly mMessages As New List(Of String)
-    Private ReadOnly mPhotos As String = Path.Combine(Path.GetTempPath(), "exam_photos_" & Guid.NewGuid().ToString("N").Substring(0, 8))
-    Private mAnswer As MsgBoxResult = MsgBoxResult.Yes
-    Private ReadOnly mForms As New List(Of Form)
+    Inherits FormTest
 
     Public Sub New()
-        mDb = New TestDatabase()
-        Directory.CreateDirectory(mPhotos)
         For i = 1 To 12
             Using bmp As New Drawing.Bitmap(60, 80)
                 Using g = Drawing.Graphics.FromImage(bmp)
                     g.Clear(Drawing.Color.FromArgb(i * 20, 120, 160))
                 End Using
-                bmp.Save(Path.Combine(mPhotos, "ts" & i & ".png"), Drawing.Imaging.ImageFormat.Png)
+                bmp.Save(Path.Combine(Folder, "ts" & i & ".png"), Drawing.Imaging.ImageFormat.Png)
             End Using
         Next
         Connect.Execute(
@@ -41,13 +33,9 @@ Public Class ExamTests
                             " INSERT INTO TS_ToChucThiChiTiet (ID_thi_TS_chi_tiet, Nam_tuyen_sinh, ID_he, Dot_thi, ID_thi_sinh, ID_phong_thi, So_bao_danh, ID_chuyen_nganh)" &
                             " VALUES (@i, 2024, 1, 1, @i, @Phong, @SBD, @Nganh)",
                             P("@i", i), P("@Ma", "HS" & i.ToString("000")), P("@Ho_ten", "Nguyễn Văn Thí Sinh" & i), P("@Ngay_sinh", New Date(2005, 1, 1).AddDays(i * 17)),
-                            P("@Gt", i Mod 2), P("@CMND", "00100000" & i.ToString("0000")), P("@Ho_khau", "Số " & i & " phố Mẫu"), P("@Url", Path.Combine(mPhotos, "ts" & i & ".png")),
+                            P("@Gt", i Mod 2), P("@CMND", "00100000" & i.ToString("0000")), P("@Ho_khau", "Số " & i & " phố Mẫu"), P("@Url", Path.Combine(Folder, "ts" & i & ".png")),
                             P("@Nganh", 1 + i Mod 2), P("@Phong", Phong(i)), P("@SBD", "SBD" & i.ToString("000")))
         Next
-        mdlMsg.MessageAnswer = Function(msg, style)
-                                   mMessages.Add(msg)
-                                   Return If(style = MsgBoxStyle.YesNo, mAnswer, MsgBoxResult.Ok)
-                               End Function
     End Sub
 
     ''' <summary>Candidates 1-5 sit in room 1 (P101), 6-9 in room 2 (P102), 10-12 in room 3 (P103).</summary>
@@ -55,88 +43,7 @@ Public Class ExamTests
         Return If(i <= 5, 1, If(i <= 9, 2, 3))
     End Function
 
-    Private Shared Function P(name As String, value As Object) As SqlClient.SqlParameter
-        Return New SqlClient.SqlParameter(name, value)
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            f.Close()
-        Next
-        For Each f In mForms
-            f.Dispose()
-        Next
-        mdlMsg.MessageAnswer = Nothing
-        mDb.Dispose()
-    End Sub
-
     ' ------------------------------------------------------------------ helpers
-
-    Private Function Open(Of T As Form)(frm As T) As T
-        mForms.Add(frm)
-        frm.Show()
-        Application.DoEvents()
-        Return frm
-    End Function
-
-    Private Shared Function Ctl(Of T As Control)(frm As Control, name As String) As T
-        Return CType(frm.Controls.Find(name, True)(0), T)
-    End Function
-
-    Private Shared Function Field(obj As Object, name As String) As Object
-        Dim t As Type = obj.GetType()
-        While t IsNot Nothing
-            Dim f = t.GetField(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-            If f IsNot Nothing Then Return f.GetValue(obj)
-            ' a WithEvents field is a property over the field "_name"
-            Dim pr = t.GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If pr IsNot Nothing Then Return pr.GetValue(obj)
-            t = t.BaseType
-        End While
-        Throw New MissingFieldException(obj.GetType().Name, name)
-    End Function
-
-    Private Shared Function View(frm As Control, grid As String) As DevExpress.XtraGrid.Views.Grid.GridView
-        Return CType(Ctl(Of DevExpress.XtraGrid.GridControl)(frm, grid).MainView, DevExpress.XtraGrid.Views.Grid.GridView)
-    End Function
-
-    ''' <summary>Clicks a button; one the designer hides is clicked through its Click event.</summary>
-    Private Shared Sub Click(frm As Control, button As String)
-        Dim btn = Ctl(Of Button)(frm, button)
-        If btn.Visible Then
-            btn.PerformClick()
-        Else
-            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(btn, New Object() {EventArgs.Empty})
-        End If
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Picks the sitting (year 2024, sitting 1) in the form's round tree.</summary>
-    Private Shared Sub ChonDotThi(frm As Control)
-        ' The round tree holds a leftover subject tree with a TreeView of the same name: take the filled one.
-        Dim trv = frm.Controls.Find("trvTuyenSinh", True).Cast(Of TreeView).First(Function(t) t.Nodes.Count > 0)
-        Dim node As TreeNode = Nothing
-        Dim stack As New Stack(Of TreeNode)(trv.Nodes.Cast(Of TreeNode))
-        While stack.Count > 0
-            Dim n = stack.Pop()
-            If n.Tag IsNot Nothing AndAlso n.Tag.ToString.Split("#"c).Length >= 6 Then node = n
-            For Each c As TreeNode In n.Nodes
-                stack.Push(c)
-            Next
-        End While
-        Assert.NotNull(node)
-        trv.SelectedNode = node
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Sub ChonMon(frm As Control, ID_mon As Integer)
-        Ctl(Of ComboBox)(frm, "cmbID_mon").SelectedValue = ID_mon
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Q(sql As String) As DataTable
-        Return Connect.SelectTable(sql)
-    End Function
 
     Private Shared Function Scalar(sql As String) As Integer
         Return CInt(Connect.ExecuteScalar(sql))
@@ -150,7 +57,7 @@ Public Class ExamTests
     Private Function ToChucThi(ID_mon As Integer, ParamArray rooms() As Integer) As frmTS_ToChucThiTheoMonThi
         Dim frm = Open(New frmTS_ToChucThiTheoMonThi())
         ChonDotThi(frm)
-        ChonMon(frm, ID_mon)
+        Pick(frm, "cmbID_mon", ID_mon)
         Click(frm, "cmdAdd_TS")
         Dim grv = View(frm, "grcDanhSachPhongThi")
         For h = 0 To grv.RowCount - 1
@@ -158,31 +65,6 @@ Public Class ExamTests
         Next
         Click(frm, "cmdSave")
         Return frm
-    End Function
-
-    ''' <summary>The report previews open now (report class name, report), closed after reading.</summary>
-    Private Shared Function Previews() As List(Of DevExpress.XtraReports.UI.XtraReport)
-        Dim lst As New List(Of DevExpress.XtraReports.UI.XtraReport)
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "ReportPreviewForm" Then
-                lst.Add(CType(Field(f, "mReport"), DevExpress.XtraReports.UI.XtraReport))
-                f.Close()
-            End If
-        Next
-        Return lst
-    End Function
-
-    ''' <summary>The candidate numbers a report was given: its own data, or the view it hands to its subreports.</summary>
-    Private Shared Function SoBaoDanh(rpt As DevExpress.XtraReports.UI.XtraReport) As List(Of String)
-        Dim src As Object = rpt.DataSource
-        If src Is Nothing Then
-            Dim t As Type = rpt.GetType()
-            For Each f In t.GetFields(BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-                If f.FieldType Is GetType(DataView) AndAlso f.GetValue(rpt) IsNot Nothing Then src = f.GetValue(rpt)
-            Next
-        End If
-        Dim dt As DataTable = If(TypeOf src Is DataView, CType(src, DataView).ToTable, CType(src, DataTable))
-        Return dt.Rows.Cast(Of DataRow).Select(Function(r) r("So_bao_danh").ToString).ToList()
     End Function
 
     ' ------------------------------------------------------------------ frmTS_ToChucThiTheoMonThi
@@ -194,12 +76,12 @@ Public Class ExamTests
         Dim frm = Open(New frmTS_ToChucThiTheoMonThi())
         ChonDotThi(frm)
         Assert.Equal(2, Ctl(Of ComboBox)(frm, "cmbID_mon").Items.Count)
-        ChonMon(frm, 1)
+        Pick(frm, "cmbID_mon", 1)
         Assert.Equal("120", Ctl(Of TextBox)(frm, "txtThoi_gian").Text)
         Assert.Equal("Cụm 1", Ctl(Of TextBox)(frm, "txtCum_thi").Text)
         Assert.Equal(2, View(frm, "grcDanhSachPhongThi").RowCount)
         Assert.Equal(9, View(frm, "grcDanhSachThiChon").RowCount)
-        ChonMon(frm, 2)
+        Pick(frm, "cmbID_mon", 2)
         Assert.Null(Ctl(Of DevExpress.XtraGrid.GridControl)(frm, "grcDanhSachPhongThi").DataSource)
         Assert.Empty(Errors())
     End Sub
@@ -208,7 +90,7 @@ Public Class ExamTests
     Public Sub ToChucThi_Job2_LoadRoomsAndCandidates_TickAllRooms()
         Dim frm = Open(New frmTS_ToChucThiTheoMonThi())
         ChonDotThi(frm)
-        ChonMon(frm, 1)
+        Pick(frm, "cmbID_mon", 1)
         Click(frm, "cmdAdd_TS")
         Dim grvPhong = View(frm, "grcDanhSachPhongThi")
         Assert.Equal(3, grvPhong.RowCount)
@@ -241,7 +123,7 @@ Public Class ExamTests
         Assert.Equal(10, Scalar("SELECT COUNT(*) FROM TS_ToChucThiChiTiet_GanPhong"))
         Assert.Equal(10, View(frm, "grcDanhSachThiChon").RowCount)
         ' language exemption: organise the language subject, tick a candidate, save
-        ChonMon(frm, 2)
+        Pick(frm, "cmbID_mon", 2)
         Click(frm, "cmdAdd_TS")
         Dim grvPhong = View(frm, "grcDanhSachPhongThi")
         grvPhong.SetRowCellValue(0, "Chon", True)
@@ -267,7 +149,7 @@ Public Class ExamTests
     Public Sub ToChucThi_Save_WithoutRoomsOrWithBadDuration_SavesNothing()
         Dim frm = Open(New frmTS_ToChucThiTheoMonThi())
         ChonDotThi(frm)
-        ChonMon(frm, 1)
+        Pick(frm, "cmbID_mon", 1)
         Click(frm, "cmdAdd_TS")
         Click(frm, "cmdSave")
         Assert.Contains("Bạn hãy chọn phòng thi.", mMessages)
@@ -298,7 +180,7 @@ Public Class ExamTests
     <Fact>
     Public Sub ToChucThi_Job5_SetSignatureImage()
         Dim frm = Open(New frmTS_ToChucThiTheoMonThi())
-        Dim file = Path.Combine(mPhotos, "ts1.png")
+        Dim file = Path.Combine(Folder, "ts1.png")
         mdlCommon.AskOpenFileName = Function(dlg) file
         Try
             Click(frm, "cmdSeting_CKS")
@@ -311,14 +193,8 @@ Public Class ExamTests
     <Fact>
     Public Sub ToChucThi_Job6_ExportToExcel()
         Dim frm = ToChucThi(1, 1)
-        Dim file = Path.Combine(mPhotos, "dsthi.xlsx")
-        Dim ask = mdlCommon.AskSaveFileName
-        mdlCommon.AskSaveFileName = Function(filter) file
-        Try
-            Click(frm, "cmdExport")
-        Finally
-            mdlCommon.AskSaveFileName = ask
-        End Try
+        Dim file = Path.Combine(Folder, "dsthi.xlsx")
+        SaveAs(file, Sub() Click(frm, "cmdExport"))
         Assert.True(IO.File.Exists(file))
         Assert.True(New FileInfo(file).Length > 0)
         Assert.Empty(Errors())
@@ -370,7 +246,7 @@ Public Class ExamTests
         Assert.Equal({"SBD006", "SBD007", "SBD008", "SBD009"}, SoBaoDanh(one.Single()).ToArray())
         ' the notice menu items
         For Each c In {"cmdTheDuThiM:rptGiayBaoDuThi_PRITERA_DH_M", "cmdTheDuThiN:rptGiayBaoDuThi_PRITERA_DH_N", "cmdTheDuThiT:rptGiayBaoDuThi_PRITERA_DH_T", "cmdTheDuThiMN:rpt_ALTELOR_TheDuThi"}
-            CType(Field(frm, c.Split(":"c)(0)), DevExpress.XtraBars.BarButtonItem).PerformClick()
+            CType(Member(frm, c.Split(":"c)(0)), DevExpress.XtraBars.BarButtonItem).PerformClick()
             Application.DoEvents()
             Dim r = Previews().Single()
             Assert.Equal(c.Split(":"c)(1), r.GetType().Name)
@@ -399,7 +275,7 @@ Public Class ExamTests
     Private Function OpenDongTui(ID_mon As Integer) As frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
         Dim frm = Open(New frmTS_ToChucThiTheoMonThi_DongTui_ThuCong())
         ChonDotThi(frm)
-        ChonMon(frm, ID_mon)
+        Pick(frm, "cmbID_mon", ID_mon)
         Return frm
     End Function
 
@@ -559,14 +435,8 @@ Public Class ExamTests
         ToChucThi(1, 1, 2, 3).Close()
         Dim frm = OpenDongTui(1)
         Click(frm, "cmdSave")
-        Dim file = Path.Combine(mPhotos, "kiemtra.xlsx")
-        Dim ask = mdlCommon.AskSaveFileName
-        mdlCommon.AskSaveFileName = Function(filter) file
-        Try
-            Click(frm, "SimpleButton1")
-        Finally
-            mdlCommon.AskSaveFileName = ask
-        End Try
+        Dim file = Path.Combine(Folder, "kiemtra.xlsx")
+        SaveAs(file, Sub() Click(frm, "SimpleButton1"))
         Assert.True(IO.File.Exists(file))
         Assert.Equal(12, View(frm, "grcDanhSachThiChon").RowCount)
         Assert.Empty(Errors())

@@ -5,94 +5,13 @@ Imports System.Drawing
 Imports System.Reflection
 Imports ESSConnect
 
-''' <summary>Drives the forms: their controls and handlers, the dialogs they open and the boxes they ask.</summary>
+''' <summary>Drives the forms: their handlers and grids.</summary>
 Public Module PlanUi
-    Public Messages As New List(Of String)
-
-    ''' <summary>A fresh database with the rows the jobs start from; every message box answers Yes.</summary>
-    Public Function NewDatabase() As TestDatabase
-        Dim db As New TestDatabase()
-        Dim d0 As String = Today.AddDays(-7).ToString("yyyy-MM-dd")
-        Dim d1 As String = Today.AddDays(34).ToString("yyyy-MM-dd")
-        For Each lenh In {
-            "INSERT INTO TS_DotTuyenSinh (ID_dot_tuyen, Ten_dot, ID_he, Nam_tuyen_sinh, Tu_ngay, Den_ngay, isActive) VALUES (1, N'Đợt 1', 2, 2026, '" & d0 & "', '" & d1 & "', 1)",
-            "INSERT INTO dmChuyenNganh (ID_chuyen_nganh, Chuyen_nganh, Ma_chuyen_nganh, isSauDaiHoc) VALUES (1, N'Quản trị kinh doanh', 'QTKD', 1), (12, N'Kế toán', 'KT', 1)",
-            "INSERT INTO dmMonHoc (ID_mon, Ky_hieu, Ten_mon, So_hoc_trinh, Ly_thuyet, Thuc_hanh, ID_bm) VALUES (1, 'KTH', N'Kinh tế học', 3, 30, 15, 1), (2, 'TCH', N'Tài chính học', 2, 30, 0, 2), (3, 'QTH', N'Quản trị học', 2, 30, 0, 1)",
-            "INSERT INTO BSKT_Mon (ID_mon_bskt, ID_dot_tuyen, ID_mon, ID_chuyen_nganh, So_tin_chi, Ky_dang_ky) VALUES (1, 1, 1, 1, 3, 0), (2, 1, 2, 1, 2, 0), (3, 1, 1, 12, 3, 0), (4, 1, 3, 12, 2, 0)",
-            "INSERT INTO PLAN_GiaoVien (ID_cb, Ma_cb, Ho_ten, ID_bm) VALUES (1, 'GV01', N'Nguyễn Văn An', 1), (2, 'GV02', N'Trần Thị Bình', 2)",
-            "INSERT INTO dmPhongHoc (ID_phong, So_phong, Suc_chua, ID_co_so) VALUES (1, 'P101', 50, 1), (2, 'P202', 40, 1)",
-            "INSERT INTO TS_HoSoThiSinh (ID_thi_sinh, Ho_ten, TS_DotTuyenSinh_ID) VALUES (1, N'Lê Văn Cường', 1), (2, N'Phạm Thị Dung', 1)",
-            "INSERT INTO TS_HoSoThiSinh_ChuyenNganh (ID_thi_sinh, ID_chuyen_nganh) VALUES (1, 1), (2, 12)",
-            "INSERT INTO BSKT_ThiSinhMonHoc (ID_thi_sinh, ID_mon) VALUES (1, 1), (2, 1), (1, 2)"}
-            Connect.Execute(lenh)
-        Next
-        Connect.Execute("SELECT setval(pg_get_serial_sequence('dbo.bskt_mon', 'id_mon_bskt'), 10)")
-        mdlCommon.LoadUser("admin")
-        Messages.Clear()
-        mdlMsg.MessageAnswer = Function(m, s)
-                                   Messages.Add(m)
-                                   Return MsgBoxResult.Yes
-                               End Function
-        Return db
-    End Function
-
-    Public Function Q(lenh As String) As DataTable
-        Return Connect.SelectTable(lenh)
-    End Function
-
-    ''' <summary>A control or field of a form, by its name (the forms' members are Friend or Private).</summary>
-    Public Function Ctl(obj As Object, name As String) As Object
-        Dim t = obj.GetType()
-        While t IsNot Nothing
-            Dim p = t.GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If p IsNot Nothing Then Return p.GetValue(obj)
-            Dim f = t.GetField(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If f IsNot Nothing Then Return f.GetValue(obj)
-            t = t.BaseType
-        End While
-        Throw New MissingMemberException(obj.GetType().Name, name)
-    End Function
-
     ''' <summary>Runs a handler of the form as its event does.</summary>
     Public Sub Raise(frm As Object, handler As String, ParamArray args() As Object)
         frm.GetType().GetMethod(handler, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).Invoke(frm, args)
         Pump()
     End Sub
-
-    Public Sub Pump()
-        For i = 1 To 10
-            Application.DoEvents()
-        Next
-    End Sub
-
-    ''' <summary>Acts on the dialog of type T once it shows (while the caller waits in ShowDialog).</summary>
-    Public Sub OnDialog(Of T As Form)(act As Action(Of T))
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                If f Is Nothing Then Return
-                                tm.Stop()
-                                Pump()
-                                act(f)
-                            End Sub
-        tm.Start()
-    End Sub
-
-    ''' <summary>Answers the framework's message boxes (MessageBox.Show) with result, until stopped.</summary>
-    Public Function AnswerBoxes(result As DialogResult) As Timer
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                For Each f In Application.OpenForms.Cast(Of Form)().ToList()
-                                    If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
-                                        Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
-                                        Messages.Add(If(fi Is Nothing, f.Text, Convert.ToString(fi.GetValue(f))))
-                                        f.DialogResult = result
-                                    End If
-                                Next
-                            End Sub
-        tm.Start()
-        Return tm
-    End Function
 
     ''' <summary>The grid's inner list (the stand-in shows a view's rows in a DataGridView).</summary>
     Public Function Inner(grc As DevExpress.XtraGrid.GridControl) As DataGridView
@@ -119,25 +38,48 @@ Public Module PlanUi
 End Module
 
 Public Class PlanTests
-    Implements IDisposable
+    Inherits FormTest
 
-    Private ReadOnly mDb As TestDatabase = PlanUi.NewDatabase()
-    Private ReadOnly mForms As New List(Of Form)
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In mForms
-            f.Dispose()
+    ''' <summary>The rows the jobs start from.</summary>
+    Public Sub New()
+        Dim d0 As String = Today.AddDays(-7).ToString("yyyy-MM-dd")
+        Dim d1 As String = Today.AddDays(34).ToString("yyyy-MM-dd")
+        For Each lenh In {
+            "INSERT INTO TS_DotTuyenSinh (ID_dot_tuyen, Ten_dot, ID_he, Nam_tuyen_sinh, Tu_ngay, Den_ngay, isActive) VALUES (1, N'Đợt 1', 2, 2026, '" & d0 & "', '" & d1 & "', 1)",
+            "INSERT INTO dmChuyenNganh (ID_chuyen_nganh, Chuyen_nganh, Ma_chuyen_nganh, isSauDaiHoc) VALUES (1, N'Quản trị kinh doanh', 'QTKD', 1), (12, N'Kế toán', 'KT', 1)",
+            "INSERT INTO dmMonHoc (ID_mon, Ky_hieu, Ten_mon, So_hoc_trinh, Ly_thuyet, Thuc_hanh, ID_bm) VALUES (1, 'KTH', N'Kinh tế học', 3, 30, 15, 1), (2, 'TCH', N'Tài chính học', 2, 30, 0, 2), (3, 'QTH', N'Quản trị học', 2, 30, 0, 1)",
+            "INSERT INTO BSKT_Mon (ID_mon_bskt, ID_dot_tuyen, ID_mon, ID_chuyen_nganh, So_tin_chi, Ky_dang_ky) VALUES (1, 1, 1, 1, 3, 0), (2, 1, 2, 1, 2, 0), (3, 1, 1, 12, 3, 0), (4, 1, 3, 12, 2, 0)",
+            "INSERT INTO PLAN_GiaoVien (ID_cb, Ma_cb, Ho_ten, ID_bm) VALUES (1, 'GV01', N'Nguyễn Văn An', 1), (2, 'GV02', N'Trần Thị Bình', 2)",
+            "INSERT INTO dmPhongHoc (ID_phong, So_phong, Suc_chua, ID_co_so) VALUES (1, 'P101', 50, 1), (2, 'P202', 40, 1)",
+            "INSERT INTO TS_HoSoThiSinh (ID_thi_sinh, Ho_ten, TS_DotTuyenSinh_ID) VALUES (1, N'Lê Văn Cường', 1), (2, N'Phạm Thị Dung', 1)",
+            "INSERT INTO TS_HoSoThiSinh_ChuyenNganh (ID_thi_sinh, ID_chuyen_nganh) VALUES (1, 1), (2, 12)",
+            "INSERT INTO BSKT_ThiSinhMonHoc (ID_thi_sinh, ID_mon) VALUES (1, 1), (2, 1), (1, 2)"}
+            Connect.Execute(lenh)
         Next
-        mdlMsg.MessageAnswer = Nothing
-        mDb.Dispose()
+        Connect.Execute("SELECT setval(pg_get_serial_sequence('dbo.bskt_mon', 'id_mon_bskt'), 10)")
+        mdlCommon.LoadUser("admin")
     End Sub
 
     Private Function Show(Of T As {Form, New})() As T
-        Dim f As New T
-        mForms.Add(f)
-        f.Show()
+        Dim f = Open(New T)
         Pump()
         Return f
+    End Function
+
+    ''' <summary>Answers the framework's message boxes (MessageBox.Show) with result, until stopped.</summary>
+    Private Function AnswerBoxes(result As DialogResult) As Timer
+        Dim tm As New Timer With {.Interval = 100}
+        AddHandler tm.Tick, Sub()
+                                For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                    If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
+                                        Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                        mMessages.Add(If(fi Is Nothing, f.Text, Convert.ToString(fi.GetValue(f))))
+                                        f.DialogResult = result
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+        Return tm
     End Function
 
     ' ------------------------------------------------------------------ frmKeHoachMonChiTietList_New
@@ -147,25 +89,25 @@ Public Class PlanTests
         gFunctionID = 160156
         Dim frm = Show(Of frmKeHoachMonChiTietList_New)()
         OnDialog(Of frmLapKeHoachNamCreate)(Sub(d)
-                                                 CType(Ctl(d, "cmbNam"), ComboBox).SelectedIndex = 0
-                                                 CType(Ctl(d, "cmbID_dot_tuyen"), ComboBox).SelectedIndex = 0
-                                                 CType(Ctl(d, "nudSo_tuan"), NumericUpDown).Value = 6
-                                                 CType(Ctl(d, "cmdSave"), Button).PerformClick()
+                                                 CType(Member(d, "cmbNam"), ComboBox).SelectedIndex = 0
+                                                 CType(Member(d, "cmbID_dot_tuyen"), ComboBox).SelectedIndex = 0
+                                                 CType(Member(d, "nudSo_tuan"), NumericUpDown).Value = 6
+                                                 CType(Member(d, "cmdSave"), Button).PerformClick()
                                              End Sub)
-        CType(Ctl(frm, "cmdAdd"), ToolStripButton).PerformClick()
+        CType(Member(frm, "cmdAdd"), ToolStripButton).PerformClick()
         Pump()
         OnDialog(Of frmLapKeHoachNamOpen)(Sub(d)
-                                               CType(Ctl(d, "cmbNam"), ComboBox).SelectedIndex = 0
+                                               CType(Member(d, "cmbNam"), ComboBox).SelectedIndex = 0
                                                d.cmbID_dot_tuyen.SelectedIndex = 0
-                                               CType(Ctl(d, "cmdOpen"), Button).PerformClick()
+                                               CType(Member(d, "cmdOpen"), Button).PerformClick()
                                            End Sub)
-        CType(Ctl(frm, "cmdOpen"), ToolStripButton).PerformClick()
+        CType(Member(frm, "cmdOpen"), ToolStripButton).PerformClick()
         Pump()
         Return frm
     End Function
 
     Private Shared Function Grv(frm As Object) As DevExpress.XtraGrid.Views.BandedGrid.BandedGridView
-        Return Ctl(frm, "grvDanhSach")
+        Return Member(frm, "grvDanhSach")
     End Function
 
     Private Shared Function WeekCols(frm As Object) As List(Of String)
@@ -185,12 +127,12 @@ Public Class PlanTests
     Private Sub TypeInWeeks(frm As Object, row As Integer, digit As Char, th As Integer, ParamArray weeks() As String)
         Grv(frm).FocusedRowHandle = row
         Grv(frm).FocusedColumn = Grv(frm).Columns(weeks(0))
-        SelectCells(Ctl(frm, "grcDanhSach"), row, weeks)
+        SelectCells(Member(frm, "grcDanhSach"), row, weeks)
         OnDialog(Of frmKeHoachMonChiTietXepTiet)(Sub(d)
                                                      For Each r As DataRow In d.dtKH.Rows
                                                          r("So_tiet_thuc_hanh") = th
                                                      Next
-                                                     CType(Ctl(d, "cmdSave"), ToolStripButton).PerformClick()
+                                                     CType(Member(d, "cmdSave"), ToolStripButton).PerformClick()
                                                  End Sub)
         Raise(frm, "grvDanhSach_KeyPress", Grv(frm), New KeyPressEventArgs(digit))
     End Sub
@@ -198,8 +140,8 @@ Public Class PlanTests
     <Fact>
     Public Sub Plan_Job1_CreateAndOpenPlan_ShowsCoursesAndWeeks()
         Dim frm = OpenPlan()
-        Assert.True(CType(Ctl(frm, "cmdAdd"), ToolStripButton).Enabled)
-        Assert.True(CType(Ctl(frm, "cmdSave"), ToolStripButton).Enabled)
+        Assert.True(CType(Member(frm, "cmdAdd"), ToolStripButton).Enabled)
+        Assert.True(CType(Member(frm, "cmdSave"), ToolStripButton).Enabled)
         Assert.Equal(1, Q("SELECT * FROM BSKT_KeHoachNam WHERE ID_dot_tuyen = 1").Rows.Count)
         Assert.Equal(6, Q("SELECT * FROM BSKT_KeHoachTuan").Rows.Count)
         Assert.Equal(4, Grv(frm).RowCount)
@@ -216,7 +158,7 @@ Public Class PlanTests
         mdlCommon.LoadUser("xem")
         gFunctionID = 160156
         Dim frm = Show(Of frmKeHoachMonChiTietList_New)()
-        Assert.False(CType(Ctl(frm, "cmdAdd"), ToolStripButton).Enabled)
+        Assert.False(CType(Member(frm, "cmdAdd"), ToolStripButton).Enabled)
     End Sub
 
     <Fact>
@@ -228,11 +170,11 @@ Public Class PlanTests
         Assert.Equal("3/2", Grv(frm).GetRowCellValue(r, w(1)).ToString())
         Assert.Equal("3/2", Grv(frm).GetRowCellValue(r, w(2)).ToString())
         Assert.Equal("", Grv(frm).GetRowCellValue(r, w(0)).ToString())
-        CType(Ctl(frm, "cmdSave"), ToolStripButton).PerformClick()
+        CType(Member(frm, "cmdSave"), ToolStripButton).PerformClick()
         Dim dt = Q("SELECT c.So_tiet_ly_thuyet, c.So_tiet_thuc_hanh FROM BSKT_KeHoachMonChiTiet c JOIN BSKT_KeHoachMon m ON m.ID_kh_mon = c.ID_kh_mon WHERE m.ID_mon = 1 AND m.ID_chuyen_nganh = 1")
         Assert.Equal(2, dt.Rows.Count)
         Assert.All(dt.Rows.Cast(Of DataRow)(), Sub(x) Assert.Equal(3, CInt(x("So_tiet_ly_thuyet"))))
-        Assert.Contains("Lưu kế hoạch thành công", Messages)
+        Assert.Contains("Lưu kế hoạch thành công", mMessages)
     End Sub
 
     <Fact>
@@ -251,7 +193,7 @@ Public Class PlanTests
         Assert.Equal(2, CInt(dr("So_top")))
         Assert.Equal(3, CInt(dr("So_lop_LT")))
         Assert.Equal(3, CInt(v.GetRowCellValue(r, "So_lop_LT")))
-        Assert.Contains(Messages, Function(m) m.Contains("số lớp lý thuyết"))
+        Assert.Contains(mMessages, Function(m) m.Contains("số lớp lý thuyết"))
     End Sub
 
     <Fact>
@@ -260,22 +202,22 @@ Public Class PlanTests
         Dim w = WeekCols(frm)
         Dim r = RowOf(frm, 1, 12)
         TypeInWeeks(frm, r, "4"c, 0, w(0), w(1), w(2))
-        CType(Ctl(frm, "cmdSave"), ToolStripButton).PerformClick()
+        CType(Member(frm, "cmdSave"), ToolStripButton).PerformClick()
         r = RowOf(frm, 1, 12)
-        SelectCells(Ctl(frm, "grcDanhSach"), r, w(1))
+        SelectCells(Member(frm, "grcDanhSach"), r, w(1))
         Dim boxes = AnswerBoxes(DialogResult.Yes)
         Raise(frm, "grvDanhSach_KeyDown", Grv(frm), New KeyEventArgs(Keys.Delete))
         boxes.Stop()
         r = RowOf(frm, 1, 12)
         Assert.Equal("", Grv(frm).GetRowCellValue(r, w(1)).ToString())
         Assert.Equal("4", Grv(frm).GetRowCellValue(r, w(2)).ToString())
-        CType(Ctl(frm, "cmdSave"), ToolStripButton).PerformClick()
+        CType(Member(frm, "cmdSave"), ToolStripButton).PerformClick()
         Assert.Equal(2, Q("SELECT c.* FROM BSKT_KeHoachMonChiTiet c JOIN BSKT_KeHoachMon m ON m.ID_kh_mon = c.ID_kh_mon WHERE m.ID_mon = 1 AND m.ID_chuyen_nganh = 12").Rows.Count)
     End Sub
 
     ''' <summary>Drops a row of a side grid onto a cell of the plan grid, as the mouse does.</summary>
     Private Sub DropOn(frm As Object, r As DataRow, row As Integer, field As String)
-        Dim grc As DevExpress.XtraGrid.GridControl = Ctl(frm, "grcDanhSach")
+        Dim grc As DevExpress.XtraGrid.GridControl = Member(frm, "grcDanhSach")
         Dim g = Inner(grc)
         Dim col = g.Columns.Cast(Of DataGridViewColumn)().First(Function(x) x.DataPropertyName = field)
         Dim rect = g.GetCellDisplayRectangle(col.Index, row, False)
@@ -284,7 +226,7 @@ Public Class PlanTests
 
     Private Sub DropAt(frm As Object, r As DataRow, pt As Point)
         Dim boxes = AnswerBoxes(DialogResult.Yes)
-        Raise(frm, "grcDanhSachPhong_DragDrop", Ctl(frm, "grcDanhSach"), New DragEventArgs(New DataObject(GetType(DataRow).FullName, r), 0, pt.X, pt.Y, DragDropEffects.Move, DragDropEffects.Move))
+        Raise(frm, "grcDanhSachPhong_DragDrop", Member(frm, "grcDanhSach"), New DragEventArgs(New DataObject(GetType(DataRow).FullName, r), 0, pt.X, pt.Y, DragDropEffects.Move, DragDropEffects.Move))
         boxes.Stop()
     End Sub
 
@@ -297,9 +239,9 @@ Public Class PlanTests
         Dim v = Grv(frm)
         Dim target = RowOf(frm, 2, 1)
         v.FocusedRowHandle = RowOf(frm, 1, 1)
-        Dim gv As DataTable = Ctl(frm, "dtGiaoVienMain")
+        Dim gv As DataTable = Member(frm, "dtGiaoVienMain")
         DropOn(frm, gv.Select("ID_cb = 2")(0), target, "Ho_ten")
-        Dim ph As DataTable = Ctl(frm, "dtPhongHoc")
+        Dim ph As DataTable = Member(frm, "dtPhongHoc")
         DropOn(frm, ph.Select("ID_phong_hoc = 2")(0), target, "So_phong")
         Assert.Equal("Trần Thị Bình", v.GetRowCellValue(target, "Ho_ten"))
         Assert.Equal("P202", v.GetRowCellValue(target, "So_phong"))
@@ -317,22 +259,22 @@ Public Class PlanTests
         Connect.Execute("INSERT INTO BSKT_Lop (ID_lop_bskt, ID_mon_bskt, Ten_lop_hp, ID_chuyen_nganhs, Huy_lop) VALUES (1, 3, 'KTH-KT-01', '12', 0)")
         Dim frm = OpenPlan()
         Dim v = Grv(frm)
-        Dim tab As DevExpress.XtraBars.Navigation.TabPane = Ctl(frm, "tb_GiaoVien_LopTC")
-        tab.SelectedPage = Ctl(frm, "tbLopTinChi")
+        Dim tab As DevExpress.XtraBars.Navigation.TabPane = Member(frm, "tb_GiaoVien_LopTC")
+        tab.SelectedPage = Member(frm, "tbLopTinChi")
         ' Major 1 does not match the class of major 12.
         v.FocusedRowHandle = RowOf(frm, 1, 1)
         Pump()
-        Assert.Equal("0", CType(Ctl(frm, "lbDaMo"), Label).Text)
+        Assert.Equal("0", CType(Member(frm, "lbDaMo"), Label).Text)
         v.FocusedRowHandle = RowOf(frm, 1, 12)
         Pump()
-        Assert.Equal("1", CType(Ctl(frm, "lbDaMo"), Label).Text)
-        Assert.Equal("1", CType(Ctl(frm, "lbHocMoi"), Label).Text)
-        Assert.Equal("KTH-KT-01", CType(CType(Ctl(frm, "grcLopTinChi"), DevExpress.XtraGrid.GridControl).DataSource, DataTable).Rows(0)("Ten_lop_bskt"))
-        tab.SelectedPage = Ctl(frm, "tbGiaoVien")
-        CType(Ctl(frm, "chkGiaoVien"), CheckBox).Checked = True
+        Assert.Equal("1", CType(Member(frm, "lbDaMo"), Label).Text)
+        Assert.Equal("1", CType(Member(frm, "lbHocMoi"), Label).Text)
+        Assert.Equal("KTH-KT-01", CType(CType(Member(frm, "grcLopTinChi"), DevExpress.XtraGrid.GridControl).DataSource, DataTable).Rows(0)("Ten_lop_bskt"))
+        tab.SelectedPage = Member(frm, "tbGiaoVien")
+        CType(Member(frm, "chkGiaoVien"), CheckBox).Checked = True
         v.FocusedRowHandle = RowOf(frm, 2, 1)
         Pump()
-        Dim gv As DataTable = CType(Ctl(frm, "grcGiaoVien"), DevExpress.XtraGrid.GridControl).DataSource
+        Dim gv As DataTable = CType(Member(frm, "grcGiaoVien"), DevExpress.XtraGrid.GridControl).DataSource
         Assert.Equal(1, gv.Rows.Count)
         Assert.Equal("GV02", gv.Rows(0)("Ma_cb"))
     End Sub
@@ -341,8 +283,8 @@ Public Class PlanTests
     Public Sub Plan_Job7_SaveWritesTeacherAndRoom()
         Dim frm = OpenPlan()
         Dim target = RowOf(frm, 3, 12)
-        DropOn(frm, CType(Ctl(frm, "dtGiaoVienMain"), DataTable).Select("ID_cb = 1")(0), target, "Ho_ten")
-        CType(Ctl(frm, "cmdSave"), ToolStripButton).PerformClick()
+        DropOn(frm, CType(Member(frm, "dtGiaoVienMain"), DataTable).Select("ID_cb = 1")(0), target, "Ho_ten")
+        CType(Member(frm, "cmdSave"), ToolStripButton).PerformClick()
         Assert.Equal(1, CInt(Q("SELECT ID_cb FROM BSKT_KeHoachMon WHERE ID_mon = 3 AND ID_chuyen_nganh = 12").Rows(0)(0)))
     End Sub
 
@@ -351,17 +293,17 @@ Public Class PlanTests
         Dim frm = OpenPlan()
         Dim v = Grv(frm)
         Dim w = WeekCols(frm)
-        CType(Ctl(frm, "btnFull"), ToolStripButton).PerformClick()
+        CType(Member(frm, "btnFull"), ToolStripButton).PerformClick()
         Assert.Equal(35, v.Columns(w(0)).Width)
-        CType(Ctl(frm, "btnSmall"), ToolStripButton).PerformClick()
+        CType(Member(frm, "btnSmall"), ToolStripButton).PerformClick()
         Assert.Equal(25, v.Columns(w(0)).Width)
         ' Weeks 1-2 of 3 periods, week 3 of 2: two stages, one class with two sessions.
         Dim r = RowOf(frm, 3, 12)
         TypeInWeeks(frm, r, "3"c, 0, w(0), w(1))
         TypeInWeeks(frm, r, "2"c, 0, w(2))
         v.ClearSelection()
-        SelectCells(Ctl(frm, "grcDanhSach"), RowOf(frm, 3, 12), "Ten_mon")
-        CType(Ctl(frm, "btnMnTaoLopTinChiChoLop"), DevExpress.XtraBars.BarItem).PerformClick()
+        SelectCells(Member(frm, "grcDanhSach"), RowOf(frm, 3, 12), "Ten_mon")
+        CType(Member(frm, "btnMnTaoLopTinChiChoLop"), DevExpress.XtraBars.BarItem).PerformClick()
         Pump()
         Dim s = Q("SELECT s.Tu_tuan, s.Den_tuan, s.So_tiet, l.Ten_lop_hp FROM BSKT_Sukiens s JOIN BSKT_Lop l ON l.ID_lop_bskt = s.ID_lop_bskt ORDER BY s.Tu_tuan")
         Assert.Equal(2, s.Rows.Count)
@@ -369,26 +311,26 @@ Public Class PlanTests
         Assert.Equal({3, 3, 2}, {CInt(s.Rows(1)("Tu_tuan")), CInt(s.Rows(1)("Den_tuan")), CInt(s.Rows(1)("So_tiet"))})
         Assert.Equal("QTH-KT-01", s.Rows(0)("Ten_lop_hp"))
         ' Locked: the plan is not saved; unlocked: it is.
-        CType(Ctl(frm, "btnKhoa"), DevExpress.XtraBars.BarItem).PerformClick()
+        CType(Member(frm, "btnKhoa"), DevExpress.XtraBars.BarItem).PerformClick()
         Assert.True(CBool(Q("SELECT Khoa FROM BSKT_KeHoachNam").Rows(0)(0)))
-        CType(Ctl(frm, "cmdSave"), ToolStripButton).PerformClick()
-        Assert.Contains("Kế hoạch đã khóa, không thể thay đổi", Messages)
+        CType(Member(frm, "cmdSave"), ToolStripButton).PerformClick()
+        Assert.Contains("Kế hoạch đã khóa, không thể thay đổi", mMessages)
         Assert.Equal(0, Q("SELECT * FROM BSKT_KeHoachMonChiTiet").Rows.Count)
-        CType(Ctl(frm, "btnMoKhoa"), DevExpress.XtraBars.BarItem).PerformClick()
-        CType(Ctl(frm, "cmdSave"), ToolStripButton).PerformClick()
+        CType(Member(frm, "btnMoKhoa"), DevExpress.XtraBars.BarItem).PerformClick()
+        CType(Member(frm, "cmdSave"), ToolStripButton).PerformClick()
         Assert.Equal(3, Q("SELECT * FROM BSKT_KeHoachMonChiTiet").Rows.Count)
         ' The log shows what was done.
         OnDialog(Of frmESS_TraLog)(Sub(d)
-                                       Messages.Add("log:" & CType(CType(Ctl(d, "grcDanhSach"), DevExpress.XtraGrid.GridControl).DataSource, DataTable).Rows.Count)
+                                       mMessages.Add("log:" & CType(CType(Member(d, "grcDanhSach"), DevExpress.XtraGrid.GridControl).DataSource, DataTable).Rows.Count)
                                        d.Close()
                                    End Sub)
-        CType(Ctl(frm, "btnTraLog"), ToolStripButton).PerformClick()
-        Assert.Contains(Messages, Function(m) m.StartsWith("log:"))
+        CType(Member(frm, "btnTraLog"), ToolStripButton).PerformClick()
+        Assert.Contains(mMessages, Function(m) m.StartsWith("log:"))
         ' Filters: a major, then a course.
-        CType(Ctl(frm, "cmbChuyenNganh"), ComboBox).SelectedValue = 12
+        CType(Member(frm, "cmbChuyenNganh"), ComboBox).SelectedValue = 12
         Pump()
         Assert.Equal(2, v.RowCount)
-        CType(Ctl(frm, "cmbID_mon"), ComboBox).SelectedValue = 3
+        CType(Member(frm, "cmbID_mon"), ComboBox).SelectedValue = 3
         Pump()
         Assert.Equal(1, v.RowCount)
         Assert.Equal("Quản trị học", v.GetRowCellValue(0, "Ten_mon"))
@@ -413,8 +355,8 @@ Public Class PlanTests
     Private Function OpenTimetable() As frmXepThoiKhoaBieu
         SeedTimetable()
         Dim frm = Show(Of frmXepThoiKhoaBieu)()
-        CType(Ctl(frm, "cmbNamHoc"), ComboBox).SelectedIndex = 0
-        CType(Ctl(frm, "luDot"), DevExpress.XtraEditors.LookUpEdit).EditValue = 1
+        CType(Member(frm, "cmbNamHoc"), ComboBox).SelectedIndex = 0
+        CType(Member(frm, "luDot"), DevExpress.XtraEditors.LookUpEdit).EditValue = 1
         Pump()
         Return frm
     End Function
@@ -422,17 +364,17 @@ Public Class PlanTests
     <Fact>
     Public Sub Timetable_Job1_YearAndRound_GiveTheWeekOfTodayAndTheMajors()
         Dim frm = OpenTimetable()
-        Assert.Equal("2026", CType(Ctl(frm, "cmbNamHoc"), ComboBox).Text)
-        Assert.Equal(2, CInt(Ctl(frm, "Tuan_thu")))
-        Assert.Equal(2, CType(Ctl(frm, "cmbID_chuyen_nganh"), ComboBox).Items.Count)
+        Assert.Equal("2026", CType(Member(frm, "cmbNamHoc"), ComboBox).Text)
+        Assert.Equal(2, CInt(Member(frm, "Tuan_thu")))
+        Assert.Equal(2, CType(Member(frm, "cmbID_chuyen_nganh"), ComboBox).Items.Count)
     End Sub
 
     <Fact>
     Public Sub Timetable_Job2And3_LoadListsTheWeeksSessions_FilteredByMajor()
         Dim frm = OpenTimetable()
-        CType(Ctl(frm, "btnReload"), ToolStripButton).PerformClick()
-        Dim grv As DevExpress.XtraGrid.Views.Grid.GridView = Ctl(frm, "grvDanhSach")
-        Dim cmb As ComboBox = Ctl(frm, "cmbID_chuyen_nganh")
+        CType(Member(frm, "btnReload"), ToolStripButton).PerformClick()
+        Dim grv As DevExpress.XtraGrid.Views.Grid.GridView = Member(frm, "grvDanhSach")
+        Dim cmb As ComboBox = Member(frm, "cmbID_chuyen_nganh")
         cmb.SelectedValue = 12
         Pump()
         Assert.Equal(1, grv.RowCount)
@@ -441,7 +383,7 @@ Public Class PlanTests
         cmb.SelectedValue = 1
         Pump()
         Assert.Equal(2, grv.RowCount)
-        Dim dt As DataTable = CType(Ctl(frm, "grcDanhSach"), DevExpress.XtraGrid.GridControl).DataSource
+        Dim dt As DataTable = CType(Member(frm, "grcDanhSach"), DevExpress.XtraGrid.GridControl).DataSource
         Assert.Equal({"Thứ 2", "Thứ 4"}, dt.Rows.Cast(Of DataRow)().Select(Function(x) x("Thu").ToString()).ToArray())
         Assert.Equal("6 - 7", dt.Rows(1)("Tiet"))
         Assert.Equal({1, 1}, dt.Rows.Cast(Of DataRow)().Select(Function(x) CInt(x("STT"))).ToArray())
@@ -452,19 +394,19 @@ Public Class PlanTests
     Public Sub Timetable_Job4_SchedulerSetsASessionThatIsSavedAndShown()
         Dim frm = OpenTimetable()
         OnDialog(Of frmXepLichThuCong_New_List)(Sub(d)
-                                                    Dim g As DataGridView = Ctl(d, "grdSuKien")
+                                                    Dim g As DataGridView = Member(d, "grdSuKien")
                                                     Dim row = g.Rows.Cast(Of DataGridViewRow)().First(Function(x) x.Cells("Ten_lop_bskt").Value = "QTH-KT-01")
                                                     row.Cells("Thu").Value = 4
                                                     row.Cells("Tiet").Value = 6
                                                     row.Cells("ID_phong").Value = 1
                                                     g.EndEdit()
-                                                    CType(Ctl(d, "btnLuu"), ToolStripButton).PerformClick()
+                                                    CType(Member(d, "btnLuu"), ToolStripButton).PerformClick()
                                                     d.Close()
                                                 End Sub)
-        CType(Ctl(frm, "btnXepList"), ToolStripButton).PerformClick()
+        CType(Member(frm, "btnXepList"), ToolStripButton).PerformClick()
         Dim s = Q("SELECT Thu, Tiet, ID_phong FROM BSKT_Sukiens WHERE ID_lop_bskt = 2").Rows(0)
         Assert.Equal({4, 6, 1}, {CInt(s("Thu")), CInt(s("Tiet")), CInt(s("ID_phong"))})
-        Dim dt As DataTable = CType(Ctl(frm, "grcDanhSach"), DevExpress.XtraGrid.GridControl).DataSource
+        Dim dt As DataTable = CType(Member(frm, "grcDanhSach"), DevExpress.XtraGrid.GridControl).DataSource
         Dim shown = dt.Select("Ten_lop_bskt = 'QTH-KT-01'")(0)
         Assert.Equal("Thứ 6", shown("Thu"))
         Assert.Equal("P101", shown("Phong"))
@@ -473,17 +415,17 @@ Public Class PlanTests
     <Fact>
     Public Sub Timetable_Job4_WithoutARound_SaysToChooseOne()
         Dim frm = Show(Of frmXepThoiKhoaBieu)()
-        CType(Ctl(frm, "btnXepList"), ToolStripButton).PerformClick()
-        Assert.Contains("Vui lòng chọn đợt tuyển sinh", Messages)
+        CType(Member(frm, "btnXepList"), ToolStripButton).PerformClick()
+        Assert.Contains("Vui lòng chọn đợt tuyển sinh", mMessages)
     End Sub
 
     <Fact>
     Public Sub Timetable_Job5_PrintShowsTheRoundsPlacedSessions()
         Dim frm = OpenTimetable()
-        CType(Ctl(frm, "printToanTruong"), ToolStripMenuItem).PerformClick()
+        CType(Member(frm, "printToanTruong"), ToolStripMenuItem).PerformClick()
         Pump()
         Dim shown = Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not mForms.Contains(x)).ToList()
-        Assert.Empty(Messages)
+        Assert.Empty(mMessages)
         Assert.NotEmpty(shown)
         mForms.AddRange(shown)
     End Sub
@@ -491,12 +433,12 @@ Public Class PlanTests
     <Fact>
     Public Sub Timetable_Job6_DeleteKeyClearsTheMajorAndExitCloses()
         Dim frm = OpenTimetable()
-        Dim cmb As ComboBox = Ctl(frm, "cmbID_chuyen_nganh")
+        Dim cmb As ComboBox = Member(frm, "cmbID_chuyen_nganh")
         cmb.SelectedIndex = 1
         frm.ActiveControl = cmb
         Raise(frm, "frmXepThoiKhoaBieuTinChi_KeyDown", frm, New KeyEventArgs(Keys.Delete))
         Assert.Equal(-1, cmb.SelectedIndex)
-        CType(Ctl(frm, "btnThoat"), ToolStripButton).PerformClick()
+        CType(Member(frm, "btnThoat"), ToolStripButton).PerformClick()
         Pump()
         Assert.False(frm.Visible)
     End Sub

@@ -15,21 +15,13 @@ Imports NPOI.HSSF.UserModel
 Imports NPOI.SS.UserModel
 
 Public MustInherit Class QuotaTestBase
-    Implements IDisposable
+    Inherits FormTest
 
     Protected Const QTKD As String = "7340101"
     Protected Const CNTT As String = "7480201"
     Protected Const NNA As String = "7220201"
 
-    Protected ReadOnly mDb As TestDatabase
-    Protected ReadOnly mMessages As New List(Of String)
-    Protected mAnswer As MsgBoxResult = MsgBoxResult.Yes
-    Private ReadOnly mForms As New List(Of Form)
-    Protected ReadOnly mFolder As String = Path.Combine(Path.GetTempPath(), "quota_" & Guid.NewGuid().ToString("N").Substring(0, 8))
-
     Public Sub New()
-        mDb = New TestDatabase()
-        Directory.CreateDirectory(mFolder)
         Connect.Execute(
             "INSERT INTO TS_DotTuyenSinh (ID_dot_tuyen, Nam_tuyen_sinh, ID_he, Ten_dot, Type, isActive) VALUES (1, 2024, 1, 'Đợt 1 năm 2024', 1, true);" &
             "INSERT INTO TS_HinhThuc_TuyenSinh (ID_hinh_thuc_tuyen_sinh, Ten_hinh_thuc) VALUES (1, 'Xét học bạ');" &
@@ -56,52 +48,9 @@ Public MustInherit Class QuotaTestBase
                             P("@Email", "ts" & i & "@mau.vn"), P("@Nganh1", r(3)), P("@Diem1", r(4)), P("@NV2", r(5) IsNot Nothing),
                             P("@Nganh2", If(r(5), DBNull.Value)), P("@Diem2", r(6)))
         Next
-        mdlMsg.MessageAnswer = Function(msg, style)
-                                   mMessages.Add(msg)
-                                   Return If(style = MsgBoxStyle.YesNo, mAnswer, MsgBoxResult.Ok)
-                               End Function
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            f.Close()
-        Next
-        For Each f In mForms
-            f.Dispose()
-        Next
-        mdlMsg.MessageAnswer = Nothing
-        mDb.Dispose()
-        Try
-            Directory.Delete(mFolder, True)
-        Catch
-        End Try
     End Sub
 
     ' ------------------------------------------------------------------ helpers
-
-    Protected Shared Function P(name As String, value As Object) As SqlClient.SqlParameter
-        Return New SqlClient.SqlParameter(name, If(value, DBNull.Value))
-    End Function
-
-    Protected Shared Function Q(sql As String, ParamArray ps() As SqlClient.SqlParameter) As DataTable
-        Return Connect.SelectTable(sql, ps)
-    End Function
-
-    Protected Function Open(Of T As Form)(frm As T) As T
-        mForms.Add(frm)
-        frm.Show()
-        Application.DoEvents()
-        Return frm
-    End Function
-
-    ''' <summary>A control or component of the form (its Friend WithEvents member).</summary>
-    Protected Shared Function Member(frm As Form, name As String) As Object
-        Dim pi = frm.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        If pi IsNot Nothing Then Return pi.GetValue(frm)
-        Dim fi = frm.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-        If fi Is Nothing Then Throw New MissingMemberException(frm.GetType().Name, name)
-        Return fi.GetValue(frm)
-    End Function
 
     Protected Shared Sub SetField(frm As Form, name As String, value As Object)
         frm.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, value)
@@ -119,22 +68,12 @@ Public MustInherit Class QuotaTestBase
         Return CType(CType(Member(frm, view), DevExpress.XtraGrid.Views.Grid.GridView).DataSource, DataView)
     End Function
 
-    ''' <summary>Clicks a button or a menu item, shown or hidden (as its Click raises it).</summary>
-    Protected Shared Sub Click(frm As Form, name As String)
-        Dim obj = Member(frm, name)
-        obj.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(obj, {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>Focuses the majors-grid row of a major (the candidate grid follows).</summary>
     Protected Shared Sub FocusMajor(frm As Form, ma_nganh As String)
         Dim grv = View(frm, "grvNganh_PhuongAn")
         Dim dv = CType(grv.DataSource, DataView)
         For i As Integer = 0 To grv.RowCount - 1
             If grv.GetDataRow(i)("Ma_nganh").ToString = ma_nganh Then
-                grv.FocusedRowHandle = i
-                ' The grid stand-in raises SelectionChanged before it records a focus set from code
-                ' (a click records it first); setting it again raises it with the row focused.
                 grv.FocusedRowHandle = i
                 Application.DoEvents()
                 Exit Sub
@@ -187,7 +126,7 @@ Public MustInherit Class QuotaTestBase
         Dim r2 As IRow = ws.CreateRow(2)
         r2.CreateCell(0).SetCellValue("003")
         r2.CreateCell(1).SetCellValue("7480201-BGD")
-        Dim fileName = Path.Combine(mFolder, "NganhBGD.xls")
+        Dim fileName = Path.Combine(Folder, "NganhBGD.xls")
         Using fs As New FileStream(fileName, FileMode.Create)
             wb.Write(fs)
         End Using
@@ -423,14 +362,8 @@ Public Class QuotaTests
     Public Sub Job8_ExportCandidates_WritesTheGridToExcel()
         Dim frm = RunAdmission()
         FocusMajor(frm, CNTT)
-        Dim file = Path.Combine(mFolder, "ds.xlsx")
-        Dim ask = mdlCommon.AskSaveFileName
-        mdlCommon.AskSaveFileName = Function(filter) file
-        Try
-            Click(frm, "cmdXuatExcel")
-        Finally
-            mdlCommon.AskSaveFileName = ask
-        End Try
+        Dim file = Path.Combine(Folder, "ds.xlsx")
+        SaveAs(file, Sub() Click(frm, "cmdXuatExcel"))
         Assert.True(IO.File.Exists(file))
         Dim wb = NPOI.SS.UserModel.WorkbookFactory.Create(file)
         Dim text As New Text.StringBuilder
@@ -680,14 +613,8 @@ Public Class QuotaCutoffTests
     Public Sub Job10_ExportCandidates()
         Dim frm = Run()
         FocusMajor(frm, CNTT)
-        Dim file = Path.Combine(mFolder, "ds.xlsx")
-        Dim ask = mdlCommon.AskSaveFileName
-        mdlCommon.AskSaveFileName = Function(filter) file
-        Try
-            Click(frm, "cmdXuatExcel")
-        Finally
-            mdlCommon.AskSaveFileName = ask
-        End Try
+        Dim file = Path.Combine(Folder, "ds.xlsx")
+        SaveAs(file, Sub() Click(frm, "cmdXuatExcel"))
         Assert.True(IO.File.Exists(file))
         Assert.Equal("Xuất dữ liệu ra Excel thành công!", mMessages.Last())
     End Sub

@@ -3,15 +3,10 @@
 ' subjects (Toán, the foreign language, a specialty subject) and six candidates whose scores,
 ' exemption and priority points fall on both sides of the marks.
 Imports System.IO
-Imports System.Reflection
 Imports ESSConnect
 
 Public Class RankingTests
-    Implements IDisposable
-
-    Private ReadOnly mDb As TestDatabase
-    Private ReadOnly mMessages As New List(Of String)
-    Private ReadOnly mForms As New List(Of Form)
+    Inherits FormTest
 
     ' SBD, name, Toán, language (Nothing = no mark), exempt from the language, specialty, priority group
     Private Shared ReadOnly ThiSinh As Object()() = {
@@ -23,7 +18,6 @@ Public Class RankingTests
         New Object() {"SBD006", "Vũ Thị Phương", 8.0, 65.0, False, Nothing, Nothing}}
 
     Public Sub New()
-        mDb = New TestDatabase()
         Connect.Execute(
             "INSERT INTO TS_DotTuyenSinh (ID_dot_tuyen, Nam_tuyen_sinh, ID_he, Dot_thi, Ten_dot, Dia_diem_TS, isActive) VALUES (1, 2024, 1, 1, 'Đợt 1 năm 2024', '', true);" &
             "INSERT INTO TS_MonThi (ID, Ky_hieu, Ten_mon, Mon_chuyen_nganh, Thu_tu_hien_thi) VALUES (1, 'TOAN', 'Toán', false, 1), (2, 'NN', 'Tiếng Anh', false, 2), (3, 'CN', 'Chuyên ngành', true, 3);" &
@@ -42,86 +36,17 @@ Public Class RankingTests
                             P("@Gt", i Mod 2), P("@CMND", "0010000000" & i.ToString("00")), P("@Ut", If(t(6), DBNull.Value), SqlDbType.Int), P("@SBD", t(0)), P("@Nganh", 1 + (i - 1) \ 3),
                             P("@Toan", t(2)), P("@NN", If(t(3), DBNull.Value), SqlDbType.Float), P("@MT", t(4)), P("@CN", If(t(5), DBNull.Value), SqlDbType.Float))
         Next
-        mdlMsg.MessageAnswer = Function(msg, style)
-                                   mMessages.Add(msg)
-                                   Return MsgBoxResult.Ok
-                               End Function
-    End Sub
-
-    Private Shared Function P(name As String, value As Object, Optional type As SqlDbType = SqlDbType.Variant) As SqlClient.SqlParameter
-        Dim prm As New SqlClient.SqlParameter(name, value)
-        If type <> SqlDbType.Variant Then prm.SqlDbType = type
-        Return prm
-    End Function
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            f.Close()
-        Next
-        For Each f In mForms
-            f.Dispose()
-        Next
-        mdlMsg.MessageAnswer = Nothing
-        mDb.Dispose()
     End Sub
 
     ' ------------------------------------------------------------------ helpers
 
-    Private Function Open() As frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
-        Dim frm As New frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen()
-        mForms.Add(frm)
-        frm.Show()
-        Application.DoEvents()
-        Return frm
-    End Function
-
-    Private Shared Function Ctl(Of T As Control)(frm As Control, name As String) As T
-        Return CType(frm.Controls.Find(name, True)(0), T)
-    End Function
-
-    Private Shared Function Field(obj As Object, name As String) As Object
-        Dim t As Type = obj.GetType()
-        While t IsNot Nothing
-            Dim f = t.GetField(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-            If f IsNot Nothing Then Return f.GetValue(obj)
-            Dim pr = t.GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.DeclaredOnly)
-            If pr IsNot Nothing Then Return pr.GetValue(obj)
-            t = t.BaseType
-        End While
-        Throw New MissingFieldException(obj.GetType().Name, name)
+    Private Overloads Function Open() As frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
+        Return Open(New frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen())
     End Function
 
     Private Shared Function Grid(frm As Control) As DevExpress.XtraGrid.Views.Grid.GridView
-        Return CType(Ctl(Of DevExpress.XtraGrid.GridControl)(frm, "grcDanhSachThiChon").MainView, DevExpress.XtraGrid.Views.Grid.GridView)
+        Return View(frm, "grcDanhSachThiChon")
     End Function
-
-    ''' <summary>Clicks a button; one the designer hides is clicked through its Click event.</summary>
-    Private Shared Sub Click(frm As Control, button As String)
-        Dim btn = Ctl(Of Button)(frm, button)
-        If btn.Visible Then
-            btn.PerformClick()
-        Else
-            GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(btn, New Object() {EventArgs.Empty})
-        End If
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Picks the sitting (year 2024, sitting 1) in the round tree.</summary>
-    Private Shared Sub ChonDotThi(frm As Control)
-        Dim trv = frm.Controls.Find("trvTuyenSinh", True).Cast(Of TreeView).First(Function(t) t.Nodes.Count > 0)
-        Dim node As TreeNode = Nothing
-        Dim stack As New Stack(Of TreeNode)(trv.Nodes.Cast(Of TreeNode))
-        While stack.Count > 0
-            Dim n = stack.Pop()
-            If n.Tag IsNot Nothing AndAlso n.Tag.ToString.Split("#"c).Length >= 6 Then node = n
-            For Each c As TreeNode In n.Nodes
-                stack.Push(c)
-            Next
-        End While
-        Assert.NotNull(node)
-        trv.SelectedNode = node
-        Application.DoEvents()
-    End Sub
 
     ''' <summary>Sets the marks (blank for none) and runs "Tổng hợp".</summary>
     Private Shared Sub TongHop(frm As Control, Optional tong As String = "", Optional ta As String = "", Optional dat As String = "", Optional khongdat As String = "", Optional sort As Boolean = False)
@@ -143,26 +68,6 @@ Public Class RankingTests
         Return Col(frm, "So_bao_danh").Select(Function(v) v.ToString).ToList()
     End Function
 
-    ''' <summary>The report previews open now, closed after reading.</summary>
-    Private Shared Function Previews() As List(Of DevExpress.XtraReports.UI.XtraReport)
-        Dim lst As New List(Of DevExpress.XtraReports.UI.XtraReport)
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "ReportPreviewForm" Then
-                lst.Add(CType(Field(f, "mReport"), DevExpress.XtraReports.UI.XtraReport))
-                f.Close()
-            End If
-        Next
-        Return lst
-    End Function
-
-    ''' <summary>The candidate numbers a report was given: its own data, or the view it hands to its subreport.</summary>
-    Private Shared Function SoBaoDanh(rpt As DevExpress.XtraReports.UI.XtraReport) As List(Of String)
-        Dim src As Object = rpt.DataSource
-        If src Is Nothing Then src = Field(rpt, "dvSub")
-        Dim dt As DataTable = If(TypeOf src Is DataView, CType(src, DataView).ToTable, CType(src, DataTable))
-        Return dt.Rows.Cast(Of DataRow).Select(Function(r) r("So_bao_danh").ToString).ToList()
-    End Function
-
     Private Function Errors() As List(Of String)
         Return mMessages.Where(Function(m) Not m.StartsWith("Bạn hãy") AndAlso Not m.StartsWith("Không có")).ToList()
     End Function
@@ -181,8 +86,8 @@ Public Class RankingTests
         TongHop(frm)
         Click(frm, "cmdPrintKQTS")
         Dim rpt = Previews().Single()
-        Assert.Equal("HỘI ĐỒNG TUYỂN SINH ĐẠI HỌC 2024", CStr(CallByName(Field(rpt, "Tieu_de_ten_truong"), "Text", CallType.Get)))
-        Assert.StartsWith("KẾT QUẢ TUYỂN SINH ĐẠI HỌC CHÍNH QUY ", CStr(CallByName(Field(rpt, "Tieu_de1"), "Text", CallType.Get)))
+        Assert.Equal("HỘI ĐỒNG TUYỂN SINH ĐẠI HỌC 2024", CStr(CallByName(Member(rpt, "Tieu_de_ten_truong"), "Text", CallType.Get)))
+        Assert.StartsWith("KẾT QUẢ TUYỂN SINH ĐẠI HỌC CHÍNH QUY ", CStr(CallByName(Member(rpt, "Tieu_de1"), "Text", CallType.Get)))
         Assert.Empty(Errors())
     End Sub
 

@@ -18,16 +18,12 @@ Imports NPOI.HSSF.UserModel
 Imports NPOI.SS.UserModel
 
 Public Class ReviewTests
-    Implements IDisposable
+    Inherits FormTest
 
     Private Const QTKD As String = "7340101"
     Private Const CNTT As String = "7480201"
 
-    Private ReadOnly mDb As TestDatabase
-    Private ReadOnly mMessages As New List(Of String)
-    Private mAnswer As MsgBoxResult = MsgBoxResult.Yes
     Private mForm As frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
-    Private ReadOnly mFolder As String = Path.Combine(Path.GetTempPath(), "review_" & Guid.NewGuid().ToString("N").Substring(0, 8))
 
     Private Const Seed As String = "set search_path = dbo;
 insert into TS_DotTuyenSinh (ID_dot_tuyen, Nam_tuyen_sinh, Ten_dot, Type, ID_he) values (1, 2024, 'Đợt 1 - 2024', 1, 1);
@@ -89,8 +85,6 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
        setval(pg_get_serial_sequence('dbo.ts_dh_monhocthpt', 'id'), 10);"
 
     Public Sub New()
-        mDb = New TestDatabase()
-        Directory.CreateDirectory(mFolder)
         Using conn As New Npgsql.NpgsqlConnection(mDb.ConnectionString)
             conn.Open()
             Using cmd As New Npgsql.NpgsqlCommand(Seed, conn)
@@ -98,40 +92,13 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
             End Using
         End Using
         gobjUser = New NguoiDung With {.UserID = 1, .UserName = "admin", .FullName = "Quản trị hệ thống"}
-        mdlMsg.MessageAnswer = Function(msg As String, style As MsgBoxStyle)
-                                   mMessages.Add(msg)
-                                   Return If((style And MsgBoxStyle.YesNo) = MsgBoxStyle.YesNo, mAnswer, MsgBoxResult.Ok)
-                               End Function
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            f.Close()
-            f.Dispose()
-        Next
-        mdlMsg.MessageAnswer = Nothing
-        mDb.Dispose()
-        Try
-            Directory.Delete(mFolder, True)
-        Catch
-        End Try
     End Sub
 
     ' ------------------------------------------------------------------ helpers
 
-    Private Shared Function P(name As String, value As Object) As SqlClient.SqlParameter
-        Return New SqlClient.SqlParameter(name, If(value, DBNull.Value))
-    End Function
-
-    Private Shared Function Q(sql As String, ParamArray ps() As SqlClient.SqlParameter) As DataTable
-        Return Connect.SelectTable(sql, ps)
-    End Function
-
     ''' <summary>Opens the screen as the main window does and chooses 2024, round 1, plan 1 and the admission type.</summary>
     Private Function OpenScreen(ID_hinh_thuc As Integer) As frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
-        mForm = New frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa()
-        mForm.Show()
-        Application.DoEvents()
+        mForm = Open(New frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa())
         mForm.cmbNam_tuyen_sinh.SelectedValue = 2024
         Application.DoEvents()
         mForm.cmbDot_tuyen.SelectedValue = 1
@@ -170,12 +137,6 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
         Application.DoEvents()
     End Sub
 
-    ''' <summary>Raises a command's Click, as clicking it does (also for the items the designer hides).</summary>
-    Private Shared Sub Click(item As Object)
-        item.GetType().GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {GetType(EventArgs)}, Nothing).Invoke(item, {EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>The admitted candidates of the plan for a type: "Ma_ho_so/Ma_nganh/Nguyen_vong/Tong_diem".</summary>
     Private Shared Function Admitted(ID_hinh_thuc As Integer) As List(Of String)
         Return Q("SELECT a.Ma_ho_so, b.Ma_nganh, a.Nguyen_vong, a.Tong_diem FROM TS_PhuongAn_TuyenSinh_ChiTiet a INNER JOIN TS_PhuongAnTuyenSinh_LoaiTuyen b ON a.ID_chi_tieu = b.ID_chi_tieu" &
@@ -193,38 +154,6 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
         Connect.Execute("UPDATE TS_DH_GroupTohopmon SET Diem_Mon_UuTien1 = 8 WHERE ID = 1")
         OpenScreen(6)
         SaveCutoffs(QTKD, 24.0, Nothing, True, CNTT, 22.0, Nothing, False)
-    End Sub
-
-    ''' <summary>The report previews open now, closed after reading.</summary>
-    Private Shared Function Previews() As List(Of DevExpress.XtraReports.UI.XtraReport)
-        Dim lst As New List(Of DevExpress.XtraReports.UI.XtraReport)
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name = "ReportPreviewForm" Then
-                lst.Add(CType(f.GetType().GetField("mReport", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), DevExpress.XtraReports.UI.XtraReport))
-                f.Close()
-            End If
-        Next
-        Return lst
-    End Function
-
-    ''' <summary>The rows a report was given.</summary>
-    Private Shared Function ReportRows(rpt As DevExpress.XtraReports.UI.XtraReport) As DataTable
-        Dim src As Object = rpt.DataSource
-        If TypeOf src Is DataView Then Return CType(src, DataView).ToTable()
-        Return CType(src, DataTable)
-    End Function
-
-    ''' <summary>Answers the next modal dialog of type T (opened by the screen) with the given action.</summary>
-    Private Shared Sub WhenDialog(Of T As Form)(answer As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 Dim dlg = Application.OpenForms.OfType(Of T).FirstOrDefault()
-                                 If dlg Is Nothing OrElse Not dlg.Visible Then Return
-                                 tmr.Stop()
-                                 tmr.Dispose()
-                                 answer(dlg)
-                             End Sub
-        tmr.Start()
     End Sub
 
     ' ------------------------------------------------------------------ one test per job
@@ -394,7 +323,7 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
                 If TypeOf v Is Double Then r.CreateCell(c).SetCellValue(CDbl(v)) Else r.CreateCell(c).SetCellValue(CStr(v))
             Next
         Next
-        Dim fileName = Path.Combine(mFolder, "ketqua.xls")
+        Dim fileName = Path.Combine(Folder, "ketqua.xls")
         Using fs As New FileStream(fileName, FileMode.Create)
             wb.Write(fs)
         End Using
@@ -486,7 +415,7 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
     <Fact>
     Public Sub Job8_DecisionText_LoadsAndSavesPerYearAndRound()
         OpenScreen(6)
-        WhenDialog(Of frmESS_QuyetDinh)(Sub(dlg)
+        OnDialog(Of frmESS_QuyetDinh)(Sub(dlg)
                                             dlg.txtNoi_dung_quyet_dinh.Text = "Quyết định số 34/QĐ-ĐH ngày 01/8/2024"
                                             dlg.cmdCheck_Diem.PerformClick()
                                             dlg.btnThoat.PerformClick()
@@ -496,7 +425,7 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
         Assert.Equal("Quyết định số 34/QĐ-ĐH ngày 01/8/2024", Q("SELECT Noi_dung_quyet_dinh FROM TS_QuyetDinh_TuyenSinh WHERE Nam_tuyen_sinh = 2024 AND ID_dot_tuyen = 1").Rows(0)(0))
         ' opened again it shows the saved text; saving changes the one row
         Dim shown As String = Nothing
-        WhenDialog(Of frmESS_QuyetDinh)(Sub(dlg)
+        OnDialog(Of frmESS_QuyetDinh)(Sub(dlg)
                                             shown = dlg.txtNoi_dung_quyet_dinh.Text
                                             dlg.txtNoi_dung_quyet_dinh.Text = "Quyết định số 35"
                                             dlg.cmdCheck_Diem.PerformClick()
@@ -516,7 +445,7 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
         mForm.grvNganh_PhuongAn.FocusedRowHandle = Majors.Cast(Of DataRowView).ToList().FindIndex(Function(r) r("Ma_nganh").ToString = QTKD)
         Application.DoEvents()
         Dim rows As DataView = Nothing
-        WhenDialog(Of frmESS_TuyenSinh_ThietLapMonUuTien)(Sub(dlg)
+        OnDialog(Of frmESS_TuyenSinh_ThietLapMonUuTien)(Sub(dlg)
                                                               rows = CType(dlg.grcToHopMon.DataSource, DataView)
                                                               rows(0)("Diem_Mon_UuTien1") = 8.5
                                                               rows(1)("Diem_Mon_UuTien1") = 7.0

@@ -7,15 +7,11 @@ Imports System.IO
 Imports ESSConnect
 
 Public Class SetupTests
-    Implements IDisposable
+    Inherits FormTest
 
-    Private ReadOnly mDb As TestDatabase
-    Private ReadOnly mMessages As New List(Of String)
-    Private ReadOnly mForms As New List(Of Form)
     Private mModalError As Exception
 
     Public Sub New()
-        mDb = New TestDatabase()
         Connect.Execute(
             "INSERT INTO TS_DotTuyenSinh (ID_dot_tuyen, Nam_tuyen_sinh, ID_he, Dot_thi, Ten_dot, Dia_diem_TS, Tu_ngay, Den_ngay, isActive) VALUES" &
             " (1, 2024, 2, 1, 'Đợt 1 năm 2024', 'Hà Nội', '2024-03-01', '2024-04-30', true), (2, 2024, 2, 2, 'Đợt 2 năm 2024', '', '2024-08-01', '2024-09-30', true)," &
@@ -46,66 +42,24 @@ Public Class SetupTests
             " (41, 101, 2024, 2, 1, 1, 'SBD01', 31), (42, 102, 2024, 2, 1, 2, 'SBD02', 31), (43, 103, 2024, 2, 1, 1, 'SBD03', 31);" &
             "INSERT INTO TS_ToChucThiChiTiet_GanPhong (ID_thi_TS_Gan_Phong, ID_thi_TS, ID_thi_TS_chi_tiet, ID_phong_thi, Diem_thi, Mien_thi, Ghi_chu_thi) VALUES" &
             " (51, 21, 41, 31, 7.5, false, null), (52, 21, 42, 31, null, false, null), (53, 21, 43, 31, 4, true, 'Đã có chứng chỉ');")
-        mdlMsg.MessageAnswer = Function(msg, style)
-                                   mMessages.Add(msg)
-                                   Return MsgBoxResult.Ok
-                               End Function
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-            f.Close()
-        Next
-        For Each f In mForms
-            f.Dispose()
-        Next
-        mdlMsg.MessageAnswer = Nothing
-        mDb.Dispose()
     End Sub
 
     ' ------------------------------------------------------------------ helpers
 
-    Private Function Open(Of T As Form)(frm As T) As T
-        mForms.Add(frm)
-        frm.Show()
-        Application.DoEvents()
-        Return frm
-    End Function
-
     ''' <summary>Runs act on the modal dialog of type T once it shows, then closes it if act left it open.</summary>
     Private Sub WhenShown(Of T As Form)(act As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                 If f Is Nothing OrElse Not f.Visible Then Exit Sub
-                                 tmr.Stop()
-                                 Try
-                                     Application.DoEvents()
-                                     act(f)
-                                 Catch ex As Exception
-                                     mModalError = ex
-                                 End Try
-                                 If f.Visible Then f.Close()
-                                 tmr.Dispose()
-                             End Sub
-        tmr.Start()
+        OnDialog(Of T)(Sub(f)
+                           Try
+                               act(f)
+                           Catch ex As Exception
+                               mModalError = ex
+                           End Try
+                           If f.Visible Then f.Close()
+                       End Sub)
     End Sub
 
     Private Sub ThrowModalError()
         If mModalError IsNot Nothing Then Throw New Exception("In the dialog: " & mModalError.Message, mModalError)
-    End Sub
-
-    Private Shared Function Ctl(Of T As Control)(frm As Control, name As String) As T
-        Return CType(frm.Controls.Find(name, True)(0), T)
-    End Function
-
-    Private Shared Function View(frm As Control, grid As String) As DevExpress.XtraGrid.Views.Grid.GridView
-        Return CType(Ctl(Of DevExpress.XtraGrid.GridControl)(frm, grid).MainView, DevExpress.XtraGrid.Views.Grid.GridView)
-    End Function
-
-    Private Shared Sub Click(frm As Control, button As String)
-        Ctl(Of Button)(frm, button).PerformClick()
-        Application.DoEvents()
     End Sub
 
     ''' <summary>Clicks a tool-strip button of the form.</summary>
@@ -114,52 +68,11 @@ Public Class SetupTests
         Application.DoEvents()
     End Sub
 
-    Private Shared Sub Pick(frm As Control, combo As String, value As Object)
-        Ctl(Of ComboBox)(frm, combo).SelectedValue = value
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Column(grv As DevExpress.XtraGrid.Views.Grid.GridView, field As String) As List(Of String)
-        Return Enumerable.Range(0, grv.RowCount).Select(Function(h) grv.GetRowCellValue(h, field).ToString).ToList()
-    End Function
-
-    Private Shared Function Q(sql As String) As DataTable
-        Return Connect.SelectTable(sql)
-    End Function
-
-    Private Shared Function Scalar(sql As String) As Object
-        Return Connect.ExecuteScalar(sql)
-    End Function
-
     Private Shared Function Row(grv As DevExpress.XtraGrid.Views.Grid.GridView, field As String, value As String) As Integer
         For h = 0 To grv.RowCount - 1
             If grv.GetRowCellValue(h, field).ToString = value Then Return h
         Next
         Throw New Exception(value & " is not in the grid")
-    End Function
-
-    ''' <summary>Picks a round node (year 2024, round 1) in the form's round tree.</summary>
-    Private Shared Sub ChonDotThi(frm As Control, Nam As Integer, Dot_thi As Integer)
-        Dim trv = frm.Controls.Find("trvTuyenSinh", True).Cast(Of TreeView).First(Function(t) t.Nodes.Count > 0)
-        Dim node As TreeNode = AllNodes(trv).First(Function(n)
-                                                       Dim p = n.Tag.ToString.Split("#"c)
-                                                       Return p.Length >= 6 AndAlso p(1) = CStr(Nam) AndAlso p(2) = CStr(Dot_thi)
-                                                   End Function)
-        trv.SelectedNode = node
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function AllNodes(trv As TreeView) As List(Of TreeNode)
-        Dim lst As New List(Of TreeNode)
-        Dim stack As New Stack(Of TreeNode)(trv.Nodes.Cast(Of TreeNode))
-        While stack.Count > 0
-            Dim n = stack.Pop()
-            lst.Add(n)
-            For Each c As TreeNode In n.Nodes
-                stack.Push(c)
-            Next
-        End While
-        Return lst
     End Function
 
     ''' <summary>Opens the majors-per-method screen on round 1 of 2024.</summary>
@@ -578,13 +491,7 @@ Public Class SetupTests
         Pick(frm, "cmbID_mon", 1)
         ChonDotThi(frm, 2024, 1)
         Dim file = Path.Combine(Path.GetTempPath(), "diemthi_" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".xlsx")
-        Dim previous = mdlCommon.AskSaveFileName
-        mdlCommon.AskSaveFileName = Function(filter) file
-        Try
-            Click(frm, "SimpleButton1")
-        Finally
-            mdlCommon.AskSaveFileName = previous
-        End Try
+        SaveAs(file, Sub() Click(frm, "SimpleButton1"))
         Assert.True(IO.File.Exists(file))
         Using fs = IO.File.OpenRead(file)
             Dim wb As New NPOI.XSSF.UserModel.XSSFWorkbook(fs)
