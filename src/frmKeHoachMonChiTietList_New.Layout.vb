@@ -148,8 +148,6 @@ Partial Public Class frmKeHoachMonChiTietList_New
         Me.tb_GiaoVien_LopTC.SelectedPage = Me.tbGiaoVien
 
         Me.SplitContainerControl1 = New DevExpress.XtraEditors.SplitContainerControl With {.Name = "SplitContainerControl1", .Dock = DockStyle.Fill}
-        Me.SplitContainerControl1.Panel1.Text = "Panel1"
-        Me.SplitContainerControl1.Panel2.Text = "Panel2"
         Me.SplitContainerControl1.Panel1.Controls.Add(Me.grcDanhSach)
         Me.SplitContainerControl1.Panel1.Controls.Add(Me.ToolStrip1)
         Me.SplitContainerControl1.Panel2.Controls.Add(Me.tb_GiaoVien_LopTC)

@@ -753,7 +753,8 @@ Namespace DevExpress.XtraEditors
     Public Class SplitGroupPanel
         Inherits Panel
 
-        Public Overrides Property Text As String
+        ' Empty, not Nothing, by default: Mono makes no window for a control whose Text is Nothing.
+        Public Overrides Property Text As String = ""
     End Class
 
     ''' <summary>Two panels with a splitter bar between them; Horizontal = True puts them side by side.

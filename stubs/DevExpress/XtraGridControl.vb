@@ -284,10 +284,22 @@ Namespace DevExpress.XtraGrid
                         src = Nothing
                     End If
                 End If
-                If TypeOf src Is DataTable Then Return DirectCast(src, DataTable).DefaultView
-                Return src
+                If TypeOf src Is DataTable Then src = DirectCast(src, DataTable).DefaultView
+                ' The main view's active filter lets through only its rows, in a DataView of the grid's own.
+                Dim dv = TryCast(src, DataView)
+                Dim view = TryCast(_mainView, ColumnView)
+                If dv Is Nothing OrElse view Is Nothing OrElse Not view.ActiveFilterEnabled OrElse view.ActiveFilterString = "" Then Return src
+                Dim rowFilter As String = If(dv.RowFilter = "", view.ActiveFilterString, "(" & dv.RowFilter & ") AND (" & view.ActiveFilterString & ")")
+                If _filtered Is Nothing OrElse _filtered.Table IsNot dv.Table OrElse _filteredBy <> rowFilter Then
+                    _filtered = New DataView(dv.Table, rowFilter, dv.Sort, dv.RowStateFilter)
+                    _filteredBy = rowFilter
+                End If
+                Return _filtered
             End Get
         End Property
+
+        Private _filtered As DataView
+        Private _filteredBy As String
 
         Friend Sub ShowView()
             If _initializing > 0 Then

@@ -624,6 +624,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             g.RowHeadersVisible = OptionsView.ShowIndicator
             g.ColumnHeadersVisible = OptionsView.ShowColumnHeaders
             g.AutoSizeColumnsMode = If(OptionsView.ColumnAutoWidth, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
+            ' Columns that fill the width need no horizontal scroll bar (Mono's fill can overshoot a pixel, and the
+            ' bar then toggles with the vertical one, each time refilling the columns, endlessly).
+            g.ScrollBars = If(OptionsView.ColumnAutoWidth, ScrollBars.Vertical, ScrollBars.Both)
             Dim rowStyle As New DataGridViewCellStyle()
             _appearance.Row.ApplyTo(rowStyle, False)
             If OptionsView.EnableAppearanceEvenRow Then _appearance.EvenRow.ApplyTo(rowStyle, False)

@@ -353,7 +353,11 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Return _filter.Expression
             End Get
             Set(value As String)
+                If If(value, "") = _filter.Expression Then Return
                 _filter.Expression = value
+                ' The grid shows the rows the filter lets through.
+                If IsShown Then GridControl.RefreshDataSource()
+                RaiseEvent ColumnFilterChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -650,6 +654,9 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Dim g = Grid
                 Dim dc As DataGridViewColumn = Nothing
                 If g IsNot Nothing Then dc = FirstShownColumn(g)
+                ' The row is recorded before the grid moves, so SelectionChanged raised by the move sees it focused.
+                Dim prev = _focused
+                _focused = value
                 If g IsNot Nothing AndAlso dc IsNot Nothing Then
                     Try
                         g.CurrentCell = g.Rows(value).Cells(dc.Index)
@@ -658,6 +665,7 @@ Namespace DevExpress.XtraGrid.Views.Base
                     Catch ex As InvalidOperationException
                     End Try
                 End If
+                _focused = prev
                 SetFocused(value)
             End Set
         End Property
