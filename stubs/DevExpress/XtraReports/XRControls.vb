@@ -158,25 +158,33 @@ Namespace DevExpress.XtraReports.UI
         End Sub
     End Class
 
-    ''' <summary>Child controls of a band or container; adding sets the child's parent.</summary>
-    Public Class XRControlCollection
-        Inherits Collection(Of XRControl)
+    ''' <summary>Children of a report control (controls, table rows and cells, bands); adding one sets its parent.</summary>
+    Public Class XRChildCollection(Of T As XRControl)
+        Inherits Collection(Of T)
         Private ReadOnly mOwner As XRControl
         Friend Sub New(ByVal owner As XRControl)
             mOwner = owner
         End Sub
-        Public Sub AddRange(ByVal controls As XRControl())
-            For Each c In controls
-                Add(c)
+        Public Sub AddRange(ByVal items As T())
+            For Each child In items
+                Add(child)
             Next
         End Sub
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As XRControl)
+        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As T)
             If item IsNot Nothing Then item.mParent = mOwner
             MyBase.InsertItem(index, item)
         End Sub
-        Protected Overrides Sub SetItem(ByVal index As Integer, ByVal item As XRControl)
+        Protected Overrides Sub SetItem(ByVal index As Integer, ByVal item As T)
             If item IsNot Nothing Then item.mParent = mOwner
             MyBase.SetItem(index, item)
+        End Sub
+    End Class
+
+    ''' <summary>Child controls of a band or container.</summary>
+    Public Class XRControlCollection
+        Inherits XRChildCollection(Of XRControl)
+        Friend Sub New(ByVal owner As XRControl)
+            MyBase.New(owner)
         End Sub
     End Class
 
@@ -536,19 +544,9 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class XRTableCellCollection
-        Inherits Collection(Of XRTableCell)
-        Private ReadOnly mOwner As XRTableRow
+        Inherits XRChildCollection(Of XRTableCell)
         Friend Sub New(ByVal owner As XRTableRow)
-            mOwner = owner
-        End Sub
-        Public Sub AddRange(ByVal cells As XRTableCell())
-            For Each c In cells
-                Add(c)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As XRTableCell)
-            item.mParent = mOwner
-            MyBase.InsertItem(index, item)
+            MyBase.New(owner)
         End Sub
     End Class
 
@@ -619,19 +617,9 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class XRTableRowCollection
-        Inherits Collection(Of XRTableRow)
-        Private ReadOnly mOwner As XRTable
+        Inherits XRChildCollection(Of XRTableRow)
         Friend Sub New(ByVal owner As XRTable)
-            mOwner = owner
-        End Sub
-        Public Sub AddRange(ByVal rows As XRTableRow())
-            For Each r In rows
-                Add(r)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As XRTableRow)
-            item.mParent = mOwner
-            MyBase.InsertItem(index, item)
+            MyBase.New(owner)
         End Sub
     End Class
 
@@ -770,19 +758,9 @@ Namespace DevExpress.XtraReports.UI
     End Class
 
     Public Class BandCollection
-        Inherits Collection(Of Band)
-        Private ReadOnly mOwner As XtraReport
+        Inherits XRChildCollection(Of Band)
         Friend Sub New(ByVal owner As XtraReport)
-            mOwner = owner
-        End Sub
-        Public Sub AddRange(ByVal bands As Band())
-            For Each b In bands
-                Add(b)
-            Next
-        End Sub
-        Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As Band)
-            item.mParent = mOwner
-            MyBase.InsertItem(index, item)
+            MyBase.New(owner)
         End Sub
         Friend Function Find(Of T As Band)() As T
             For Each b In Me
