@@ -5,6 +5,17 @@ Imports System.IO
 
 Namespace DevExpress.Utils
 
+    ''' <summary>The collections the designers fill with AddRange (bar items, repository items, columns, bands...).</summary>
+    Public Class RangeCollection(Of T)
+        Inherits System.Collections.ObjectModel.Collection(Of T)
+
+        Public Sub AddRange(items As T())
+            For Each child In items
+                Add(child)
+            Next
+        End Sub
+    End Class
+
     Public Enum HorzAlignment
         [Default] = 0
         Near = 1

@@ -75,13 +75,7 @@ Namespace DevExpress.XtraBars
     End Class
 
     Public Class LinksInfo
-        Inherits System.Collections.ObjectModel.Collection(Of LinkPersistInfo)
-
-        Public Sub AddRange(links As LinkPersistInfo())
-            For Each l In links
-                Add(l)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.RangeCollection(Of LinkPersistInfo)
     End Class
 
     Public Class BarItemImageUri
@@ -378,17 +372,11 @@ Namespace DevExpress.XtraBars
     End Class
 
     Public Class BarItems
-        Inherits System.Collections.ObjectModel.Collection(Of BarItem)
+        Inherits DevExpress.Utils.RangeCollection(Of BarItem)
         Private ReadOnly _owner As BarManager
 
         Friend Sub New(owner As BarManager)
             _owner = owner
-        End Sub
-
-        Public Sub AddRange(items As BarItem())
-            For Each i In items
-                Add(i)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As BarItem)
@@ -398,13 +386,7 @@ Namespace DevExpress.XtraBars
     End Class
 
     Public Class BarManagerCategoryCollection
-        Inherits System.Collections.ObjectModel.Collection(Of BarManagerCategory)
-
-        Public Sub AddRange(items As BarManagerCategory())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.RangeCollection(Of BarManagerCategory)
     End Class
 
     ''' <summary>A strip at one edge of the form where bars would dock; the forms dock no bars, so it stays empty.</summary>
@@ -593,17 +575,11 @@ Namespace DevExpress.XtraBars.Navigation
     End Class
 
     Public Class NavigationPageCollection
-        Inherits System.Collections.ObjectModel.Collection(Of NavigationPageBase)
+        Inherits DevExpress.Utils.RangeCollection(Of NavigationPageBase)
         Private ReadOnly _owner As TabPane
 
         Friend Sub New(owner As TabPane)
             _owner = owner
-        End Sub
-
-        Public Sub AddRange(pages As NavigationPageBase())
-            For Each p In pages
-                Add(p)
-            Next
         End Sub
 
         Protected Overrides Sub InsertItem(index As Integer, item As NavigationPageBase)

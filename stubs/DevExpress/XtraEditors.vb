@@ -69,13 +69,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class EditorButtonCollection
-        Inherits System.Collections.ObjectModel.Collection(Of EditorButton)
-
-        Public Sub AddRange(buttons As EditorButton())
-            For Each b In buttons
-                Add(b)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.RangeCollection(Of EditorButton)
     End Class
 
     ''' <summary>A column the drop-down list of a look-up editor shows.</summary>
@@ -117,13 +111,7 @@ Namespace DevExpress.XtraEditors.Controls
     End Class
 
     Public Class LookUpColumnInfoCollection
-        Inherits System.Collections.ObjectModel.Collection(Of LookUpColumnInfo)
-
-        Public Sub AddRange(columns As LookUpColumnInfo())
-            For Each c In columns
-                Add(c)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.RangeCollection(Of LookUpColumnInfo)
     End Class
 
 End Namespace
@@ -381,13 +369,7 @@ Namespace DevExpress.XtraEditors.Repository
     End Class
 
     Public Class RepositoryItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of RepositoryItem)
-
-        Public Sub AddRange(items As RepositoryItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.RangeCollection(Of RepositoryItem)
     End Class
 
 End Namespace

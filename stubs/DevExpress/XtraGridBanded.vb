@@ -8,7 +8,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Namespace DevExpress.XtraGrid.Views.BandedGrid
 
     Public Class BandedGridColumnCollection
-        Inherits System.Collections.ObjectModel.Collection(Of BandedGridColumn)
+        Inherits DevExpress.Utils.RangeCollection(Of BandedGridColumn)
         Private ReadOnly _band As GridBand
 
         Friend Sub New(band As GridBand)
@@ -28,12 +28,6 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
             MyBase.RemoveItem(index)
             If c.OwnerBand Is _band Then c.SetOwnerBandRaw(Nothing)
             _band.Changed()
-        End Sub
-
-        Public Sub AddRange(columns As BandedGridColumn())
-            For Each c In columns
-                Add(c)
-            Next
         End Sub
     End Class
 
@@ -132,17 +126,11 @@ Namespace DevExpress.XtraGrid.Views.BandedGrid
     End Class
 
     Public Class GridBandCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GridBand)
+        Inherits DevExpress.Utils.RangeCollection(Of GridBand)
         Private ReadOnly _view As BandedGridView
 
         Friend Sub New(view As BandedGridView)
             _view = view
-        End Sub
-
-        Public Sub AddRange(bands As GridBand())
-            For Each b In bands
-                Add(b)
-            Next
         End Sub
 
         Public Function AddBand(caption As String) As GridBand

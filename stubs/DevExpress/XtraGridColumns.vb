@@ -117,13 +117,7 @@ Namespace DevExpress.XtraGrid
     End Class
 
     Public Class GridGroupSummaryItemCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GridGroupSummaryItem)
-
-        Public Sub AddRange(items As GridGroupSummaryItem())
-            For Each i In items
-                Add(i)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.RangeCollection(Of GridGroupSummaryItem)
     End Class
 
     ''' <summary>A node of the level tree (master-detail relations of the grid).</summary>
@@ -141,13 +135,7 @@ Namespace DevExpress.XtraGrid
     End Class
 
     Public Class GridLevelNodeCollection
-        Inherits System.Collections.ObjectModel.Collection(Of GridLevelNode)
-
-        Public Sub AddRange(nodes As GridLevelNode())
-            For Each n In nodes
-                Add(n)
-            Next
-        End Sub
+        Inherits DevExpress.Utils.RangeCollection(Of GridLevelNode)
     End Class
 
     Public Class ViewRepositoryCollection
