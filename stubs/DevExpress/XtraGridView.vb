@@ -1233,7 +1233,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If repo Is Nothing Then Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
             If value Is Nothing OrElse IsDBNull(value) Then Return repo.NullText
             Dim d = repo.GetDisplayValueByKeyValue(value)
-            Return If(d Is Nothing, Convert.ToString(value), Convert.ToString(d))
+            Return If(d Is Nothing, repo.NullText, Convert.ToString(d))
         End Function
 
         Public Overrides Function ParseFormattedValue(formattedValue As Object, cellStyle As DataGridViewCellStyle, formattedValueTypeConverter As TypeConverter, valueTypeConverter As TypeConverter) As Object
@@ -1271,8 +1271,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return MyBase.SetValue(rowIndex, value)
         End Function
 
+        ''' <summary>Not the text box cell's: Mono's would put its own text box in place of the EditType control.</summary>
         Public Overrides Sub InitializeEditingControl(rowIndex As Integer, initialFormattedValue As Object, dataGridViewCellStyle As DataGridViewCellStyle)
-            MyBase.InitializeEditingControl(rowIndex, initialFormattedValue, dataGridViewCellStyle)
             Dim ctl = TryCast(DataGridView.EditingControl, LookUpEditingControl)
             If ctl Is Nothing Then Return
             ctl.Load(Repository, GetValue(rowIndex))

@@ -433,4 +433,32 @@ Public Class BsktTests
             frmMain.AskNumber = hoi
         End Try
     End Sub
+
+    ' ------------------------------------------------------------------ issue 22: look-up cells
+
+    <Fact>
+    Public Sub RoomDialog_LocationCell_DropsDownRooms_ChoiceWritesKey()
+        Dim f = MoPhanPhong()
+        Dim shown = "", items = ""
+        OnDialog(Of frmESS_ToChucThi_XetTuyen_ChonPhong)(
+            Sub(d)
+                Dim g = d.grcDanhSach.Controls.OfType(Of DataGridView).First()
+                g.CurrentCell = g.Rows(0).Cells("GridColumn3")
+                shown = g.CurrentCell.FormattedValue
+                g.BeginEdit(True)
+                Dim cmb = TryCast(g.EditingControl, ComboBox)
+                If cmb IsNot Nothing Then
+                    items = String.Join(",", cmb.Items.Cast(Of DataRowView).Select(Function(r) cmb.GetItemText(r)))
+                    cmb.SelectedIndex = 1
+                End If
+                g.EndEdit()
+                d.cmdChon.PerformClick()
+                If d.Visible Then d.Close()
+            End Sub)
+        f.btnChiaPhongTheoTichPhong.PerformClick()
+        Pump()
+        Assert.Equal("[Chọn địa điểm thi]", shown)
+        Assert.Equal("P101,P202", items)
+        Assert.Equal("P 1:3:2", String.Join(";", PhongCua(1).Rows.Cast(Of DataRow).Select(Function(r) r("Ten_phong") & ":" & r("Si_so") & ":" & r("ID_phong"))))
+    End Sub
 End Class
