@@ -89,7 +89,6 @@ Public Class frmMain
         AddScreen(mnuThi, "DANH SÁCH THÍ SINH THEO NHÓM THI (điểm thi)", Sub() Call New frmTS_DanhSachThiSinh_DotThi_TongHop().Show())
         AddScreen(mnuThi, "TỔ CHỨC THI MÔN THI", Sub() Call New frmTS_ToChucThiTheoMonThi().Show())
         AddScreen(mnuThi, "TỔ CHỨC THI MÔN THI - ĐÓNG TÚI", Sub() Call New frmTS_ToChucThiTheoMonThi_DongTui_ThuCong().Show())
-        AddScreen(mnuThi, "Nhập số lượng", Sub() frmESS_ChonPhong_DongTui.MoVoiPhongThi_MonThi())
     End Sub
 
 End Class

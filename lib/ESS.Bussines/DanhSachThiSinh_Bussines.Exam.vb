@@ -269,19 +269,5 @@ Namespace ESS.Bussines
         End Function
 #End Region
 
-        ''' <summary>The organised subject exams of every sitting, newest first: ID_thi_TS and a caption (Ten).</summary>
-        Public Function Load_DanhSachToChucThi() As DataTable
-            Return Table("SELECT t.ID_thi_TS, CONCAT(m.Ten_mon, N' - ', he.Ten_he, N' ', t.Nam_tuyen_sinh, N' - đợt thi ', t.Dot_thi) AS Ten" &
-                         " FROM TS_ToChucThi t INNER JOIN TS_MonThi m ON m.ID = t.ID_mon LEFT JOIN dmHe he ON he.ID_he = t.ID_he" &
-                         " ORDER BY t.Nam_tuyen_sinh DESC, t.Dot_thi, m.Ten_mon")
-        End Function
-
-        ''' <summary>The rooms of one subject's exam: ID_phong_thi, Ten_phong, So_thi_sinh.</summary>
-        Public Function Load_DanhSachPhongThi_ToChucThi(ByVal ID_thi_TS As Integer) As DataTable
-            Return Table("SELECT p.ID_phong_thi, p.Ten_phong, COUNT(*) AS So_thi_sinh FROM TS_ToChucThiChiTiet_GanPhong g" &
-                         " INNER JOIN TS_ToChucThi_PhongThi p ON p.ID_phong_thi = g.ID_phong_thi WHERE g.ID_thi_TS = @ID_thi_TS" &
-                         " GROUP BY p.ID_phong_thi, p.Ten_phong ORDER BY p.Ten_phong", P("@ID_thi_TS", ID_thi_TS, SqlDbType.Int))
-        End Function
-
     End Class
 End Namespace

@@ -301,16 +301,129 @@ Public Class BsktTests
             Assert.Contains(t, all)
         Next
     End Sub
-    <Fact>
-    Public Sub PacketScreen_OpensFromTheMainWindow()
+    ' ------------------------------------------------------------------ issue 23: packets
+
+    ''' <summary>
+    ''' Group KTH generated on the room screen (left open; P 1: candidates 1, 2 with BS-1, BS-2; P 2: 3 with
+    ''' BS-3), then the packet screen as the main window opens it, on round 1, exam round 1.
+    ''' </summary>
+    Private Function MoDongTui() As frmESS_ToChucThiDongTui_BSKT
+        Dim p = MoPhanPhong()
+        ChiaPhong(p, "2")
+        Connect.Execute("UPDATE BSKT_DotThi_Phong SET Ngay_thi = '2024-08-15'")
+        ChiaTuDong(p, "BS-")
+        p.btnGenToChuThi.PerformClick()
         Using frm As New frmMain()
             frm.mnuBSKT.DropDownItems.Cast(Of ToolStripItem).First(Function(x) x.Text = "TỔ CHỨC THI BỔ SUNG KIẾN THỨC - ĐÓNG TÚI").PerformClick()
         End Using
-        Pump()
         Dim f = Application.OpenForms.OfType(Of frmESS_ToChucThiDongTui_BSKT).Single()
-        Assert.True(f.Visible)
-        Assert.Equal("Đóng túi thi", f.cmdDong_tui.Text)
-        Assert.Empty(mMessages)
+        f.cmbID_he.SelectedValue = 2
+        Pump()
+        Return f
+    End Function
+
+    Private Shared Function Tui() As String
+        Return String.Join(",", Q("SELECT ID_thi_sinh, Tui_so, So_phach FROM BSKT_ToChucThiChiTiet ORDER BY ID_thi_sinh").Rows.Cast(Of DataRow).Select(Function(r) r(0) & ":" & r(1) & ":" & r(2)))
+    End Function
+
+    <Fact>
+    Public Sub DongTui_Job1_ExamsRoomsCandidatesOfTickedRooms_TickAll()
+        Dim f = MoDongTui()
+        Assert.Equal("1:KTH:Kinh tế học:1:Tự luận", String.Join(";", CType(f.grvDanhSach.DataSource, DataView).Cast(Of DataRowView).Select(Function(r) r("STT") & ":" & r("Ky_hieu") & ":" & r("Ten_mon") & ":" & r("Dot_thi") & ":" & r("Ten_hinh_thuc"))))
+        Assert.Equal("P 1:P101:2,P 2:P202:1", String.Join(",", Enumerable.Range(0, 2).Select(Function(i) f.grvDanhSachPhong.GetRowCellValue(i, "Ten_phong") & ":" & f.grvDanhSachPhong.GetRowCellValue(i, "So_phong") & ":" & f.grvDanhSachPhong.GetRowCellValue(i, "So_sv_da_chia"))))
+        Assert.Equal(0, f.grvDanhSachChiTiet.RowCount)
+        f.grvDanhSachPhong.SetRowCellValue(1, "Chon", True)
+        Assert.Equal("HS03:Hoàng Văn Em:Quản trị kinh doanh:P 2:BS-3", String.Join(":", {"Ma_ho_so", "Ho_ten", "Chuyen_nganh", "Ten_phong", "So_bao_danh"}.Select(Function(c) f.grvDanhSachChiTiet.GetRowCellValue(0, c))))
+        Assert.Equal("Tổng số SV: 1", f.labelTong_sv.Text)
+        f.chkChonTatCaPhong.Checked = True
+        f.chkChonTatCaSinhVien.Checked = True
+        Assert.Equal("HS01,HS02,HS03", Cot(f.grvDanhSachChiTiet, "Ma_ho_so"))
+        Assert.Equal("True,True,True", Cot(f.grvDanhSachChiTiet, "Chon"))
+        Assert.Equal("Tổng số SV: 3", f.labelTong_sv.Text)
+        f.chkChonTatCaMon.Checked = True
+        Assert.Equal("True", Cot(f.grvDanhSach, "Chon"))
+        Assert.Equal("1", f.cmbTui_thi.Text)
+        f.cmbDot_thi.SelectedIndex = 1
+        Assert.Equal(0, f.grvDanhSach.RowCount)
+    End Sub
+
+    <Fact>
+    Public Sub DongTui_Job2_PackTicked_CodesRunOnFromTheExamsHighest()
+        Dim f = MoDongTui()
+        Connect.Execute("UPDATE BSKT_ToChucThiChiTiet SET Tui_so = 5, So_phach = '041' WHERE ID_thi_sinh = 3")
+        f.chkChonTatCaPhong.Checked = True
+        Assert.Equal({"5", "6"}, f.cmbTui_thi.Items.Cast(Of Object).Select(Function(x) x.ToString).ToArray())
+        f.cmdDong_tui.PerformClick()
+        Assert.Contains("Chưa chọn thí sinh nào", mMessages)
+        f.grvDanhSachChiTiet.SetRowCellValue(0, "Chon", True)
+        f.grvDanhSachChiTiet.SetRowCellValue(1, "Chon", True)
+        f.cmbTui_thi.Text = "2"
+        f.cmdDong_tui.PerformClick()
+        Assert.Equal("1:2:042,2:2:043,3:5:041", Tui())
+        Assert.Equal("042,043,041", Cot(f.grvDanhSachChiTiet, "So_phach"))
+        Assert.Equal("6", f.cmbTui_thi.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DongTui_Job3_PackAQuantityPerTickedRoom_ThroughTheRoomsDialog()
+        Dim f = MoDongTui()
+        f.cmdDongTuiTheoSoLuongPhong.PerformClick()
+        Assert.Contains("Chưa chọn phòng nào", mMessages)
+        Connect.Execute("UPDATE BSKT_ToChucThiChiTiet SET Tui_so = 1, So_phach = '001' WHERE ID_thi_sinh = 1")
+        f.chkChonTatCaPhong.Checked = True
+        OnDialog(Of frmESS_ChonPhong_DongTui)(
+            Sub(d)
+                Assert.Equal("P 1,P 2", Cot(d.grvDanhSach, "Ten_phong"))
+                d.grvDanhSach.SetRowCellValue(0, "So_luong", 1)
+                d.cmdSave.PerformClick()
+                d.grvDanhSach.SetRowCellValue(1, "So_luong", 5)
+                d.cmdSave.PerformClick()
+            End Sub)
+        f.cmdDongTuiTheoSoLuongPhong.PerformClick()
+        ' P 1 gives its one unpacked candidate (2), P 2 all it has (3), into the next packet.
+        Assert.Contains("Vui lòng nhập đầy đủ số lượng", mMessages)
+        Assert.Equal("1:1:001,2:2:002,3:2:003", Tui())
+    End Sub
+
+    <Fact>
+    Public Sub DongTui_Job4_DeleteAPacketAfterYes_ThenTheRoomScreenWithdraws()
+        Dim f = MoDongTui()
+        f.chkChonTatCaPhong.Checked = True
+        f.chkChonTatCaSinhVien.Checked = True
+        f.cmdDong_tui.PerformClick()
+        Dim p = Application.OpenForms.OfType(Of frmESS_ToChucThi_PhanPhong_BSKT).Single()
+        p.btnThuHoiLaiToChucThi.PerformClick()
+        Pump()
+        Assert.Contains(mMessages, Function(m) m.StartsWith("Môn Kinh tế học đã đóng túi lập phách"))
+        f.cmbTui_thi.Text = "1"
+        mAnswer = MsgBoxResult.No
+        f.cmdXoaDongTui.PerformClick()
+        Assert.Equal("1:1:001,2:1:002,3:1:003", Tui())
+        mAnswer = MsgBoxResult.Yes
+        f.cmdXoaDongTui.PerformClick()
+        Assert.Equal(2, mMessages.Where(Function(m) m = "Xóa túi thi số 1?").Count)
+        Assert.Equal("1::,2::,3::", Tui())
+        Assert.Equal(",,", Cot(f.grvDanhSachChiTiet, "Tui_so"))
+        p.btnThuHoiLaiToChucThi.PerformClick()
+        Pump()
+        Assert.Equal(0, Q("SELECT COUNT(*) FROM BSKT_ToChucThi").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub DongTui_Job5_PrintThePacketsMarkSheetAndSbdTable()
+        Dim f = MoDongTui()
+        f.chkChonTatCaPhong.Checked = True
+        f.chkChonTatCaSinhVien.Checked = True
+        f.cmdDong_tui.PerformClick()
+        f.cmbTui_thi.Text = "1"
+        f.cmdPrint_PhieuChamThi_SoPhach.PerformClick()
+        Dim rpt = Previews().Single()
+        ' Three codes in two halves: 001, 002 on the left, 003 on the right.
+        Assert.Equal("1:001:3:003,2:002::", String.Join(",", ReportRows(rpt).Rows.Cast(Of DataRow).Select(Function(r) r("P11") & ":" & r("P12") & ":" & r("P21") & ":" & r("P22"))))
+        Assert.Equal("Túi số: 1", CType(Member(rpt, "Tieu_de2"), DevExpress.XtraReports.UI.XRLabel).Text)
+        f.cmdPrint_BangDoiChieuSBD_Phach.PerformClick()
+        rpt = Previews().Single()
+        Assert.Equal("BS-1:001:Lê Văn:Cường,BS-2:002:Phạm Thị:Dung,BS-3:003:Hoàng Văn:Em", String.Join(",", ReportRows(rpt).Rows.Cast(Of DataRow).Select(Function(r) r("So_bao_danh") & ":" & r("So_phach") & ":" & r("Ho_dem") & ":" & r("Ten"))))
     End Sub
 
     ' ------------------------------------------------------------------ issue 16: candidates and courses

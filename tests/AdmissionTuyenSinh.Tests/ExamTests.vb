@@ -1,7 +1,7 @@
-' The exam-organisation screen (frmTS_ToChucThiTheoMonThi), the exam-packets screen
-' (frmTS_ToChucThiTheoMonThi_DongTui_ThuCong) and the rooms dialog (frmESS_ChonPhong_DongTui): one test
-' per job, through the forms as the program opens them, each on a fresh database holding a sitting
-' with two subjects, three rooms (5, 4 and 3 candidates) and candidates with photos as files.
+' The exam-organisation screen (frmTS_ToChucThiTheoMonThi) and the exam-packets screen
+' (frmTS_ToChucThiTheoMonThi_DongTui_ThuCong): one test per job, through the forms as the program opens
+' them, each on a fresh database holding a sitting with two subjects, three rooms (5, 4 and 3
+' candidates) and candidates with photos as files.
 Imports System.IO
 Imports System.Reflection
 Imports ESSConnect
@@ -462,27 +462,6 @@ Public Class ExamTests
         Dim sizes = Packets().Rows.Cast(Of DataRow).GroupBy(Function(r) CInt(r("Tui_so"))).OrderBy(Function(g) g.Key).ToList()
         Assert.Equal({4, 5, 6}, sizes.Select(Function(g) g.Key).ToArray())
         Assert.Equal({5, 5, 2}, sizes.Select(Function(g) g.Count()).ToArray())
-    End Sub
-
-    ' ------------------------------------------------------------------ frmESS_ChonPhong_DongTui
-
-    <Fact>
-    Public Sub ChonPhong_Job7_QuantityPerRoom_ConfirmsWithTag1_AndAsksForEmptyOnes()
-        ToChucThi(1, 1, 2).Close()
-        Dim dt = New ESS.Bussines.DanhSachThiSinh_Bussines().Load_DanhSachPhongThi_ToChucThi(Scalar("SELECT ID_thi_TS FROM TS_ToChucThi"))
-        Dim frm = Open(New frmESS_ChonPhong_DongTui(dt))
-        Dim grv = View(frm, "grcDanhSach")
-        Assert.Equal(2, grv.RowCount)
-        Assert.Equal("P101", grv.GetDataRow(0)("Ten_phong"))
-        grv.SetRowCellValue(0, "So_luong", 3)
-        Click(frm, "cmdSave")
-        Assert.Contains("Vui lòng nhập đầy đủ số lượng", mMessages)
-        Assert.Null(frm.Tag)
-        grv.SetRowCellValue(1, "So_luong", 0)
-        Click(frm, "cmdSave")
-        Assert.Equal(1, CInt(frm.Tag))
-        Assert.Equal(3, CInt(dt.Rows(0)("So_luong")))
-        Assert.Equal(0, CInt(dt.Rows(1)("So_luong")))
     End Sub
 
 End Class
