@@ -47,6 +47,7 @@ Partial Class frmESS_ToChucThiDongTui_BSKT
         Try
             grcDanhSachPhong.DataSource = Nothing
             grcDanhSachChiTiet.DataSource = Nothing
+            labelTong_sv.Text = "Tổng số SV: 0"
             If cmbID_dot_tuyen.SelectedValue Is Nothing OrElse Not IsNumeric(cmbDot_thi.Text) Then
                 grcDanhSach.DataSource = Nothing
                 Exit Sub

@@ -345,6 +345,7 @@ Public Class BsktTests
         Assert.Equal("1", f.cmbTui_thi.Text)
         f.cmbDot_thi.SelectedIndex = 1
         Assert.Equal(0, f.grvDanhSach.RowCount)
+        Assert.Equal("Tổng số SV: 0", f.labelTong_sv.Text)
     End Sub
 
     <Fact>
