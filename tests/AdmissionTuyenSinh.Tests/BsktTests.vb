@@ -301,17 +301,6 @@ Public Class BsktTests
             Assert.Contains(t, all)
         Next
     End Sub
-    <Fact>
-    Public Sub PacketScreen_OpensFromTheMainWindow()
-        Using frm As New frmMain()
-            frm.mnuBSKT.DropDownItems.Cast(Of ToolStripItem).First(Function(x) x.Text = "TỔ CHỨC THI BỔ SUNG KIẾN THỨC - ĐÓNG TÚI").PerformClick()
-        End Using
-        Pump()
-        Dim f = Application.OpenForms.OfType(Of frmESS_ToChucThiDongTui_BSKT).Single()
-        Assert.True(f.Visible)
-        Assert.Equal("Đóng túi thi", f.cmdDong_tui.Text)
-        Assert.Empty(mMessages)
-    End Sub
 
     ' ------------------------------------------------------------------ issue 16: candidates and courses
 

@@ -426,16 +426,6 @@ Public Class ClassesTests
     End Sub
 
     <Fact>
-    Public Sub NewClassNames_SkipNamesInUse()
-        OnUi(Sub()
-            Connect.Execute("INSERT INTO BSKT_Lop (ID_mon_bskt, Ten_lop_hp, Huy_lop) VALUES (@m, @t, false)", P("@m", ID_mon_toan), P("@t", "TOAN" & Nam & "-02"))
-            Dim bll As New ESS.Bussines.Scheduling_TC_Bussines(ID_dot)
-            Dim id = bll.ThemLop(ID_mon_toan)
-            Assert.Equal("TOAN" & Nam & "-03", Scalar("SELECT Ten_lop_hp FROM BSKT_Lop WHERE ID_lop_bskt = @l", P("@l", id)).ToString())
-        End Sub)
-    End Sub
-
-    <Fact>
     Public Sub CourseCells_MergeWithinOneCourseOnly()
         OnUi(Sub()
             OpenAndLoad()

@@ -52,10 +52,6 @@ Public MustInherit Class QuotaTestBase
 
     ' ------------------------------------------------------------------ helpers
 
-    Protected Shared Sub SetField(frm As Form, name As String, value As Object)
-        frm.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, value)
-    End Sub
-
     Protected Shared Function Combo(frm As Form, name As String) As ComboBox
         Return CType(Member(frm, name), ComboBox)
     End Function
@@ -133,23 +129,18 @@ Public MustInherit Class QuotaTestBase
         Return fileName
     End Function
 
-    ''' <summary>What the "..." button does once the user has picked the file: the sheet names, then the first sheet.</summary>
+    ''' <summary>Clicks the "..." button and picks the file in its open dialog.</summary>
     Protected Shared Sub PickFile(frm As Form, fileName As String)
-        SetField(frm, "xlsFileName", fileName)
-        Dim cmb = Combo(frm, "cmbChonFile")
-        SetField(frm, "Loader", False)
-        cmb.Items.Clear()
-        Dim cn As New ADODB.Connection()
-        cn.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & fileName & ";Extended Properties=""Excel 8.0;HDR=YES;""")
-        Dim rs = cn.OpenSchema(ADODB.SchemaEnum.adSchemaTables)
-        While Not rs.EOF
-            cmb.Items.Add(rs.Fields("TABLE_NAME").Value)
-            rs.MoveNext()
-        End While
-        rs.Close()
-        SetField(frm, "Loader", True)
-        cmb.SelectedIndex = 0
-        Application.DoEvents()
+        Dim dlg = Member(frm, "dlgOpenFile")
+        Dim field = Function(n As String) GetType(FileDialog).GetField(n, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dlg)
+        Dim tm As New Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                tm.Dispose()
+                                CType(field("fileNameComboBox"), ComboBox).Text = fileName
+                                CType(field("openSaveButton"), Button).PerformClick()
+                            End Sub
+        tm.Start()
+        Click(frm, "cmdFolder")
     End Sub
 End Class
 

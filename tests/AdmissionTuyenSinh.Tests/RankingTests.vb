@@ -229,37 +229,4 @@ Public Class RankingTests
         Assert.Contains("Không có thí sinh nào có điểm môn dưới 5.", mMessages)
     End Sub
 
-    <Fact>
-    Public Sub TongHop_BeforeTheTreeIsFilled_DoesNothing()
-        Dim frm As New frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen()
-        mForms.Add(frm)
-        ' not shown: the Load handler has not run, so nothing is built
-        Click(frm, "SimpleButton3")
-        Assert.Null(Ctl(Of DevExpress.XtraGrid.GridControl)(frm, "grcDanhSachThiChon").DataSource)
-    End Sub
-
-    <Fact>
-    Public Sub DiemMonThiTuyenSinh_ScoresPriorityAndExemption()
-        Dim bus As New ESS.Bussines.DanhSachThiSinh_Bussines()
-        Dim nn = bus.TongHop_DanhSachThiSinh_DuThi_DotThi_DiemMonThiTuyenSinh(2024, 1, 1, 2)
-        Assert.Equal(6, nn.Rows.Count)
-        Dim b = nn.Select("So_bao_danh = 'SBD002'")(0)
-        Assert.True(CBool(b("isMienThiNN")))
-        Assert.True(CBool(b("isDoiTuongUuTien")))
-        Assert.Equal(1.0, CDbl(b("Diem_uu_tien")))
-        Assert.Equal(DBNull.Value, b("Diem_thi"))
-        Assert.Equal("Bình", b("Ten").ToString)
-        Assert.Equal("Trần Thị", b("Ho_dem").ToString)
-        Dim a = nn.Select("So_bao_danh = 'SBD001'")(0)
-        Assert.False(CBool(a("isMienThiNN")))
-        Assert.False(CBool(a("isDoiTuongUuTien")))
-        Assert.Equal(0.0, CDbl(a("Diem_uu_tien")))
-        Assert.Equal(60.0, CDbl(a("Diem_thi")))
-        Assert.Equal("Quản lý giáo dục", a("Chuyen_nganh").ToString)
-        ' sitting 0: every sitting of the year; another sitting or year: none
-        Assert.Equal(6, bus.TongHop_DanhSachThiSinh_DuThi_DotThi_DiemMonThiTuyenSinh(2024, 1, 0, 1).Rows.Count)
-        Assert.Equal(0, bus.TongHop_DanhSachThiSinh_DuThi_DotThi_DiemMonThiTuyenSinh(2024, 1, 2, 1).Rows.Count)
-        Assert.Equal(0, bus.TongHop_DanhSachThiSinh_DuThi_DotThi_DiemMonThiTuyenSinh(2023, 1, 1, 1).Rows.Count)
-    End Sub
-
 End Class

@@ -468,13 +468,18 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
     <Fact>
     Public Sub CutoffRun_WithoutAType_ChangesNothing()
         CutoffsType6()
+        mForm.btnXetTuyen.PerformClick()
+        Application.DoEvents()
+        Dim before = Admitted(6)
+        Assert.Equal(4, before.Count)
+        mMessages.Clear()
         ' a bound combo takes -1 at the second setting
         mForm.cmbLoai_Tuyen.SelectedIndex = -1
         mForm.cmbLoai_Tuyen.SelectedIndex = -1
         Assert.Equal("", mForm.cmbLoai_Tuyen.Text)
         mForm.btnXetTuyen.PerformClick()
         Application.DoEvents()
-        Assert.Empty(Admitted(6))
+        Assert.Equal(before, Admitted(6))
         Assert.DoesNotContain("Bạn đã xét tuyển theo Điểm chuẩn xong!", mMessages)
     End Sub
 

@@ -1,9 +1,13 @@
 ' The start: the settings' user is loaded from the database and the main window opens with its menu.
 Public Class StartTests
+    Implements IClassFixture(Of TestDatabase)
+
+    Public Sub New(db As TestDatabase)
+        ESSConnect.Connect.ConnectionString = db.ConnectionString
+    End Sub
 
     <Fact>
     Public Sub Start_LoadsSettingsUserAndOpensMainWindow()
-        Dim db = TestDatabase.ForRun
         LoadUser("admin")
         Assert.True(gobjUser.UserID > 0)
         Assert.Equal("Quản trị hệ thống", gobjUser.FullName)
@@ -16,7 +20,6 @@ Public Class StartTests
 
     <Fact>
     Public Sub Start_UnknownUserIsRefused()
-        Dim db = TestDatabase.ForRun
         Assert.Throws(Of ApplicationException)(Sub() LoadUser("khong_co"))
     End Sub
 
@@ -26,7 +29,6 @@ Public Class StartTests
     ''' </summary>
     <Fact>
     Public Sub MainMenu_EveryEntryOpensItsScreenWithoutError()
-        Dim db = TestDatabase.ForRun
         LoadUser("admin")
         Dim opened As New List(Of String)
         Dim errors As New List(Of String)

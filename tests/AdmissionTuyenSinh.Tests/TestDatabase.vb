@@ -1,7 +1,6 @@
 ' A fresh admission database for tests, made by src/Database/create-db.sh (the same files as the
-' program's database) under a unique name, with ESSConnect.Connect pointed at it.
-'   TestDatabase.ForRun      one database shared by the whole test run (dropped when the run ends)
-'   Using db As New TestDatabase()   a database of its own (dropped on Dispose, which points Connect back)
+' program's database) under a unique name, with ESSConnect.Connect pointed at it; dropped on Dispose,
+' which points Connect back (a test class's own, or its fixture's: IClassFixture(Of TestDatabase)).
 Imports System.Diagnostics
 Imports System.IO
 Imports Npgsql
@@ -9,26 +8,9 @@ Imports Npgsql
 Public Class TestDatabase
     Implements IDisposable
 
-    Private Shared mForRun As TestDatabase
-    Private Shared ReadOnly mLock As New Object
-
     Public ReadOnly Property Name As String
     Public ReadOnly Property ConnectionString As String
     Private ReadOnly mPrevious As String
-
-    ''' <summary>The database shared by this test run; ESSConnect.Connect is pointed at it.</summary>
-    Public Shared ReadOnly Property ForRun As TestDatabase
-        Get
-            SyncLock mLock
-                If mForRun Is Nothing Then
-                    mForRun = New TestDatabase()
-                    AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() mForRun.Drop()
-                End If
-                ESSConnect.Connect.ConnectionString = mForRun.ConnectionString
-                Return mForRun
-            End SyncLock
-        End Get
-    End Property
 
     ''' <summary>Makes a new database and points ESSConnect.Connect at it.</summary>
     Public Sub New()
@@ -81,6 +63,6 @@ Public Class TestDatabase
     Public Sub Dispose() Implements IDisposable.Dispose
         Drop()
         ' Connect goes back to the database it named before this one.
-        If mForRun IsNot Me Then ESSConnect.Connect.ConnectionString = mPrevious
+        ESSConnect.Connect.ConnectionString = mPrevious
     End Sub
 End Class

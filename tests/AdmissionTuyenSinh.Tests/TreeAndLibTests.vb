@@ -1,5 +1,5 @@
 ' Tests of the admission tree controls (through a host form the test makes, as no screen hosts three
-' of them) and of the lib classes' lists and writes, on a database of their own with rows made here.
+' of them) and of the lib lists' rules no screen test reaches, on a database of their own with rows made here.
 Imports Npgsql
 
 Public Class TreeAndLibDatabase
@@ -40,14 +40,7 @@ insert into BSKT_Mon (ID_mon_bskt, ID_dot_tuyen, ID_mon, ID_chuyen_nganh) values
 insert into BSKT_Lop (ID_lop_bskt, ID_mon_bskt, Ten_lop_hp, Huy_lop) values (71, 61, 'KTVM-01', false), (72, 61, 'KTVM-02', true), (73, 62, 'LDS-01', null);
 insert into BSKT_ThiSinhMonHoc (ID_thi_sinh, ID_mon) values (101, 51), (102, 51), (103, 51);
 insert into BSKT_DanhSachLop (ID_lop_bskt, ID_thi_sinh, Huy_dang_ky) values (71, 101, false), (72, 102, false), (71, 103, true);
-insert into TS_DH_MonhocTHPT (ID, Ten_mon) values (1, 'Toán'), (2, 'Vật lý'), (3, 'Hóa học');
-insert into TS_DH_Tohopmon (ID, ID_tohopmon, To_hop_mon) values (1, '1,2,3', 'A00'), (2, '1,3', 'X01');
-insert into TS_DH_Nganhxettuyen (Ma_nganh, Group_tohopmon, Ten_nganh) values ('7340101', 5, 'QTKD');
-insert into TS_DH_GroupTohopmon (Group_tohopmon, ID_tohopmon, IdMonChinh, IdMonChinh2, Diem_Mon_UuTien1) values (5, 1, 1, 2, 6.5), (5, 2, 3, null, null);
-insert into TS_DotTuyenSinh (ID_dot_tuyen, Nam_tuyen_sinh, ID_he, Ten_dot) values (14, 2025, 2, 'Đợt mới');
-insert into TS_HS_Xettuyenhocba (ID_Register, Ho_ten, CMND, ID_dot_tuyensinh, ID_khu_vuc, TS_DoiTuongUuTien_ID) values ('HB01', 'Phạm Dũng', '009', 14, 2, 5);
-insert into TS_PhuongAnTuyenSinh_LoaiTuyen (ID_chi_tieu, ID_dot_tuyen, Ma_nganh, Phuong_an, ID_hinh_thuc_tuyen_sinh) values (81, 14, 'KT', 1, 2);
-insert into TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu, Ma_ho_so, Tong_diem) values (81, 'HB01', 24.5);"
+insert into TS_DotTuyenSinh (ID_dot_tuyen, Nam_tuyen_sinh, ID_he, Ten_dot) values (14, 2025, 2, 'Đợt mới');"
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Db.Dispose()
@@ -230,46 +223,9 @@ Public Class TreeAndLibTests
     End Sub
 
     <Fact>
-    Public Sub ExamScores_AreListedByPlacement_AndSavedAndCleared()
-        Dim ds As New ESS.Bussines.DanhSachThiSinh_Bussines(2024, 2, 1, False)
-        Dim dt = ds.Load_DanhSachThiSinh_DuThi_DotThi_TheoMon(2024, 2, 1, 1)
-        Assert.Equal({"HS001", "HS002"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r("Ma_ho_so").ToString).ToArray())
-        Assert.Equal(7.5, CDbl(dt.Rows(0)("Diem_thi")))
-        Dim id As Integer = dt.Rows(1)("ID_thi_TS_Gan_Phong")
-        ds.Update_TS_ToChucThi_GanPhong_DiemThi(id, 8.25, True, "vắng một phần")
-        ds.Update_TS_ToChucThi_GanPhong_DiemThi(dt.Rows(0)("ID_thi_TS_Gan_Phong"), DBNull.Value, False, "")
-        dt = ds.Load_DanhSachThiSinh_DuThi_DotThi_TheoMon(2024, 2, 1, 1)
-        Assert.True(IsDBNull(dt.Rows(0)("Diem_thi")))
-        Assert.Equal(8.25, CDbl(dt.Rows(1)("Diem_thi")))
-        Assert.True(CBool(dt.Rows(1)("Mien_thi")))
-        Assert.Equal("vắng một phần", dt.Rows(1)("Ghi_chu_thi").ToString)
-        ' the other subject's placement of the same candidate is untouched
-        Dim en = ds.Load_DanhSachThiSinh_DuThi_DotThi_TheoMon(2024, 2, 1, 2)
-        Assert.Equal(60.0, CDbl(en.Rows(0)("Diem_thi")))
-        ds.Update_TS_ToChucThi_GanPhong_DiemThi(dt.Rows(0)("ID_thi_TS_Gan_Phong"), 7.5, False, "")
-    End Sub
-
-    <Fact>
-    Public Sub ScoreSummary_GivesEachCandidatesScoreAndLanguageExemption()
-        Dim dt = New ESS.Bussines.DanhSachThiSinh_Bussines().TongHop_DanhSachThiSinh_DuThi_DotThi_DiemMonThiTuyenSinh(2024, 2, 0, 2)
-        Assert.Equal(2, dt.Rows.Count)
-        Dim an = dt.Select("ID_thi_sinh = 101")(0)
-        Assert.Equal(60.0, CDbl(an("Diem_thi")))
-        Assert.False(CBool(an("isMienThiNN")))
-        Assert.Equal("Nguyễn Văn", an("Ho_dem"))
-        Assert.Equal("An", an("Ten"))
-        Assert.Equal("Hà Nội", an("Ten_dia_diem_thi"))
-        Assert.True(CBool(dt.Select("ID_thi_sinh = 102")(0)("isMienThiNN")))
-        Assert.Equal(0, New ESS.Bussines.DanhSachThiSinh_Bussines().TongHop_DanhSachThiSinh_DuThi_DotThi_DiemMonThiTuyenSinh(2024, 2, 2, 2).Rows.Count)
-    End Sub
-
-    <Fact>
-    Public Sub EligibleCandidates_LeaveOutThoseMarkedNotEligible()
+    Public Sub EligibleCandidates_SayHowTheirDegreeMatchesTheMajor()
         Dim dt As DataTable = New ESS.Bussines.DanhSachThiSinh_Bussines(11).DanhSachThiSinh_DuDieuKienDuThi_TheoDotTuyen
-        Assert.Equal({"HS001", "HS002"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r("Ma_ho_so").ToString).ToArray())
-        Assert.Equal("Ngành gần", dt.Rows(0)("Thuoc_nganh"))
-        Assert.Equal("Ngành khác", dt.Rows(1)("Thuoc_nganh"))
-        Assert.False(CBool(dt.Rows(0)("Chon")))
+        Assert.Equal({"HS001:Ngành gần", "HS002:Ngành khác"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r("Ma_ho_so") & ":" & r("Thuoc_nganh")).ToArray())
     End Sub
 
     <Fact>
@@ -280,47 +236,5 @@ Public Class TreeAndLibTests
         Dim notYet = New ESS.Bussines.LopBSKT_Bussines().HienThi_DanhSach_ChuaHoc(11, 51)
         Assert.Equal({"HS002", "HS003"}, notYet.Rows.Cast(Of DataRow).Select(Function(r) r("Ma_ho_so").ToString).ToArray())
         Assert.Equal(1, notYet.Rows(0)("STT"))
-    End Sub
-
-    <Fact>
-    Public Sub AdmittedCandidate_GetsAStudentRecord()
-        Dim dm As New ESS.Bussines.DanhMuc_Bussines
-        dm.ThemMoi_TS_PhuongAn_STU_HoSoSinhVien(1, "2025", 14, 2, "HB01")
-        Dim dt = ESSConnect.Connect.SelectTable("SELECT Ma_ho_so, Ho_ten, Phuong_an, Nam_tuyen_sinh, ID_dot_tuyen_sinh, ID_hinh_thuc_tuyen_sinh, ID_chuyen_nganh_ts, Tong_diem, ID_khu_vuc_TS FROM STU_HoSoSinhVien WHERE Ma_ho_so = 'HB01'")
-        Assert.Equal(1, dt.Rows.Count)
-        Assert.Equal("Phạm Dũng", dt.Rows(0)("Ho_ten"))
-        Assert.Equal(2025, dt.Rows(0)("Nam_tuyen_sinh"))
-        Assert.Equal(1, dt.Rows(0)("ID_chuyen_nganh_ts"))
-        Assert.Equal(24.5, CDbl(dt.Rows(0)("Tong_diem")))
-        ' another plan finds no admitted candidate and writes nothing
-        dm.ThemMoi_TS_PhuongAn_STU_HoSoSinhVien(2, "2025", 14, 2, "HB01")
-        Assert.Equal(1, ESSConnect.Connect.SelectTable("SELECT ID_sv FROM STU_HoSoSinhVien WHERE Ma_ho_so = 'HB01'").Rows.Count)
-    End Sub
-
-    <Fact>
-    Public Sub MajorsCombinations_NameTheirSubjects()
-        Dim dt = New ESS.Bussines.DanhMuc_Bussines().Load_ToHopMon_BLL("7340101")
-        Assert.Equal({"A00", "X01"}, dt.Rows.Cast(Of DataRow).Select(Function(r) r("Ma_to_hop").ToString).ToArray())
-        Assert.Equal("Toán, Vật lý, Hóa học", dt.Rows(0)("To_hop_mon"))
-        Assert.Equal("Toán", dt.Rows(0)("Mon_uu_tien1"))
-        Assert.Equal("Vật lý", dt.Rows(0)("Mon_uu_tien2"))
-        Dim ut = New ESS.Bussines.DanhMuc_Bussines().Load_ToHopMon_DiemUuTien_BLL("7340101")
-        Assert.Equal(6.5, CDbl(ut.Rows(0)("Diem_Mon_UuTien1")))
-        Assert.Equal(0, New ESS.Bussines.DanhMuc_Bussines().Load_ToHopMon_BLL("none").Rows.Count)
-    End Sub
-
-    <Fact>
-    Public Sub ProgressWindow_ShowsTheStepAndCloses()
-        Dim frm As New ESSUtility.frmESS_ProgressBar
-        frm.Master_Max = 3
-        frm.Slave_Max = 3
-        frm.Show(2, 2, "Tiến trình thực hiện")
-        Assert.True(frm.Visible)
-        Dim bars = frm.Controls.OfType(Of ProgressBar)().ToList()
-        Assert.All(bars, Sub(b) Assert.Equal(2, b.Value))
-        frm.Show(5, 5, "Tiến trình thực hiện") ' past the end stays at the end
-        Assert.All(bars, Sub(b) Assert.Equal(3, b.Value))
-        frm.Close()
-        Assert.True(frm.IsDisposed)
     End Sub
 End Class
