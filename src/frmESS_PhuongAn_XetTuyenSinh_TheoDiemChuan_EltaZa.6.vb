@@ -550,17 +550,13 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                 dt_Detail.Rows(j)("Tong_diem") = dt_Detail.Rows(j)("Diem_uu_tien_khuvuc") + dt_Detail.Rows(j)("Diem_uu_tien_doituong") + Diem_Thanh_Phan
                                 If inDiemChuan <= dt_Detail.Rows(j)("Tong_diem") Then
                                     intSTTTT = intSTTTT + 1
-                                    strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt(i)("ID_chi_tieu") & ",N'" & dt_Detail.Rows(j)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "',1," _
-                                    & dt_Detail.Rows(j)("Diem") & "," _
-                                    & dt_Detail.Rows(j)("Diem_uu_tien_khuvuc") & "," _
-                                    & dt_Detail.Rows(j)("Diem_uu_tien_doituong") & "," _
-                                    & Math.Round((dt_Detail.Rows(j)("Tong_diem")), 2) & "," _
-                                    & dt_Detail.Rows(j)("Diem_chenh_to_hop") & ",N'" _
-                                    & dt_Detail.Rows(j)("To_hop_mon_1") & "','" _
-                                    & Str_Diem_thanh_phan & "')"
-                                    mclsDM.Execute(strSql)
-                                    strSql = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & intSTTTT & " WHERE ID_chi_tieu=" & dt(i)("ID_chi_tieu")
-                                    mclsDM.Execute(strSql)
+                                    ESSConnect.Connect.Execute("INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (@ID_chi_tieu,@Ma_ho_so,1,@Diem,@Diem_Uu_tien_khuvuc,@Diem_Uu_tien_doituong,@Tong_diem,@Diem_chenh_to_hop,@ID_to_hop_mon,@Diem_chi_tiet)",
+                                        New SqlParameter("@ID_chi_tieu", dt(i)("ID_chi_tieu")), New SqlParameter("@Ma_ho_so", dt_Detail.Rows(j)("Ma_ho_so").ToString.Trim), New SqlParameter("@Diem", dt_Detail.Rows(j)("Diem")),
+                                        New SqlParameter("@Diem_Uu_tien_khuvuc", dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")), New SqlParameter("@Diem_Uu_tien_doituong", dt_Detail.Rows(j)("Diem_uu_tien_doituong")),
+                                        New SqlParameter("@Tong_diem", Math.Round((dt_Detail.Rows(j)("Tong_diem")), 2)), New SqlParameter("@Diem_chenh_to_hop", dt_Detail.Rows(j)("Diem_chenh_to_hop")),
+                                        New SqlParameter("@ID_to_hop_mon", dt_Detail.Rows(j)("To_hop_mon_1")), New SqlParameter("@Diem_chi_tiet", Str_Diem_thanh_phan))
+                                    ESSConnect.Connect.Execute("UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=@So_thi_sinh_trung_tuyen WHERE ID_chi_tieu=@ID_chi_tieu",
+                                        New SqlParameter("@So_thi_sinh_trung_tuyen", intSTTTT), New SqlParameter("@ID_chi_tieu", dt(i)("ID_chi_tieu")))
                                 End If
                             Next
                         End If

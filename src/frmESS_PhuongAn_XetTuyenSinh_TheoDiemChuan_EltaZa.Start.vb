@@ -28,8 +28,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             If Loader = False Then Return
             If cmbNam_tuyen_sinh.Text.Trim = "" Then Return
             Dim Nam_tuyen_sinh As Integer = cmbNam_tuyen_sinh.Text.Trim
-            Dim strSQLSelect As String = "SELECT ID_dot_tuyen,Ten_dot FROM TS_DotTuyenSinh WHERE Type=1 AND Nam_tuyen_sinh=" & Nam_tuyen_sinh
-            Dim dtb As DataTable = mclsDM.LoadDanhMuc(strSQLSelect)
+            Dim dtb As DataTable = ESSConnect.Connect.SelectTable("SELECT ID_dot_tuyen,Ten_dot FROM TS_DotTuyenSinh WHERE Type=1 AND Nam_tuyen_sinh=@Nam_tuyen_sinh",
+                                                                 New SqlClient.SqlParameter("@Nam_tuyen_sinh", Nam_tuyen_sinh))
             FillCombo(cmbDot_tuyen, dtb)
         Catch ex As Exception
         End Try

@@ -93,12 +93,11 @@ Namespace ESS.Bussines
             For Each o In arrID_kh_mon
                 ids.Add(CInt(o).ToString())
             Next
-            If ids.Count = 0 Then ids.Add("0")
             Dim dt As DataTable = PlanSql.Table(
                 "SELECT a.ID_kh_mon, m.Ten_mon, ISNULL(m.Ly_thuyet, 0) AS Tong_so_ly_thuyet, ISNULL(m.Thuc_hanh, 0) AS Tong_so_thuc_hanh, " &
                 " ISNULL(a.So_tiet_ly_thuyet, 0) AS So_tiet_ly_thuyet, ISNULL(a.So_tiet_thuc_hanh, 0) AS So_tiet_thuc_hanh " &
                 "FROM BSKT_KeHoachMon a JOIN dmMonHoc m ON m.ID_mon = a.ID_mon " &
-                "WHERE a.ID_kh_mon IN (" & String.Join(",", ids) & ") ORDER BY m.Ten_mon")
+                "WHERE a.ID_kh_mon IN (SELECT ID_ FROM dbo.SplitString(@ID_kh_mons, ',')) ORDER BY m.Ten_mon", PlanSql.P("@ID_kh_mons", String.Join(",", ids)))
             Dim dtKQ As New DataTable
             dtKQ.Columns.Add("STT_mon", GetType(Integer))
             dtKQ.Columns.Add("ID_kh_mon", GetType(Integer))
