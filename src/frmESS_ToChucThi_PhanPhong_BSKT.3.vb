@@ -43,25 +43,23 @@ Partial Public Class frmESS_ToChucThi_PhanPhong_BSKT
                     End Select
 
                     ' For example, a 07:30 start with 3 credits gives 90 minutes, so the end is
-                    ' 09:00, saved as "090000". The room list holds the times as time of day
-                    ' (dbo.ConvertToTimeSpan), so they are read through their text and written back
-                    ' as a time of day.
-                    grvDanhSachPhong.SetFocusedRowCellValue("Gio_ket_thuc_code", CDate(e.Value.ToString).AddMinutes(Thoi_gian_lam_bai).TimeOfDay)
+                    ' 09:00, saved as "090000".
+                    grvDanhSachPhong.SetFocusedRowCellValue("Gio_ket_thuc_code", CDate(e.Value).AddMinutes(Thoi_gian_lam_bai))
 
                     ' Times are saved as HHmmss text only. A start of 23:30 plus 90 minutes saves
                     ' "010000", with the day change lost.
                     Dim str As String = "UPDATE BSKT_DotThi_Phong SET Gio_ket_thuc_code = N'{0}'  WHERE ID_dot_thi_phong= {1}"
-                    Dim strUpdate As String = String.Format(str, CDate(e.Value.ToString).AddMinutes(Thoi_gian_lam_bai).ToString("HHmmss"), ID_dot_thi_phong)
+                    Dim strUpdate As String = String.Format(str, CDate(e.Value).AddMinutes(Thoi_gian_lam_bai).ToString("HHmmss"), ID_dot_thi_phong)
                     Connect.Execute(strUpdate)
 
                     Dim strUpd As String = "UPDATE BSKT_DotThi_Phong SET Gio_bat_dau_code = N'{0}'  WHERE ID_dot_thi_phong= {1}"
-                    Dim upd As String = String.Format(strUpd, CDate(e.Value.ToString).ToString("HHmmss"), ID_dot_thi_phong)
+                    Dim upd As String = String.Format(strUpd, CDate(e.Value).ToString("HHmmss"), ID_dot_thi_phong)
                     Connect.Execute(upd)
 
                 Else
                     If e.Column.FieldName = "Gio_ket_thuc_code" Then
                         Dim str As String = "UPDATE BSKT_DotThi_Phong SET Gio_ket_thuc_code = N'{0}'  WHERE ID_dot_thi_phong= {1}"
-                        Dim strUpdate As String = String.Format(str, CDate(e.Value.ToString).ToString("HHmmss"), ID_dot_thi_phong)
+                        Dim strUpdate As String = String.Format(str, CDate(e.Value).ToString("HHmmss"), ID_dot_thi_phong)
                         Connect.Execute(strUpdate)
                     Else
                         If e.Column.FieldName = "ID_can_bo_coi_thi1" Then

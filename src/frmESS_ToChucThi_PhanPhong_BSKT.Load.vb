@@ -20,10 +20,6 @@ Partial Public Class frmESS_ToChucThi_PhanPhong_BSKT
             lueHinhThucThi.DataSource = Connect.SelectTable("SELECT ID_hinh_thuc, Ten_hinh_thuc FROM dmHinhThucThi ORDER BY ID_hinh_thuc")
             lueGiao_vien.DataSource = Connect.SelectTable("SELECT ID_cb, Ma_cb, Ho_ten FROM PLAN_GiaoVien ORDER BY Ho_ten")
             If cmbDot_thi.SelectedIndex < 0 AndAlso cmbDot_thi.Items.Count > 0 Then cmbDot_thi.SelectedIndex = 0
-            ' The room list reads its start and end times as time of day (dbo.ConvertToTimeSpan):
-            ' shown as hours and minutes, the pattern a time of day takes.
-            GridColumn6.DisplayFormat.FormatString = "hh\:mm"
-            GridColumn11.DisplayFormat.FormatString = "hh\:mm"
             Loader = True
             LoadDotTuyen()
         Catch ex As Exception

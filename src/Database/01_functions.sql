@@ -18,10 +18,11 @@ create function dbo.Get_ID_ToHop(code text) returns int language sql stable as $
     select ID from dbo.TS_DH_Tohopmon where To_hop_mon = trim(code)::citext order by ID limit 1
 $$;
 
--- 'HHmmss' code (Gio_bat_dau_code / Gio_ket_thuc_code) -> time of day.
-create function dbo.ConvertToTimeSpan(code text) returns time language sql immutable as $$
+-- 'HHmmss' code (Gio_bat_dau_code / Gio_ket_thuc_code) -> a date-time on SQL Server's day 0, 1900-01-01
+-- (the value the screens' HH:mm time editors take).
+create function dbo.ConvertToTimeSpan(code text) returns timestamp language sql immutable as $$
     select case when coalesce(trim(code), '') = '' then null
-                else make_time(substr(lpad(trim(code), 6, '0'), 1, 2)::int,
+                else date '1900-01-01' + make_time(substr(lpad(trim(code), 6, '0'), 1, 2)::int,
                                substr(lpad(trim(code), 6, '0'), 3, 2)::int,
                                substr(lpad(trim(code), 6, '0'), 5, 2)::int) end
 $$;

@@ -192,7 +192,7 @@ Public Class BsktTests
         Dim g = f.grvDanhSachPhong
         g.FocusedRowHandle = 0
         g.SetRowCellValue(0, "Ngay_thi", New Date(2024, 8, 15))
-        g.SetRowCellValue(0, "Gio_bat_dau_code", New TimeSpan(7, 30, 0))
+        g.SetRowCellValue(0, "Gio_bat_dau_code", #7:30:00 AM#)
         g.SetRowCellValue(0, "ID_can_bo_coi_thi1", 1)
         g.SetRowCellValue(0, "ID_can_bo_coi_thi2", 2)
         Pump()
@@ -201,9 +201,9 @@ Public Class BsktTests
         Assert.Equal(New Date(2024, 8, 15), r("Ngay_thi"))
         ' 3 credits: 90 minutes.
         Assert.Equal("073000-090000", r("Gio_bat_dau_code") & "-" & r("Gio_ket_thuc_code"))
-        Assert.Equal(New TimeSpan(9, 0, 0), g.GetRowCellValue(0, "Gio_ket_thuc_code"))
+        Assert.Equal("09:00", g.GetRowCellDisplayText(0, "Gio_ket_thuc_code"))
         Assert.Equal("1:2", r("ID_can_bo_coi_thi1") & ":" & r("ID_can_bo_coi_thi2"))
-        g.SetRowCellValue(0, "Gio_ket_thuc_code", New TimeSpan(10, 15, 0))
+        g.SetRowCellValue(0, "Gio_ket_thuc_code", #10:15:00 AM#)
         Assert.Equal("101500", PhongCua(1).Rows(0)("Gio_ket_thuc_code"))
         g.SetRowCellValue(0, "Ngay_thi", DBNull.Value)
         Assert.True(IsDBNull(PhongCua(1).Rows(0)("Ngay_thi")))
