@@ -23,16 +23,7 @@ Public Class frmLapKeHoachNamCreate
     Public Property Nam_hoc As String = ""
 
     Public Sub New()
-        Me.Text = "TẠO KẾ HOẠCH NĂM"
-        Me.Name = "frmLapKeHoachNamCreate"
-        Me.FormBorderStyle = FormBorderStyle.FixedDialog
-        Me.StartPosition = FormStartPosition.CenterParent
-        Me.MaximizeBox = False : Me.MinimizeBox = False
-        Me.ClientSize = New Size(400, 205)
-        Me.Controls.Add(New Label With {.Text = "Năm tuyển sinh", .Location = New Point(12, 18), .AutoSize = True})
-        Me.Controls.Add(New Label With {.Text = "Đợt tuyển (*)", .Location = New Point(12, 53), .AutoSize = True})
-        Me.Controls.Add(New Label With {.Text = "Từ ngày", .Location = New Point(12, 88), .AutoSize = True})
-        Me.Controls.Add(New Label With {.Text = "Số tuần", .Location = New Point(12, 123), .AutoSize = True})
+        KhungHopThoai(Me, "TẠO KẾ HOẠCH NĂM", New Size(400, 205), "Năm tuyển sinh", "Đợt tuyển (*)", "Từ ngày", "Số tuần")
         Me.Controls.AddRange(New Control() {cmbNam, cmbID_dot_tuyen, dtpTu_ngay, nudSo_tuan, cmdSave, cmdExit})
         Me.AcceptButton = cmdSave
         Me.CancelButton = cmdExit

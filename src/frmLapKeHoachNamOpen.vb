@@ -23,15 +23,7 @@ Public Class frmLapKeHoachNamOpen
     Public Property ID_kh As Integer = 0
 
     Public Sub New()
-        Me.Text = "MỞ KẾ HOẠCH NĂM"
-        Me.Name = "frmLapKeHoachNamOpen"
-        Me.FormBorderStyle = FormBorderStyle.FixedDialog
-        Me.StartPosition = FormStartPosition.CenterParent
-        Me.MaximizeBox = False : Me.MinimizeBox = False
-        Me.ClientSize = New Size(450, 170)
-        Me.Controls.Add(New Label With {.Text = "Năm tuyển sinh", .Location = New Point(12, 18), .AutoSize = True})
-        Me.Controls.Add(New Label With {.Text = "Đợt tuyển (*)", .Location = New Point(12, 53), .AutoSize = True})
-        Me.Controls.Add(New Label With {.Text = "Chuyên ngành", .Location = New Point(12, 88), .AutoSize = True})
+        KhungHopThoai(Me, "MỞ KẾ HOẠCH NĂM", New Size(450, 170), "Năm tuyển sinh", "Đợt tuyển (*)", "Chuyên ngành")
         Me.Controls.AddRange(New Control() {cmbNam, cmbID_dot_tuyen, cmbID_chuyen_nganh, cmdOpen, cmdExit})
         Me.AcceptButton = cmdOpen
         Me.CancelButton = cmdExit

@@ -202,34 +202,25 @@ Partial Public Class frmMoLopVaPhanPhong
     End Sub
 
     Private Sub btnXoaNhieuLop_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnXoaNhieuLop.ItemClick
-        Dim ds As List(Of DataRow) = TickedLops()
-        If ds.Count = 0 Then
-            Thongbao("Bạn hãy tích chọn các lớp cần xóa", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-            Exit Sub
-        End If
-        If Thongbao("Bạn có chắc chắn muốn xóa " & ds.Count & " lớp đã chọn không?", MsgBoxStyle.YesNo, "Thông báo", ContentAlignment.MiddleCenter) <> MsgBoxResult.Yes Then Exit Sub
-        Try
-            For Each r As DataRow In ds
-                BSKT.XoaLop(CInt(r("ID_lop_bskt")))
-                SaveLog(ChucNang, LoaiSuKien.Xoa, gobjUser.UserName & " xóa lớp bskt " & r("Ten_lop_bskt").ToString() & " - ID " & r("ID_lop_bskt").ToString())
-            Next
-            LoadData()
-        Catch ex As Exception
-            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-        End Try
+        LopDaTich("xóa", LoaiSuKien.Xoa, AddressOf BSKT.XoaLop)
     End Sub
 
     Private Sub btnHuyLopTinChi_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnHuyLopTinChi.ItemClick
+        LopDaTich("hủy", LoaiSuKien.Sua, AddressOf BSKT.HuyLop)
+    End Sub
+
+    ''' <summary>Deletes or cancels (viec: "xóa" or "hủy") the ticked classes once the user agrees, logging each.</summary>
+    Private Sub LopDaTich(viec As String, loai As LoaiSuKien, lam As Action(Of Integer))
         Dim ds As List(Of DataRow) = TickedLops()
         If ds.Count = 0 Then
-            Thongbao("Bạn hãy tích chọn các lớp cần hủy", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+            Thongbao("Bạn hãy tích chọn các lớp cần " & viec, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             Exit Sub
         End If
-        If Thongbao("Bạn có chắc chắn muốn hủy " & ds.Count & " lớp đã chọn không?", MsgBoxStyle.YesNo, "Thông báo", ContentAlignment.MiddleCenter) <> MsgBoxResult.Yes Then Exit Sub
+        If Thongbao("Bạn có chắc chắn muốn " & viec & " " & ds.Count & " lớp đã chọn không?", MsgBoxStyle.YesNo, "Thông báo", ContentAlignment.MiddleCenter) <> MsgBoxResult.Yes Then Exit Sub
         Try
             For Each r As DataRow In ds
-                BSKT.HuyLop(CInt(r("ID_lop_bskt")))
-                SaveLog(ChucNang, LoaiSuKien.Sua, gobjUser.UserName & " hủy lớp bskt " & r("Ten_lop_bskt").ToString() & " - ID " & r("ID_lop_bskt").ToString())
+                lam(CInt(r("ID_lop_bskt")))
+                SaveLog(ChucNang, loai, gobjUser.UserName & " " & viec & " lớp bskt " & r("Ten_lop_bskt").ToString() & " - ID " & r("ID_lop_bskt").ToString())
             Next
             LoadData()
         Catch ex As Exception

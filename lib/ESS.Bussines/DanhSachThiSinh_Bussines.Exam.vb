@@ -53,19 +53,6 @@ Namespace ESS.Bussines
             Return prms
         End Function
 
-        ''' <summary>Adds Ho_dem (family and middle names) and Ten (the given name, the last word) from Ho_ten.</summary>
-        Private Shared Function TachHoTen(ByVal dt As DataTable) As DataTable
-            dt.Columns.Add("Ho_dem", GetType(String))
-            dt.Columns.Add("Ten", GetType(String))
-            For Each dr As DataRow In dt.Rows
-                Dim Ho_ten As String = dr("Ho_ten").ToString.Trim
-                Dim i As Integer = Ho_ten.LastIndexOf(" "c)
-                dr("Ten") = Ho_ten.Substring(i + 1)
-                dr("Ho_dem") = If(i > 0, Ho_ten.Substring(0, i), "")
-            Next
-            Return dt
-        End Function
-
 #Region "Rooms and candidates of a sitting"
         ''' <summary>
         ''' The exam rooms of a sitting with the number of its candidates: Chon, ID_phong_thi,
@@ -85,7 +72,7 @@ Namespace ESS.Bussines
             prms.Add(P("@Nam", Nam_tuyen_sinh, SqlDbType.Int))
             prms.Add(P("@ID_he", ID_he, SqlDbType.Int))
             prms.Add(P("@Dot_thi", Dot_thi, SqlDbType.Int))
-            Return TachHoTen(Table(SelectThiSinh & " FROM TS_ToChucThiChiTiet ct" & FromThiSinh &
+            Return AddHoDemTen(Table(SelectThiSinh & " FROM TS_ToChucThiChiTiet ct" & FromThiSinh &
                                    " WHERE ct.Nam_tuyen_sinh = @Nam AND ct.ID_he = @ID_he AND ct.Dot_thi = @Dot_thi" &
                                    " ORDER BY p.Ten_phong, ct.So_bao_danh", prms.ToArray))
         End Function
@@ -195,7 +182,7 @@ Namespace ESS.Bussines
 
         ''' <summary>The candidates placed in a subject's exam, with their rooms, packets and codes.</summary>
         Public Function Load_DanhSachThiSinh_DuThi_DotThi_TheoMonThi(ByVal Nam_tuyen_sinh As Integer, ByVal ID_he As Integer, ByVal Dot_thi As Integer, ByVal ID_mon As Integer) As DataTable
-            Return TachHoTen(Table(SelectThiSinh & SelectGanPhong & FromGanPhong & FromThiSinh & WhereMonThi &
+            Return AddHoDemTen(Table(SelectThiSinh & SelectGanPhong & FromGanPhong & FromThiSinh & WhereMonThi &
                                    " ORDER BY p.Ten_phong, ct.So_bao_danh", ThamSoMonThi(Nam_tuyen_sinh, ID_he, Dot_thi, ID_mon).ToArray))
         End Function
 

@@ -33,8 +33,8 @@ Namespace ESS.Bussines
         End Sub
 
         Public Function Load_KeHoachTuan_List(ByVal ID_kh As Integer) As DataTable
-            Return PlanSql.Table("SELECT ID_kh_tuan, ID_kh, Tuan_thu, Tu_ngay, Den_ngay FROM BSKT_KeHoachTuan WHERE ID_kh = @ID_kh ORDER BY Tuan_thu, Tu_ngay",
-                                 PlanSql.P("@ID_kh", ID_kh))
+            Return LibSql.Table("SELECT ID_kh_tuan, ID_kh, Tuan_thu, Tu_ngay, Den_ngay FROM BSKT_KeHoachTuan WHERE ID_kh = @ID_kh ORDER BY Tuan_thu, Tu_ngay",
+                                 LibSql.P("@ID_kh", ID_kh))
         End Function
 
         Public ReadOnly Property Count As Integer
@@ -49,27 +49,5 @@ Namespace ESS.Bussines
             End Get
         End Property
     End Class
-
-    ''' <summary>The parameterised SQL these plan classes send, through ESSConnect.Connect.</summary>
-    Friend Module PlanSql
-        ''' <summary>A parameter; give the type where the value may be DBNull, so that it reaches the server typed.</summary>
-        Public Function P(ByVal name As String, ByVal value As Object, Optional ByVal type As SqlDbType = SqlDbType.Variant) As SqlParameter
-            Dim prm As New SqlParameter(name, If(value, DBNull.Value))
-            If type <> SqlDbType.Variant Then prm.SqlDbType = type
-            Return prm
-        End Function
-
-        Public Function Table(ByVal sql As String, ByVal ParamArray params() As SqlParameter) As DataTable
-            Return ESSConnect.Connect.SelectTable(sql, params)
-        End Function
-
-        Public Sub Execute(ByVal sql As String, ByVal ParamArray params() As SqlParameter)
-            ESSConnect.Connect.Execute(sql, params)
-        End Sub
-
-        Public Function Scalar(ByVal sql As String, ByVal ParamArray params() As SqlParameter) As Object
-            Return ESSConnect.Connect.ExecuteScalar(sql, params)
-        End Function
-    End Module
 
 End Namespace

@@ -19,7 +19,7 @@ Namespace ESS.Bussines
 
         Public Sub New(ByVal ID_dot_tuyen As Integer)
             mID_dot_tuyen = ID_dot_tuyen
-            Dim o = PlanSql.Scalar("SELECT MAX(ID_kh) FROM BSKT_KeHoachNam WHERE ID_dot_tuyen = @ID_dot_tuyen", PlanSql.P("@ID_dot_tuyen", ID_dot_tuyen))
+            Dim o = LibSql.Scalar("SELECT MAX(ID_kh) FROM BSKT_KeHoachNam WHERE ID_dot_tuyen = @ID_dot_tuyen", LibSql.P("@ID_dot_tuyen", ID_dot_tuyen))
             If o IsNot Nothing AndAlso Not IsDBNull(o) Then mID_kh = CInt(o)
         End Sub
 
@@ -33,12 +33,12 @@ Namespace ESS.Bussines
         Public Property Khoa As Boolean
             Get
                 If mID_kh = 0 Then Return False
-                Dim o = PlanSql.Scalar("SELECT Khoa FROM BSKT_KeHoachNam WHERE ID_kh = @ID_kh", PlanSql.P("@ID_kh", mID_kh))
+                Dim o = LibSql.Scalar("SELECT Khoa FROM BSKT_KeHoachNam WHERE ID_kh = @ID_kh", LibSql.P("@ID_kh", mID_kh))
                 Return o IsNot Nothing AndAlso Not IsDBNull(o) AndAlso CBool(o)
             End Get
             Set(ByVal value As Boolean)
                 If mID_kh = 0 Then Throw New Exception("Chưa có kế hoạch cho đợt tuyển sinh này")
-                PlanSql.Execute("UPDATE BSKT_KeHoachNam SET Khoa = @Khoa WHERE ID_kh = @ID_kh", PlanSql.P("@Khoa", value), PlanSql.P("@ID_kh", mID_kh))
+                LibSql.Exec("UPDATE BSKT_KeHoachNam SET Khoa = @Khoa WHERE ID_kh = @ID_kh", LibSql.P("@Khoa", value), LibSql.P("@ID_kh", mID_kh))
             End Set
         End Property
 
@@ -51,7 +51,7 @@ Namespace ESS.Bussines
         ''' week holding the periods "LT" or "LT/TH".
         ''' </summary>
         Public Function Baocao_KehoachMon_Chitiet_new2(ByVal ID_kh As Integer) As DataTable
-            Dim dt As DataTable = PlanSql.Table(
+            Dim dt As DataTable = LibSql.Table(
                 "SELECT a.ID_kh_mon, a.ID_mon, m.Ky_hieu, m.Ten_mon, m.So_hoc_trinh, m.Ly_thuyet, m.Thuc_hanh, m.ID_bm AS ID_bo_mon, " &
                 " a.ID_he, a.ID_chuyen_nganh, cn.Chuyen_nganh, a.ID_cb, gv.Ma_cb, gv.Ho_ten, a.ID_phong AS ID_phong_hoc, p.So_phong, " &
                 " a.So_lop_LT, a.So_top, " &
@@ -62,7 +62,7 @@ Namespace ESS.Bussines
                 " LEFT JOIN dmChuyenNganh cn ON cn.ID_chuyen_nganh = a.ID_chuyen_nganh " &
                 " LEFT JOIN PLAN_GiaoVien gv ON gv.ID_cb = a.ID_cb " &
                 " LEFT JOIN dmPhongHoc p ON p.ID_phong = a.ID_phong " &
-                "WHERE a.ID_kh = @ID_kh ORDER BY cn.Chuyen_nganh, m.Ten_mon", PlanSql.P("@ID_kh", ID_kh))
+                "WHERE a.ID_kh = @ID_kh ORDER BY cn.Chuyen_nganh, m.Ten_mon", LibSql.P("@ID_kh", ID_kh))
             dt.Columns.Add("Changed", GetType(Boolean)).DefaultValue = False
             dt.Columns.Add("isCheckGen", GetType(Boolean)).DefaultValue = False
             For Each dr As DataRow In dt.Rows
@@ -73,9 +73,9 @@ Namespace ESS.Bussines
             For i As Integer = 0 To khTuan.Count - 1
                 dt.Columns.Add("T." & khTuan.KeHoachTuan(i).ID_kh_tuan, GetType(String))
             Next
-            Dim dtCT As DataTable = PlanSql.Table(
+            Dim dtCT As DataTable = LibSql.Table(
                 "SELECT b.ID_kh_mon, b.ID_kh_tuan, b.So_tiet_ly_thuyet, b.So_tiet_thuc_hanh FROM BSKT_KeHoachMonChiTiet b " &
-                " JOIN BSKT_KeHoachMon a ON a.ID_kh_mon = b.ID_kh_mon WHERE a.ID_kh = @ID_kh", PlanSql.P("@ID_kh", ID_kh))
+                " JOIN BSKT_KeHoachMon a ON a.ID_kh_mon = b.ID_kh_mon WHERE a.ID_kh = @ID_kh", LibSql.P("@ID_kh", ID_kh))
             For Each drCT As DataRow In dtCT.Rows
                 Dim col As String = "T." & drCT("ID_kh_tuan")
                 If Not dt.Columns.Contains(col) Then Continue For
@@ -93,11 +93,11 @@ Namespace ESS.Bussines
             For Each o In arrID_kh_mon
                 ids.Add(CInt(o).ToString())
             Next
-            Dim dt As DataTable = PlanSql.Table(
+            Dim dt As DataTable = LibSql.Table(
                 "SELECT a.ID_kh_mon, m.Ten_mon, ISNULL(m.Ly_thuyet, 0) AS Tong_so_ly_thuyet, ISNULL(m.Thuc_hanh, 0) AS Tong_so_thuc_hanh, " &
                 " ISNULL(a.So_tiet_ly_thuyet, 0) AS So_tiet_ly_thuyet, ISNULL(a.So_tiet_thuc_hanh, 0) AS So_tiet_thuc_hanh " &
                 "FROM BSKT_KeHoachMon a JOIN dmMonHoc m ON m.ID_mon = a.ID_mon " &
-                "WHERE a.ID_kh_mon IN (SELECT ID_ FROM dbo.SplitString(@ID_kh_mons, ',')) ORDER BY m.Ten_mon", PlanSql.P("@ID_kh_mons", String.Join(",", ids)))
+                "WHERE a.ID_kh_mon IN (SELECT ID_ FROM dbo.SplitString(@ID_kh_mons, ',')) ORDER BY m.Ten_mon", LibSql.P("@ID_kh_mons", String.Join(",", ids)))
             Dim dtKQ As New DataTable
             dtKQ.Columns.Add("STT_mon", GetType(Integer))
             dtKQ.Columns.Add("ID_kh_mon", GetType(Integer))
@@ -166,22 +166,22 @@ Namespace ESS.Bussines
             For Each kv In mTuan
                 Dim parts = kv.Key.Split("."c)
                 Dim idMon As Integer = CInt(parts(0)), idTuan As Integer = CInt(parts(1))
-                PlanSql.Execute("DELETE FROM BSKT_KeHoachMonChiTiet WHERE ID_kh_mon = @ID_kh_mon AND ID_kh_tuan = @ID_kh_tuan",
-                                PlanSql.P("@ID_kh_mon", idMon), PlanSql.P("@ID_kh_tuan", idTuan))
+                LibSql.Exec("DELETE FROM BSKT_KeHoachMonChiTiet WHERE ID_kh_mon = @ID_kh_mon AND ID_kh_tuan = @ID_kh_tuan",
+                                LibSql.P("@ID_kh_mon", idMon), LibSql.P("@ID_kh_tuan", idTuan))
                 If kv.Value IsNot Nothing Then
-                    PlanSql.Execute("INSERT INTO BSKT_KeHoachMonChiTiet (ID_kh_mon, ID_kh_tuan, So_tiet_ly_thuyet, So_tiet_thuc_hanh) VALUES (@ID_kh_mon, @ID_kh_tuan, @LT, @TH)",
-                                    PlanSql.P("@ID_kh_mon", idMon), PlanSql.P("@ID_kh_tuan", idTuan), PlanSql.P("@LT", kv.Value(0)), PlanSql.P("@TH", kv.Value(1)))
+                    LibSql.Exec("INSERT INTO BSKT_KeHoachMonChiTiet (ID_kh_mon, ID_kh_tuan, So_tiet_ly_thuyet, So_tiet_thuc_hanh) VALUES (@ID_kh_mon, @ID_kh_tuan, @LT, @TH)",
+                                    LibSql.P("@ID_kh_mon", idMon), LibSql.P("@ID_kh_tuan", idTuan), LibSql.P("@LT", kv.Value(0)), LibSql.P("@TH", kv.Value(1)))
                 End If
             Next
             For Each kv In mSoTiet
-                PlanSql.Execute("UPDATE BSKT_KeHoachMon SET So_tiet_ly_thuyet = @LT, So_tiet_thuc_hanh = @TH WHERE ID_kh_mon = @ID_kh_mon",
-                                PlanSql.P("@LT", kv.Value(0)), PlanSql.P("@TH", kv.Value(1)), PlanSql.P("@ID_kh_mon", kv.Key))
+                LibSql.Exec("UPDATE BSKT_KeHoachMon SET So_tiet_ly_thuyet = @LT, So_tiet_thuc_hanh = @TH WHERE ID_kh_mon = @ID_kh_mon",
+                                LibSql.P("@LT", kv.Value(0)), LibSql.P("@TH", kv.Value(1)), LibSql.P("@ID_kh_mon", kv.Key))
             Next
             For Each kv In mGiaoVien
-                PlanSql.Execute("UPDATE BSKT_KeHoachMon SET ID_cb = @ID_cb WHERE ID_kh_mon = @ID_kh_mon", PlanSql.P("@ID_cb", kv.Value, SqlDbType.Int), PlanSql.P("@ID_kh_mon", kv.Key))
+                LibSql.Exec("UPDATE BSKT_KeHoachMon SET ID_cb = @ID_cb WHERE ID_kh_mon = @ID_kh_mon", LibSql.P("@ID_cb", kv.Value, SqlDbType.Int), LibSql.P("@ID_kh_mon", kv.Key))
             Next
             For Each kv In mPhong
-                PlanSql.Execute("UPDATE BSKT_KeHoachMon SET ID_phong = @ID_phong WHERE ID_kh_mon = @ID_kh_mon", PlanSql.P("@ID_phong", kv.Value, SqlDbType.Int), PlanSql.P("@ID_kh_mon", kv.Key))
+                LibSql.Exec("UPDATE BSKT_KeHoachMon SET ID_phong = @ID_phong WHERE ID_kh_mon = @ID_kh_mon", LibSql.P("@ID_phong", kv.Value, SqlDbType.Int), LibSql.P("@ID_kh_mon", kv.Key))
             Next
             mTuan.Clear() : mSoTiet.Clear() : mGiaoVien.Clear() : mPhong.Clear()
         End Sub
@@ -193,37 +193,37 @@ Namespace ESS.Bussines
         ''' Returns the number of classes opened.
         ''' </summary>
         Public Function TaoLopBSKT(ByVal ID_kh_mon As Integer, ByVal So_lop As Integer, ByVal ID_cb As Object, ByVal ID_phong As Object, ByVal Tu_tuan() As Integer, ByVal Den_tuan() As Integer, ByVal So_tiet() As Integer) As Integer
-            Dim dtMon As DataTable = PlanSql.Table(
+            Dim dtMon As DataTable = LibSql.Table(
                 "SELECT a.ID_kh, a.ID_dot_tuyen, a.ID_mon, a.ID_chuyen_nganh, m.Ky_hieu, m.So_hoc_trinh, cn.Ma_chuyen_nganh " &
                 "FROM BSKT_KeHoachMon a JOIN dmMonHoc m ON m.ID_mon = a.ID_mon LEFT JOIN dmChuyenNganh cn ON cn.ID_chuyen_nganh = a.ID_chuyen_nganh " &
-                "WHERE a.ID_kh_mon = @ID_kh_mon", PlanSql.P("@ID_kh_mon", ID_kh_mon))
+                "WHERE a.ID_kh_mon = @ID_kh_mon", LibSql.P("@ID_kh_mon", ID_kh_mon))
             If dtMon.Rows.Count = 0 Then Return 0
             Dim drMon As DataRow = dtMon.Rows(0)
             If ID_cb Is Nothing OrElse Not IsNumeric(ID_cb) Then ID_cb = DBNull.Value
             If ID_phong Is Nothing OrElse Not IsNumeric(ID_phong) Then ID_phong = DBNull.Value
             ' The course of the round for this major (BSKT_Mon), made when the round has none yet.
-            Dim pMon() As SqlParameter = {PlanSql.P("@ID_dot_tuyen", drMon("ID_dot_tuyen")), PlanSql.P("@ID_mon", drMon("ID_mon")), PlanSql.P("@ID_chuyen_nganh", drMon("ID_chuyen_nganh"), SqlDbType.Int)}
-            Dim oMon = PlanSql.Scalar("SELECT MIN(ID_mon_bskt) FROM BSKT_Mon WHERE ID_dot_tuyen = @ID_dot_tuyen AND ID_mon = @ID_mon AND ID_chuyen_nganh = @ID_chuyen_nganh", pMon)
+            Dim pMon() As SqlParameter = {LibSql.P("@ID_dot_tuyen", drMon("ID_dot_tuyen")), LibSql.P("@ID_mon", drMon("ID_mon")), LibSql.P("@ID_chuyen_nganh", drMon("ID_chuyen_nganh"), SqlDbType.Int)}
+            Dim oMon = LibSql.Scalar("SELECT MIN(ID_mon_bskt) FROM BSKT_Mon WHERE ID_dot_tuyen = @ID_dot_tuyen AND ID_mon = @ID_mon AND ID_chuyen_nganh = @ID_chuyen_nganh", pMon)
             If oMon Is Nothing OrElse IsDBNull(oMon) Then
-                oMon = PlanSql.Scalar("INSERT INTO BSKT_Mon (ID_dot_tuyen, ID_mon, ID_chuyen_nganh, So_tin_chi, Ky_dang_ky) VALUES (@ID_dot_tuyen, @ID_mon, @ID_chuyen_nganh, @So_tin_chi, 0); SELECT SCOPE_IDENTITY()",
-                                      PlanSql.P("@ID_dot_tuyen", drMon("ID_dot_tuyen")), PlanSql.P("@ID_mon", drMon("ID_mon")), PlanSql.P("@ID_chuyen_nganh", drMon("ID_chuyen_nganh"), SqlDbType.Int), PlanSql.P("@So_tin_chi", drMon("So_hoc_trinh")))
+                oMon = LibSql.Scalar("INSERT INTO BSKT_Mon (ID_dot_tuyen, ID_mon, ID_chuyen_nganh, So_tin_chi, Ky_dang_ky) VALUES (@ID_dot_tuyen, @ID_mon, @ID_chuyen_nganh, @So_tin_chi, 0); SELECT SCOPE_IDENTITY()",
+                                      LibSql.P("@ID_dot_tuyen", drMon("ID_dot_tuyen")), LibSql.P("@ID_mon", drMon("ID_mon")), LibSql.P("@ID_chuyen_nganh", drMon("ID_chuyen_nganh"), SqlDbType.Int), LibSql.P("@So_tin_chi", drMon("So_hoc_trinh")))
             End If
             Dim khTuan As New KeHoachTuan_BLL(CInt(drMon("ID_kh")))
-            Dim soCo As Integer = CInt(PlanSql.Scalar("SELECT COUNT(*) FROM BSKT_Lop WHERE ID_mon_bskt = @ID_mon_bskt", PlanSql.P("@ID_mon_bskt", oMon)))
+            Dim soCo As Integer = CInt(LibSql.Scalar("SELECT COUNT(*) FROM BSKT_Lop WHERE ID_mon_bskt = @ID_mon_bskt", LibSql.P("@ID_mon_bskt", oMon)))
             For n As Integer = 1 To So_lop
                 Dim Ten_lop As String = drMon("Ky_hieu").ToString() & "-" & drMon("Ma_chuyen_nganh").ToString() & "-" & (soCo + n).ToString("00")
-                Dim oLop = PlanSql.Scalar("INSERT INTO BSKT_Lop (ID_mon_bskt, Ten_lop_hp, ID_chuyen_nganhs, ID_cb, ID_phong, Huy_lop) VALUES (@ID_mon_bskt, @Ten_lop_hp, @ID_chuyen_nganhs, @ID_cb, @ID_phong, @Huy_lop); SELECT SCOPE_IDENTITY()",
-                                          PlanSql.P("@ID_mon_bskt", oMon), PlanSql.P("@Ten_lop_hp", Ten_lop), PlanSql.P("@ID_chuyen_nganhs", drMon("ID_chuyen_nganh").ToString()),
-                                          PlanSql.P("@ID_cb", ID_cb, SqlDbType.Int), PlanSql.P("@ID_phong", ID_phong, SqlDbType.Int), PlanSql.P("@Huy_lop", False))
+                Dim oLop = LibSql.Scalar("INSERT INTO BSKT_Lop (ID_mon_bskt, Ten_lop_hp, ID_chuyen_nganhs, ID_cb, ID_phong, Huy_lop) VALUES (@ID_mon_bskt, @Ten_lop_hp, @ID_chuyen_nganhs, @ID_cb, @ID_phong, @Huy_lop); SELECT SCOPE_IDENTITY()",
+                                          LibSql.P("@ID_mon_bskt", oMon), LibSql.P("@Ten_lop_hp", Ten_lop), LibSql.P("@ID_chuyen_nganhs", drMon("ID_chuyen_nganh").ToString()),
+                                          LibSql.P("@ID_cb", ID_cb, SqlDbType.Int), LibSql.P("@ID_phong", ID_phong, SqlDbType.Int), LibSql.P("@Huy_lop", False))
                 For g As Integer = 0 To Tu_tuan.Length - 1
                     Dim Tu_ngay As Object = DBNull.Value, Den_ngay As Object = DBNull.Value
                     For i As Integer = 0 To khTuan.Count - 1
                         If khTuan.KeHoachTuan(i).Tuan_thu = Tu_tuan(g) Then Tu_ngay = khTuan.KeHoachTuan(i).Tu_ngay
                         If khTuan.KeHoachTuan(i).Tuan_thu = Den_tuan(g) Then Den_ngay = khTuan.KeHoachTuan(i).Den_ngay
                     Next
-                    PlanSql.Execute("INSERT INTO BSKT_Sukiens (ID_lop_bskt, Tu_tuan, Den_tuan, Tu_ngay, Den_ngay, Thu, Tiet, So_tiet, ID_cb, ID_phong) VALUES (@ID_lop_bskt, @Tu_tuan, @Den_tuan, @Tu_ngay, @Den_ngay, -1, -1, @So_tiet, @ID_cb, @ID_phong)",
-                                    PlanSql.P("@ID_lop_bskt", oLop), PlanSql.P("@Tu_tuan", Tu_tuan(g)), PlanSql.P("@Den_tuan", Den_tuan(g)), PlanSql.P("@Tu_ngay", Tu_ngay, SqlDbType.DateTime), PlanSql.P("@Den_ngay", Den_ngay, SqlDbType.DateTime),
-                                    PlanSql.P("@So_tiet", So_tiet(g)), PlanSql.P("@ID_cb", ID_cb, SqlDbType.Int), PlanSql.P("@ID_phong", ID_phong, SqlDbType.Int))
+                    LibSql.Exec("INSERT INTO BSKT_Sukiens (ID_lop_bskt, Tu_tuan, Den_tuan, Tu_ngay, Den_ngay, Thu, Tiet, So_tiet, ID_cb, ID_phong) VALUES (@ID_lop_bskt, @Tu_tuan, @Den_tuan, @Tu_ngay, @Den_ngay, -1, -1, @So_tiet, @ID_cb, @ID_phong)",
+                                    LibSql.P("@ID_lop_bskt", oLop), LibSql.P("@Tu_tuan", Tu_tuan(g)), LibSql.P("@Den_tuan", Den_tuan(g)), LibSql.P("@Tu_ngay", Tu_ngay, SqlDbType.DateTime), LibSql.P("@Den_ngay", Den_ngay, SqlDbType.DateTime),
+                                    LibSql.P("@So_tiet", So_tiet(g)), LibSql.P("@ID_cb", ID_cb, SqlDbType.Int), LibSql.P("@ID_phong", ID_phong, SqlDbType.Int))
                 Next
             Next
             Return So_lop

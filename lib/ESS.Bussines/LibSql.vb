@@ -1,5 +1,5 @@
-' Stands in for the data helpers of the maker's business classes: the lib classes inherit these and
-' run their SQL through ESSConnect.Connect with values passed as parameters (a base class, so that
+' Stands in for the data helpers of the maker's business classes: the lib classes inherit these (or call
+' them as LibSql.X) and run their SQL through ESSConnect.Connect with values passed as parameters (a base class, so that
 ' other helper modules of the namespace with the same member names don't clash).
 Imports System.Data.SqlClient
 
@@ -20,11 +20,15 @@ Namespace ESS.Bussines
             ESSConnect.Connect.Execute(Sql, Params)
         End Sub
 
+        Friend Shared Function Scalar(ByVal Sql As String, ByVal ParamArray Params() As SqlParameter) As Object
+            Return ESSConnect.Connect.ExecuteScalar(Sql, Params)
+        End Function
+
         ''' <summary>
         ''' Adds Ho_dem (family and middle names) and Ten (the given name, the last word of Ho_ten)
-        ''' to a list of candidates, as the lists show and sort them.
+        ''' to a list of candidates, as the lists show and sort them; returns the list.
         ''' </summary>
-        Friend Shared Sub AddHoDemTen(ByVal dt As DataTable)
+        Friend Shared Function AddHoDemTen(ByVal dt As DataTable) As DataTable
             If Not dt.Columns.Contains("Ho_dem") Then dt.Columns.Add("Ho_dem", GetType(String))
             If Not dt.Columns.Contains("Ten") Then dt.Columns.Add("Ten", GetType(String))
             For Each dr As DataRow In dt.Rows
@@ -33,7 +37,8 @@ Namespace ESS.Bussines
                 dr("Ten") = Ho_ten.Substring(i + 1)
                 dr("Ho_dem") = If(i > 0, Ho_ten.Substring(0, i), "")
             Next
-        End Sub
+            Return dt
+        End Function
 
         ''' <summary>Numbers the rows 1, 2, ... in a STT column, in the order the list has.</summary>
         Friend Shared Sub AddSTT(ByVal dt As DataTable)

@@ -34,7 +34,7 @@ Namespace ESS.Bussines
         ''' </summary>
         Public Function LoadSuKien(ByVal Tuan_thu As Integer, ByVal ID_chuyen_nganhs As String) As DataTable
             Dim ID_cn As Integer = If(IsNumeric(ID_chuyen_nganhs), CInt(ID_chuyen_nganhs), 0)
-            Return PlanSql.Table(
+            Return LibSql.Table(
                 "SELECT a.ID, a.ID_lop_bskt, b.Ten_lop_hp AS Ten_lop_bskt, d.Ky_hieu, d.Ten_mon, c.So_tin_chi, b.ID_chuyen_nganhs, " &
                 " a.Tu_tuan, a.Den_tuan, a.Tu_ngay, a.Den_ngay, ISNULL(a.Thu, -1) AS Thu, ISNULL(a.Tiet, -1) AS Tiet, ISNULL(a.So_tiet, 0) AS So_tiet, " &
                 " a.ID_phong, f.So_phong, a.ID_cb, e.Ho_ten " &
@@ -45,7 +45,7 @@ Namespace ESS.Bussines
                 " AND (@Tuan_thu = 0 OR (a.Tu_tuan <= @Tuan_thu AND a.Den_tuan >= @Tuan_thu)) " &
                 " AND (@ID_cn = 0 OR ',' + b.ID_chuyen_nganhs + ',' LIKE '%,' + CAST(@ID_cn AS VARCHAR(20)) + ',%') " &
                 "ORDER BY d.Ten_mon, b.Ten_lop_hp, a.ID_lop_bskt, a.Tu_ngay, a.Thu, a.Tiet",
-                PlanSql.P("@ID_dot_tuyen", mID_dot_tuyen), PlanSql.P("@Tuan_thu", Tuan_thu), PlanSql.P("@ID_cn", ID_cn))
+                LibSql.P("@ID_dot_tuyen", mID_dot_tuyen), LibSql.P("@Tuan_thu", Tuan_thu), LibSql.P("@ID_cn", ID_cn))
         End Function
 
         ''' <summary>
@@ -94,8 +94,8 @@ Namespace ESS.Bussines
         ''' <summary>Writes the kept session changes (Nam_hoc is the year the screen shows; sessions are keyed by their ID).</summary>
         Public Sub SaveChanges(ByVal Nam_hoc As String)
             For Each kv In mSuKien
-                PlanSql.Execute("UPDATE BSKT_Sukiens SET Thu = @Thu, Tiet = @Tiet, ID_phong = @ID_phong, ID_cb = @ID_cb WHERE ID = @ID",
-                                PlanSql.P("@Thu", kv.Value(0)), PlanSql.P("@Tiet", kv.Value(1)), PlanSql.P("@ID_phong", kv.Value(2), SqlDbType.Int), PlanSql.P("@ID_cb", kv.Value(3), SqlDbType.Int), PlanSql.P("@ID", kv.Key))
+                LibSql.Exec("UPDATE BSKT_Sukiens SET Thu = @Thu, Tiet = @Tiet, ID_phong = @ID_phong, ID_cb = @ID_cb WHERE ID = @ID",
+                                LibSql.P("@Thu", kv.Value(0)), LibSql.P("@Tiet", kv.Value(1)), LibSql.P("@ID_phong", kv.Value(2), SqlDbType.Int), LibSql.P("@ID_cb", kv.Value(3), SqlDbType.Int), LibSql.P("@ID", kv.Key))
             Next
             mSuKien.Clear()
         End Sub

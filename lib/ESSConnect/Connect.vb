@@ -28,40 +28,23 @@ Namespace ESSConnect
             Return New TSqlServer(ConnectionString)
         End Function
 
-        ''' <summary>Runs a T-SQL text and returns its first result set.</summary>
-        Public Shared Function SelectTable(ByVal sql As String) As DataTable
-            Return Server().Fill(sql)
-        End Function
-
-        ''' <summary>Runs a T-SQL text whose values are @parameters and returns its first result set.</summary>
+        ''' <summary>Runs a T-SQL text (its values @parameters, if any) and returns its first result set.</summary>
         Public Shared Function SelectTable(ByVal sql As String, ByVal ParamArray parameters() As SqlParameter) As DataTable
             Return Server().Fill(sql, parameters)
         End Function
 
         ''' <summary>Runs a T-SQL text (one or more statements) and returns the rows it changed.</summary>
-        Public Shared Function Execute(ByVal sql As String) As Integer
-            Return Server().ExecuteNonQuery(sql)
-        End Function
-
         Public Shared Function Execute(ByVal sql As String, ByVal ParamArray parameters() As SqlParameter) As Integer
             Return Server().ExecuteNonQuery(sql, parameters)
         End Function
 
         ''' <summary>The first column of the first row of the text's first result set.</summary>
-        Public Shared Function ExecuteScalar(ByVal sql As String) As Object
-            Return Server().ExecuteScalar(sql)
-        End Function
-
         Public Shared Function ExecuteScalar(ByVal sql As String, ByVal ParamArray parameters() As SqlParameter) As Object
             Return Server().ExecuteScalar(sql, parameters)
         End Function
 
         ''' <summary>Runs a stored procedure (a PostgreSQL function in dbo returning a table).</summary>
-        Public Shared Function SelectTableSP(ByVal name As String) As DataTable
-            Return Server().FillProcedure(name)
-        End Function
-
-        Public Shared Function SelectTableSP(ByVal name As String, ByVal parameters() As SqlParameter) As DataTable
+        Public Shared Function SelectTableSP(ByVal name As String, ByVal ParamArray parameters() As SqlParameter) As DataTable
             Return Server().FillProcedure(name, parameters)
         End Function
     End Class

@@ -39,16 +39,8 @@ Namespace ADODB
         ''' <summary>adSchemaTables: one record per sheet, TABLE_NAME as Jet gives it ("Sheet1$").</summary>
         Public Function OpenSchema(Schema As SchemaEnum, Optional Restrictions As Object = Nothing, Optional SchemaID As Object = Nothing) As Recordset
             If Schema <> SchemaEnum.adSchemaTables Then Throw New NotSupportedException("Only adSchemaTables is read from an Excel file.")
-            Dim dt As New DataTable("Tables")
-            dt.Columns.Add("TABLE_CATALOG", GetType(String))
-            dt.Columns.Add("TABLE_SCHEMA", GetType(String))
-            dt.Columns.Add("TABLE_NAME", GetType(String))
-            dt.Columns.Add("TABLE_TYPE", GetType(String))
-            For Each name As String In ExcelSheetReader.TableNames(Workbook)
-                dt.Rows.Add(DBNull.Value, DBNull.Value, name, "TABLE")
-            Next
             Dim rs As New Recordset()
-            rs.Load(dt)
+            rs.Load(ExcelSheetReader.TablesSchema(Workbook))
             Return rs
         End Function
     End Class

@@ -43,14 +43,22 @@ Friend NotInheritable Class ExcelSheetReader
         Return "'" & name.Replace("'", "''") & "'"
     End Function
 
-    ''' <summary>The sheet table rows of the drivers' schema, ordered by name as the drivers list them.</summary>
-    Friend Shared Function TableNames(wb As IWorkbook) As List(Of String)
+    ''' <summary>The drivers' Tables schema: one row per sheet, TABLE_NAME as they give it ("Sheet1$"), ordered by name as they list them.</summary>
+    Friend Shared Function TablesSchema(wb As IWorkbook) As DataTable
         Dim names As New List(Of String)
         For i As Integer = 0 To wb.NumberOfSheets - 1
             names.Add(TableNameOf(wb.GetSheetName(i)))
         Next
         names.Sort(StringComparer.OrdinalIgnoreCase)
-        Return names
+        Dim dt As New DataTable("Tables")
+        dt.Columns.Add("TABLE_CATALOG", GetType(String))
+        dt.Columns.Add("TABLE_SCHEMA", GetType(String))
+        dt.Columns.Add("TABLE_NAME", GetType(String))
+        dt.Columns.Add("TABLE_TYPE", GetType(String))
+        For Each name As String In names
+            dt.Rows.Add(DBNull.Value, DBNull.Value, name, "TABLE")
+        Next
+        Return dt
     End Function
 
     ''' <summary>

@@ -54,15 +54,7 @@ Namespace OleDb
         ''' <summary>The Tables rowset: one row per sheet, TABLE_NAME as the driver gives it ("Sheet1$").</summary>
         Public Function GetOleDbSchemaTable(schema As Guid, restrictions As Object()) As DataTable
             If schema <> OleDbSchemaGuid.Tables Then Throw New NotSupportedException("Only the Tables schema is read from an Excel file.")
-            Dim dt As New DataTable("Tables")
-            dt.Columns.Add("TABLE_CATALOG", GetType(String))
-            dt.Columns.Add("TABLE_SCHEMA", GetType(String))
-            dt.Columns.Add("TABLE_NAME", GetType(String))
-            dt.Columns.Add("TABLE_TYPE", GetType(String))
-            For Each name As String In ExcelSheetReader.TableNames(Workbook)
-                dt.Rows.Add(DBNull.Value, DBNull.Value, name, "TABLE")
-            Next
-            Return dt
+            Return ExcelSheetReader.TablesSchema(Workbook)
         End Function
     End Class
 
