@@ -416,12 +416,6 @@ Namespace DevExpress.Utils
             _keys(index) = name
         End Sub
 
-        Public Function GetKeyName(index As Integer) As String
-            Dim k As String = Nothing
-            If _keys.TryGetValue(index, k) Then Return k
-            Return ""
-        End Function
-
         Default Public Overloads ReadOnly Property Item(key As String) As Image
             Get
                 For Each kv In _keys

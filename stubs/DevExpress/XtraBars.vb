@@ -86,7 +86,6 @@ Namespace DevExpress.XtraBars
         Private ReadOnly _uri As New BarItemImageUri()
 
         Public Property Image As Image
-        Public Property LargeImage As Image
 
         Public ReadOnly Property ImageUri As BarItemImageUri
             Get
@@ -125,7 +124,6 @@ Namespace DevExpress.XtraBars
         Public Property Enabled As Boolean = True
         Public Property CausesValidation As Boolean
         Public Property Tag As Object
-        Public Property CategoryGuid As Guid
         Public Property Manager As BarManager
 
         Public ReadOnly Property ImageOptions As BarItemImageOptions
@@ -593,26 +591,10 @@ Namespace DevExpress.XtraBars.Navigation
         End Sub
     End Class
 
-    Public Class SelectedPageChangedEventArgs
-        Inherits EventArgs
-
-        Public Sub New(oldPage As NavigationPageBase, page As NavigationPageBase)
-            Me.OldPage = oldPage
-            Me.Page = page
-        End Sub
-
-        Public ReadOnly Property OldPage As NavigationPageBase
-        Public ReadOnly Property Page As NavigationPageBase
-    End Class
-
-    Public Delegate Sub SelectedPageChangedEventHandler(sender As Object, e As SelectedPageChangedEventArgs)
-
     ''' <summary>Pages with a row of tab headers on top; clicking a header selects its page.</summary>
     Public Class TabPane
         Inherits Control
         Implements ISupportInitialize
-
-        Public Event SelectedPageChanged As SelectedPageChangedEventHandler
 
         Private ReadOnly _pages As NavigationPageCollection
         Private ReadOnly _header As New ToolStrip()
@@ -647,19 +629,8 @@ Namespace DevExpress.XtraBars.Navigation
             End Get
             Set(value As NavigationPageBase)
                 If Object.ReferenceEquals(_selected, value) Then Return
-                Dim old = _selected
                 _selected = value
                 ShowSelected()
-                RaiseEvent SelectedPageChanged(Me, New SelectedPageChangedEventArgs(old, value))
-            End Set
-        End Property
-
-        Public Property SelectedPageIndex As Integer
-            Get
-                Return _pages.IndexOf(_selected)
-            End Get
-            Set(value As Integer)
-                If value >= 0 AndAlso value < _pages.Count Then SelectedPage = _pages(value)
             End Set
         End Property
 

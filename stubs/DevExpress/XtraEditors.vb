@@ -719,11 +719,6 @@ Namespace DevExpress.XtraEditors
             End Try
         End Sub
 
-        ''' <summary>The data source row of the chosen value.</summary>
-        Public Function GetSelectedDataRow() As Object
-            Return _props.GetDataSourceRowByKeyValue(EditValue)
-        End Function
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 

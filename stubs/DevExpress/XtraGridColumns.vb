@@ -125,7 +125,6 @@ Namespace DevExpress.XtraGrid
         Private ReadOnly _nodes As New GridLevelNodeCollection()
 
         Public Property RelationName As String = ""
-        Public Property LevelTemplate As BaseView
 
         Public ReadOnly Property Nodes As GridLevelNodeCollection
             Get
@@ -411,13 +410,6 @@ Namespace DevExpress.XtraGrid.Columns
             End Get
         End Property
 
-        Public ReadOnly Property AbsoluteIndex As Integer
-            Get
-                If _view Is Nothing Then Return -1
-                Return _view.Columns.IndexOf(Me)
-            End Get
-        End Property
-
         ''' <summary>Sizes the column to fit its header and cell texts.</summary>
         Public Sub BestFit()
             If _view IsNot Nothing Then _view.BestFitColumn(Me)
@@ -455,13 +447,6 @@ Namespace DevExpress.XtraGrid.Columns
             Next
             For Each c In Me
                 If String.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase) Then Return c
-            Next
-            Return Nothing
-        End Function
-
-        Public Function ColumnByName(name As String) As GridColumn
-            For Each c In Me
-                If c.Name = name Then Return c
             Next
             Return Nothing
         End Function

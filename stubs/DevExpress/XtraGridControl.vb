@@ -210,8 +210,6 @@ Namespace DevExpress.XtraGrid
             End Get
         End Property
 
-        Public Property UseEmbeddedNavigator As Boolean
-
         Public Property MainView As BaseView
             Get
                 Return _mainView
@@ -228,12 +226,6 @@ Namespace DevExpress.XtraGrid
         End Property
 
         Public ReadOnly Property DefaultView As BaseView
-            Get
-                Return _mainView
-            End Get
-        End Property
-
-        Public ReadOnly Property FocusedView As BaseView
             Get
                 Return _mainView
             End Get
@@ -336,10 +328,6 @@ Namespace DevExpress.XtraGrid
 
         Public Sub RefreshDataSource()
             Bind()
-        End Sub
-
-        Public Sub ForceInitialize()
-            If _layoutPending Then Bind()
         End Sub
 
         Public Sub BeginUpdate()

@@ -141,8 +141,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
     Public Class GridOptionsDetail
         Public Property DetailMode As DetailMode = DetailMode.Default
-        Public Property EnableMasterViewMode As Boolean = True
-        Public Property ShowDetailTabs As Boolean = True
     End Class
 
     Public Class GridOptionsMenu
@@ -257,7 +255,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public Event CellMerge As CellMergeEventHandler
         Public Event CustomDrawColumnHeader As ColumnHeaderCustomDrawEventHandler
         Public Event GroupRowCollapsing As RowAllowEventHandler
-        Public Event GroupRowExpanding As RowAllowEventHandler
         Public Event EndGrouping As EventHandler
 
         Private ReadOnly _optionsView As New GridOptionsView()
@@ -363,15 +360,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ''' <summary>Expands every group row; rows are shown ungrouped, so there is none to expand.</summary>
         Public Sub ExpandAllGroups()
-        End Sub
-
-        Public Sub CollapseAllGroups()
-        End Sub
-
-        Public Sub BestFitColumns()
-            For Each c In VisibleColumns
-                BestFitColumn(c)
-            Next
         End Sub
 
         '============================================================ binding and layout

@@ -289,7 +289,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Event FocusedRowChanged As FocusedRowChangedEventHandler
         Public Event CellValueChanged As CellValueChangedEventHandler
         Public Event SelectionChanged As DevExpress.Data.SelectionChangedEventHandler
-        Public Event ColumnFilterChanged As EventHandler
 
         Private ReadOnly _columns As GridColumnCollection
         Private ReadOnly _sortInfo As GridColumnSortInfoCollection
@@ -357,7 +356,6 @@ Namespace DevExpress.XtraGrid.Views.Base
                 _filter.Expression = value
                 ' The grid shows the rows the filter lets through.
                 If IsShown Then GridControl.RefreshDataSource()
-                RaiseEvent ColumnFilterChanged(Me, EventArgs.Empty)
             End Set
         End Property
 
@@ -466,12 +464,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
-        Public ReadOnly Property DataRowCount As Integer
-            Get
-                Return RowCount
-            End Get
-        End Property
-
         Public Function IsValidRowHandle(rowHandle As Integer) As Boolean
             Return rowHandle >= 0 AndAlso rowHandle < RowCount
         End Function
@@ -498,19 +490,6 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Function GetFocusedDataRow() As DataRow
             Return GetDataRow(FocusedRowHandle)
-        End Function
-
-        ''' <summary>The handle of the row showing a data row (InvalidRowHandle when it is not shown).</summary>
-        Public Function GetRowHandle(row As Object) As Integer
-            Dim g = Grid
-            If g Is Nothing Then Return InvalidRowHandle
-            For i As Integer = 0 To g.Rows.Count - 1
-                Dim item = g.Rows(i).DataBoundItem
-                If Object.ReferenceEquals(item, row) Then Return i
-                Dim drv = TryCast(item, DataRowView)
-                If drv IsNot Nothing AndAlso Object.ReferenceEquals(drv.Row, row) Then Return i
-            Next
-            Return InvalidRowHandle
         End Function
 
         Private Shared Function RowKey(item As Object) As Object
@@ -769,18 +748,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return New Integer() {}
         End Function
 
-        Public ReadOnly Property SelectedRowsCount As Integer
-            Get
-                Return GetSelectedRows().Length
-            End Get
-        End Property
-
         Public Sub SelectRow(rowHandle As Integer)
             If IsValidRowHandle(rowHandle) Then Grid.Rows(rowHandle).Selected = True
-        End Sub
-
-        Public Sub UnselectRow(rowHandle As Integer)
-            If IsValidRowHandle(rowHandle) Then Grid.Rows(rowHandle).Selected = False
         End Sub
 
         Public Sub ClearSelection()
@@ -792,10 +761,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim g = Grid
             If g IsNot Nothing AndAlso OptionsSelection.MultiSelect Then g.SelectAll()
         End Sub
-
-        Public Function IsRowSelected(rowHandle As Integer) As Boolean
-            Return GetSelectedRows().Contains(rowHandle)
-        End Function
 
         Protected Friend Sub RaiseSelectionChanged()
             RaiseEvent SelectionChanged(Me, New DevExpress.Data.SelectionChangedEventArgs(CollectionChangeAction.Refresh, InvalidRowHandle))
@@ -813,11 +778,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             If g IsNot Nothing AndAlso g.IsCurrentCellInEditMode Then g.EndEdit()
         End Sub
 
-        Public Sub ShowEditor()
-            Dim g = Grid
-            If g IsNot Nothing AndAlso g.CurrentCell IsNot Nothing Then g.BeginEdit(True)
-        End Sub
-
         ''' <summary>Ends the edit of the focused row so its values are in the table.</summary>
         Public Function UpdateCurrentRow() As Boolean
             Dim g = Grid
@@ -828,42 +788,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return True
         End Function
 
-        Public Sub RefreshData()
-            Dim g = Grid
-            If g IsNot Nothing Then g.Refresh()
-        End Sub
-
-        Public Sub RefreshRow(rowHandle As Integer)
-            If IsValidRowHandle(rowHandle) Then Grid.InvalidateRow(rowHandle)
-        End Sub
-
         Public Sub BeginUpdate()
             BeginColumnsChange()
         End Sub
 
         Public Sub EndUpdate()
-            EndColumnsChange()
-        End Sub
-
-        ''' <summary>Makes a column for every field of the bound list.</summary>
-        Public Sub PopulateColumns()
-            Dim names As New List(Of String)
-            Dim t = BoundTable
-            If t IsNot Nothing Then
-                For Each dc As DataColumn In t.Columns
-                    names.Add(dc.ColumnName)
-                Next
-            End If
-            BeginColumnsChange()
-            _columns.Clear()
-            For Each n In names
-                Dim c = CreateColumn()
-                c.FieldName = n
-                c.Caption = n
-                c.Name = "col" & n
-                _columns.Add(c)
-                c.Visible = True
-            Next
             EndColumnsChange()
         End Sub
     End Class

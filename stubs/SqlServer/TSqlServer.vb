@@ -179,28 +179,6 @@ Namespace SqlServer
             End Using
         End Function
 
-        ''' <summary>The PostgreSQL text each statement of a T-SQL text becomes (for tests and error messages).</summary>
-        Public Function Translate(sql As String) As String
-            Dim rw As New TSqlRewriter(GetState().Info)
-            Dim sb As New System.Text.StringBuilder()
-            For Each s In TSqlBatch.Parse(sql)
-                TranslateInto(rw, s, sb)
-            Next
-            Return sb.ToString().Trim()
-        End Function
-
-        Private Sub TranslateInto(rw As TSqlRewriter, s As TSqlStatement, sb As System.Text.StringBuilder)
-            If s.Tokens IsNot Nothing Then
-                sb.AppendLine(rw.RewriteStatement(s.Tokens) & ";")
-            ElseIf s.Condition IsNot Nothing Then
-                sb.AppendLine("-- IF " & rw.RewriteCondition(s.Condition))
-                If s.ThenPart IsNot Nothing Then TranslateInto(rw, s.ThenPart, sb)
-                If s.ElsePart IsNot Nothing Then sb.AppendLine("-- ELSE") : TranslateInto(rw, s.ElsePart, sb)
-            ElseIf s.Block IsNot Nothing Then
-                For Each x In s.Block : TranslateInto(rw, x, sb) : Next
-            End If
-        End Sub
-
         Private Class RunResult
             Public Table As DataTable
             Public RowsAffected As Integer
@@ -413,12 +391,5 @@ Namespace SqlServer
                 Return st
             End SyncLock
         End Function
-
-        ''' <summary>Forgets what was read of the database's schema (after tables or columns are added).</summary>
-        Public Shared Sub ClearSchemaCache()
-            SyncLock mLock
-                mSchemas.Clear()
-            End SyncLock
-        End Sub
     End Class
 End Namespace

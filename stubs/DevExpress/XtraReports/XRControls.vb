@@ -125,10 +125,6 @@ Namespace DevExpress.XtraReports.UI
         End Sub
     End Class
 
-    Public Class FormattingRuleCollection
-        Inherits Collection(Of FormattingRule)
-    End Class
-
     Public Enum XRColumnSortOrder
         None
         Ascending
@@ -206,7 +202,6 @@ Namespace DevExpress.XtraReports.UI
         Friend mLeft, mTop, mWidth, mHeight As Single
 
         Public Event BeforePrint As PrintEventHandler
-        Public Event AfterPrint As EventHandler
 
         Public Property Name As String = ""
         Public Property Dpi As Single = 100.0!
@@ -215,15 +210,10 @@ Namespace DevExpress.XtraReports.UI
         Public Property Multiline As Boolean
         Public Property WordWrap As Boolean = True
         Public Property CanGrow As Boolean = True
-        Public Property CanShrink As Boolean
-        Public Property KeepTogether As Boolean
         Public Property XlsxFormatString As String = ""
         Public Property Tag As Object
-        Public Property NavigateUrl As String = ""
-        Public Property Bookmark As String = ""
         Public ReadOnly Property StylePriority As New StylePriority
         Public ReadOnly Property DataBindings As New XRBindingCollection
-        Public ReadOnly Property FormattingRules As New FormattingRuleCollection
 
         Public ReadOnly Property Controls As XRControlCollection
             Get
@@ -465,10 +455,6 @@ Namespace DevExpress.XtraReports.UI
 
         Friend Sub RaiseBeforePrint(ByVal e As PrintEventArgs)
             OnBeforePrint(e)
-        End Sub
-
-        Friend Sub RaiseAfterPrint()
-            RaiseEvent AfterPrint(Me, EventArgs.Empty)
         End Sub
     End Class
 
@@ -716,7 +702,6 @@ Namespace DevExpress.XtraReports.UI
 
     Public Class DetailBand
         Inherits Band
-        Public Property KeepTogetherWithDetailReports As Boolean
     End Class
 
     Public Class TopMarginBand
@@ -733,7 +718,6 @@ Namespace DevExpress.XtraReports.UI
 
     Public Class ReportFooterBand
         Inherits Band
-        Public Property PrintAtBottom As Boolean
     End Class
 
     Public Class PageHeaderBand
@@ -747,14 +731,12 @@ Namespace DevExpress.XtraReports.UI
     Public Class GroupHeaderBand
         Inherits Band
         Public Property Level As Integer
-        Public Property RepeatEveryPage As Boolean
         Public ReadOnly Property GroupFields As New GroupFieldCollection
     End Class
 
     Public Class GroupFooterBand
         Inherits Band
         Public Property Level As Integer
-        Public Property PrintAtBottom As Boolean
     End Class
 
     Public Class BandCollection

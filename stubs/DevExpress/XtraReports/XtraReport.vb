@@ -272,7 +272,6 @@ Namespace DevExpress.XtraReports.UI
         Public ReadOnly Property Bands As BandCollection
         Public Property DataSource As Object
         Public Property DataMember As String = ""
-        Public Property DataAdapter As Object
         Public Property Margins As Margins = New Margins(100, 100, 100, 100)
         Public Property PaperKind As PaperKind = PaperKind.Letter
         Public Property Landscape As Boolean
@@ -330,13 +329,6 @@ Namespace DevExpress.XtraReports.UI
         ' ---- current row ----
         Private mRows As List(Of Object)
         Private mCurrentRow As Object
-        Private mCurrentRowIndex As Integer = -1
-
-        Public ReadOnly Property CurrentRowIndex As Integer
-            Get
-                Return mCurrentRowIndex
-            End Get
-        End Property
 
         Public ReadOnly Property RowCount As Integer
             Get
@@ -344,10 +336,6 @@ Namespace DevExpress.XtraReports.UI
                 Return mRows.Count
             End Get
         End Property
-
-        Public Function GetCurrentRow() As Object
-            Return mCurrentRow
-        End Function
 
         Public Function GetCurrentColumnValue(ByVal columnName As String) As Object
             Return ValueOf(mCurrentRow, columnName)
@@ -549,7 +537,6 @@ Namespace DevExpress.XtraReports.UI
             Dim inst As New BandInstance
             Dim grow As Single = RenderChildren(band.Controls, 0, 0, inst)
             inst.Height = band.HeightF + grow
-            band.RaiseAfterPrint()
             Return inst
         End Function
 
@@ -666,7 +653,6 @@ Namespace DevExpress.XtraReports.UI
                 inst.Items.Add(it)
                 If c.HasControls Then grow = RenderChildren(c.Controls, r.Left, r.Top, inst)
             End If
-            c.RaiseAfterPrint()
             Return grow
         End Function
 
@@ -874,7 +860,6 @@ Namespace DevExpress.XtraReports.UI
             mRows = If(noSource, Nothing, rows)
 
             Dim detail As DetailBand = Bands.Find(Of DetailBand)()
-            mCurrentRowIndex = -1
             mCurrentRow = If(rows.Count > 0, rows(0), Nothing)
             mHoldPageHeader = mPaginate
             Place(RenderBand(Bands.Find(Of ReportHeaderBand)()))
@@ -894,14 +879,14 @@ Namespace DevExpress.XtraReports.UI
                         If Not SameKey(keys(k), prevKeys(k)) Then firstChanged = k : Exit For
                     Next
                     If firstChanged < groups.Count Then
-                        mCurrentRow = rows(i - 1) : mCurrentRowIndex = i - 1
+                        mCurrentRow = rows(i - 1)
                         For k As Integer = groups.Count - 1 To firstChanged Step -1
                             Dim lv As Integer = groups(k).Level
                             Place(RenderBand(footers.FirstOrDefault(Function(f) f.Level = lv)))
                         Next
                     End If
                 End If
-                mCurrentRow = rows(i) : mCurrentRowIndex = i
+                mCurrentRow = rows(i)
                 For k As Integer = firstChanged To groups.Count - 1
                     ResetGroupSummaries(groups(k).Level)
                     Place(RenderBand(groups(k)))
@@ -990,22 +975,6 @@ Namespace DevExpress.XtraReports.UI
                 doc.DefaultPageSettings.Margins = New Margins(0, 0, 0, 0)
             End If
             Return doc
-        End Function
-
-        ''' <summary>Draws one page of the document onto a bitmap at the given resolution.</summary>
-        Friend Function RenderPage(ByVal index As Integer, ByVal dpi As Single) As Bitmap
-            If Not mDocumentCreated AndAlso Pages.Count = 0 Then CreateDocument()
-            Dim p As Page = Pages(index)
-            Dim bmp As New Bitmap(Math.Max(1, CInt(p.PageWidth * dpi / 100)), Math.Max(1, CInt(p.PageHeight * dpi / 100)))
-            bmp.SetResolution(dpi, dpi)
-            Using g As Graphics = Graphics.FromImage(bmp)
-                g.Clear(Color.White)
-                g.PageUnit = GraphicsUnit.Pixel
-                g.ScaleTransform(dpi / 100.0!, dpi / 100.0!)
-                g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
-                p.Draw(g)
-            End Using
-            Return bmp
         End Function
 
         Public Sub Print()
