@@ -1,6 +1,7 @@
 ' A fresh admission database for tests, made by src/Database/create-db.sh (the same files as the
 ' program's database) under a unique name, with ESSConnect.Connect pointed at it; dropped on Dispose,
 ' which points Connect back (a test class's own, or its fixture's: IClassFixture(Of TestDatabase)).
+' One a test class could not dispose of (its constructor failed) is dropped when the run ends.
 Imports System.Diagnostics
 Imports System.IO
 Imports Npgsql
@@ -11,6 +12,15 @@ Public Class TestDatabase
     Public ReadOnly Property Name As String
     Public ReadOnly Property ConnectionString As String
     Private ReadOnly mPrevious As String
+    ''' <summary>The databases of this run not dropped yet.</summary>
+    Private Shared ReadOnly mLive As New List(Of TestDatabase)
+
+    ''' <summary>The run ends by unloading the tests' domain (or by the process exiting): what is left is dropped then.</summary>
+    Shared Sub New()
+        Dim dropAll As EventHandler = Sub() mLive.ToList().ForEach(Sub(db) db.Drop())
+        AddHandler AppDomain.CurrentDomain.DomainUnload, dropAll
+        AddHandler AppDomain.CurrentDomain.ProcessExit, dropAll
+    End Sub
 
     ''' <summary>Makes a new database and points ESSConnect.Connect at it.</summary>
     Public Sub New()
@@ -20,6 +30,9 @@ Public Class TestDatabase
             mPrevious = Nothing ' no app.config connection string in this process
         End Try
         Name = "admission_test_" & Guid.NewGuid().ToString("N").Substring(0, 10)
+        SyncLock mLive
+            mLive.Add(Me)
+        End SyncLock
         RunScript(Path.Combine(RepoRoot(), "src", "Database", "create-db.sh"), Name)
         ConnectionString = "Host=localhost;Port=5432;Database=" & Name & ";Username=admission;Password=admission"
         ESSConnect.Connect.ConnectionString = ConnectionString
@@ -47,6 +60,9 @@ Public Class TestDatabase
     End Sub
 
     Private Sub Drop()
+        SyncLock mLive
+            mLive.Remove(Me)
+        End SyncLock
         Try
             NpgsqlConnection.ClearAllPools()
             Using conn As New NpgsqlConnection("Host=localhost;Port=5432;Database=postgres;Username=admission;Password=admission")
