@@ -1,7 +1,7 @@
 ' A fresh admission database for tests, made by src/Database/create-db.sh (the same files as the
-' program's database) under a unique name, with ESSConnect.Connect pointed at it.
-'   TestDatabase.ForRun      one database shared by the whole test run (dropped when the run ends)
-'   Using db As New TestDatabase()   a database of its own (dropped on Dispose, which points Connect back)
+' program's database) under a unique name, with ESSConnect.Connect pointed at it; dropped on Dispose,
+' which points Connect back (a test class's own, or its fixture's: IClassFixture(Of TestDatabase)).
+' One a test class could not dispose of (its constructor failed) is dropped when the run ends.
 Imports System.Diagnostics
 Imports System.IO
 Imports Npgsql
@@ -9,26 +9,18 @@ Imports Npgsql
 Public Class TestDatabase
     Implements IDisposable
 
-    Private Shared mForRun As TestDatabase
-    Private Shared ReadOnly mLock As New Object
-
     Public ReadOnly Property Name As String
     Public ReadOnly Property ConnectionString As String
     Private ReadOnly mPrevious As String
+    ''' <summary>The databases of this run not dropped yet.</summary>
+    Private Shared ReadOnly mLive As New List(Of TestDatabase)
 
-    ''' <summary>The database shared by this test run; ESSConnect.Connect is pointed at it.</summary>
-    Public Shared ReadOnly Property ForRun As TestDatabase
-        Get
-            SyncLock mLock
-                If mForRun Is Nothing Then
-                    mForRun = New TestDatabase()
-                    AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() mForRun.Drop()
-                End If
-                ESSConnect.Connect.ConnectionString = mForRun.ConnectionString
-                Return mForRun
-            End SyncLock
-        End Get
-    End Property
+    ''' <summary>The run ends by unloading the tests' domain (or by the process exiting): what is left is dropped then.</summary>
+    Shared Sub New()
+        Dim dropAll As EventHandler = Sub() mLive.ToList().ForEach(Sub(db) db.Drop())
+        AddHandler AppDomain.CurrentDomain.DomainUnload, dropAll
+        AddHandler AppDomain.CurrentDomain.ProcessExit, dropAll
+    End Sub
 
     ''' <summary>Makes a new database and points ESSConnect.Connect at it.</summary>
     Public Sub New()
@@ -38,6 +30,9 @@ Public Class TestDatabase
             mPrevious = Nothing ' no app.config connection string in this process
         End Try
         Name = "admission_test_" & Guid.NewGuid().ToString("N").Substring(0, 10)
+        SyncLock mLive
+            mLive.Add(Me)
+        End SyncLock
         RunScript(Path.Combine(RepoRoot(), "src", "Database", "create-db.sh"), Name)
         ConnectionString = "Host=localhost;Port=5432;Database=" & Name & ";Username=admission;Password=admission"
         ESSConnect.Connect.ConnectionString = ConnectionString
@@ -65,6 +60,9 @@ Public Class TestDatabase
     End Sub
 
     Private Sub Drop()
+        SyncLock mLive
+            mLive.Remove(Me)
+        End SyncLock
         Try
             NpgsqlConnection.ClearAllPools()
             Using conn As New NpgsqlConnection("Host=localhost;Port=5432;Database=postgres;Username=admission;Password=admission")
@@ -81,6 +79,6 @@ Public Class TestDatabase
     Public Sub Dispose() Implements IDisposable.Dispose
         Drop()
         ' Connect goes back to the database it named before this one.
-        If mForRun IsNot Me Then ESSConnect.Connect.ConnectionString = mPrevious
+        ESSConnect.Connect.ConnectionString = mPrevious
     End Sub
 End Class
