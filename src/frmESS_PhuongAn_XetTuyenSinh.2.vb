@@ -54,7 +54,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                 sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set Diem_chuan=" & Diem_chuan & " WHERE ID_chi_tieu=" & ID_chi_tieu
                 mclsDM.Execute(sSQL)
                 'Lấy TBCM của thí sinh vừa bị tuột điểm từ Nguyện vọng 2 trở đi nếu diểm bị tuột rơi vào...
-                sSQL = "SELECT a.*,b.ID AS ID_thi_sinh,isnull(Diem_khu_vuc,0) Diem_khu_vuc,isnull(Diem_uu_tien,0) Diem_uu_tien FROM TS_DH_Dangky_nguyenvong a INNER JOIN TS_HS_Xettuyenhocba b ON a.ID_HSXT_HocBa=b.ID_Register LEFT JOIN STU_KhuVuc c On b.ID_khu_vuc=c.ID_kv LEFT JOIN TS_DH_DoiTuongUuTien d On b.TS_DoiTuongUuTien_ID=d.ID  WHERE b.ID=" & dt_Diem.Rows(dt_Diem.Rows.Count - 1)("ID_thi_sinh")
+                sSQL = "SELECT b.ID AS ID_thi_sinh,a.*,isnull(Diem_khu_vuc,0) Diem_khu_vuc,isnull(Diem_uu_tien,0) Diem_uu_tien FROM TS_DH_Dangky_nguyenvong a INNER JOIN TS_HS_Xettuyenhocba b ON a.ID_HSXT_HocBa=b.ID_Register LEFT JOIN STU_KhuVuc c On b.ID_khu_vuc=c.ID_kv LEFT JOIN TS_DH_DoiTuongUuTien d On b.TS_DoiTuongUuTien_ID=d.ID  WHERE b.ID=" & dt_Diem.Rows(dt_Diem.Rows.Count - 1)("ID_thi_sinh")
                 ' dt_Diem was read before the delete, so its last row still names the displaced
                 ' applicant. That is the only link to them once their entry is gone.
                 bRT = False

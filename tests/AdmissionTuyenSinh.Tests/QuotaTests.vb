@@ -399,6 +399,32 @@ Public Class QuotaTests
         Click(frm, "cmdTrung_THPTQG")
         Assert.Equal({"R03"}, Rows(frm, "grvDanhSachChonThiSinh").Cast(Of DataRowView).Select(Function(r) r("Ma_ho_so").ToString).ToArray())
     End Sub
+
+    ''' <summary>
+    ''' Wish rows carry the applicant-file ID (as the THPT import writes them), records are 101-107; quota 2/2/1.
+    ''' Dung (NV1 CNTT 21) is pushed out of CNTT by Giang's NV2 (25) and re-placed in QTKD by her NV2 (26);
+    ''' Bình, pushed out there, takes CNTT; then Hạnh's NV2 takes the free NNA seat.
+    ''' </summary>
+    <Fact>
+    Public Sub Job5_ADisplacedCandidateIsReplacedUnderTheirRecord_AndLaterPassesStillAdmit()
+        Connect.Execute("UPDATE TS_HS_Xettuyenhocba SET ID = ID + 100; UPDATE TS_DH_Dangky_nguyenvong SET Ma_nganh_1 = '7480201', Diem_1 = 21 WHERE ID_thi_sinh = 4")
+        For Each r In {New Object() {6, "Giang", QTKD, 24.0, CNTT, 25.0}, New Object() {7, "Hạnh", CNTT, 18.0, NNA, 19.0}}
+            Connect.Execute("INSERT INTO TS_HS_Xettuyenhocba (ID, ID_Register, Ho_ten, ID_dot_tuyensinh, ID_nguon_du_lieu, issubmit) VALUES (@i + 100, @Ma, @Ten, 1, 2, true);" &
+                            " INSERT INTO TS_HoSoThiSinh (ID_thi_sinh, Ma_ho_so, Ho_ten, Theo_THPT, TS_DotTuyenSinh_ID) VALUES (@i, @Ma, @Ten, false, 1);" &
+                            " INSERT INTO TS_DH_Dangky_nguyenvong (ID_HSXT_HocBa, ID_thi_sinh, Nguyen_vong_1, Ma_nganh_1, Diem_1, To_hop_mon_1, Nguyen_vong_2, Ma_nganh_2, Diem_2, To_hop_mon_2)" &
+                            " VALUES (@Ma, @i, true, @N1, @D1, 1, true, @N2, @D2, 1)",
+                            P("@i", r(0)), P("@Ma", "R0" & r(0)), P("@Ten", r(1)), P("@N1", r(2)), P("@D1", r(3)), P("@N2", r(4)), P("@D2", r(5)))
+        Next
+        SeedQuotas(2, 2, 1)
+        Dim frm = OpenScreen()
+        Click(frm, "cmdXetTuyen")
+        Assert.Equal("101/NV1/27;104/NV2/26", KetQua("TS_PhuongAnTuyenSinh_LoaiTuyen", QTKD))
+        Assert.Equal("106/NV2/25;102/NV2/24", KetQua("TS_PhuongAnTuyenSinh_LoaiTuyen", CNTT))
+        Assert.Equal("107/NV2/19", KetQua("TS_PhuongAnTuyenSinh_LoaiTuyen", NNA))
+        Assert.Equal({"R04", "4"}, Q("SELECT Ma_ho_so, ID_thi_sinh_PA FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_thi_sinh = 104").Rows(0).ItemArray.Select(Function(v) v.ToString))
+        FocusMajor(frm, QTKD)
+        Assert.Equal({"R01", "R04"}, Rows(frm, "grvDanhSachChonThiSinh").Cast(Of DataRowView).Select(Function(r) r("Ma_ho_so").ToString))
+    End Sub
 End Class
 
 ''' <summary>frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan: cutoffs per major, the runs by cutoff, enrolment and the lists.</summary>
