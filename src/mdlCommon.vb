@@ -139,16 +139,16 @@ Partial Public Module mdlCommon
         Return Quyen(ID_chuc_nang) IsNot Nothing
     End Function
 
-    ''' <summary>Enables a screen's add, edit, plan and delete commands after the user's rights on the open function.</summary>
+    ''' <summary>Disables a screen's add, edit, plan and delete commands that the user's rights on the open function do not allow; a command the screen switched off stays off.</summary>
     Public Sub SetQuyenTruyCap(ByVal cmdThem As Object, ByVal cmdSua As Object, ByVal cmdKeHoach As Object, ByVal cmdXoa As Object)
         Dim dr As DataRow = Quyen(gFunctionID)
         Dim Them As Boolean = dr IsNot Nothing AndAlso CBool(dr("Them"))
         Dim Sua As Boolean = dr IsNot Nothing AndAlso CBool(dr("Sua"))
         Dim Xoa As Boolean = dr IsNot Nothing AndAlso CBool(dr("Xoa"))
-        If cmdThem IsNot Nothing Then cmdThem.Enabled = Them
-        If cmdSua IsNot Nothing Then cmdSua.Enabled = Sua
-        If cmdKeHoach IsNot Nothing Then cmdKeHoach.Enabled = Them Or Sua
-        If cmdXoa IsNot Nothing Then cmdXoa.Enabled = Xoa
+        If cmdThem IsNot Nothing Then cmdThem.Enabled = cmdThem.Enabled AndAlso Them
+        If cmdSua IsNot Nothing Then cmdSua.Enabled = cmdSua.Enabled AndAlso Sua
+        If cmdKeHoach IsNot Nothing Then cmdKeHoach.Enabled = cmdKeHoach.Enabled AndAlso (Them Or Sua)
+        If cmdXoa IsNot Nothing Then cmdXoa.Enabled = cmdXoa.Enabled AndAlso Xoa
     End Sub
 
     ''' <summary>Writes a user event into the log that frmESS_TraLog shows.</summary>

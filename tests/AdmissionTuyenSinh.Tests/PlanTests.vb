@@ -162,6 +162,12 @@ Public Class PlanTests
     End Sub
 
     <Fact>
+    Public Sub Plan_RightsTakeCommandsAwayOnly_SaveStaysOffUntilAPlanIsOpened()
+        gFunctionID = 160156
+        Assert.False(CType(Member(Show(Of frmKeHoachMonChiTietList_New)(), "cmdSave"), ToolStripButton).Enabled)
+    End Sub
+
+    <Fact>
     Public Sub Plan_Job2_DigitInWeekCells_SpreadsPeriodsOverTheSelectedWeeksOnly()
         Dim frm = OpenPlan()
         Dim w = WeekCols(frm)
