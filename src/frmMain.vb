@@ -52,27 +52,43 @@ Public Class frmMain
         AddScreen(mnuXetTuyen, "XÉT DUYỆT PHƯƠNG ÁN TUYỂN SINH (theo chỉ tiêu)", Sub() Call New frmESS_PhuongAn_XetTuyenSinh().Show())
         AddScreen(mnuXetTuyen, "XÉT DUYỆT PHƯƠNG ÁN TUYỂN SINH (theo điểm chuẩn)", Sub() Call New frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan().Show())
         AddScreen(mnuXetTuyen, "XÉT DUYỆT PHƯƠNG ÁN TUYỂN SINH", Sub() Call New frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa().Show())
-        AddScreen(mnuHoSo, "ĐỢT TUYỂN SINH (thêm đợt mới)", Sub() Call New frmTS_DotTuyenSinh(0).ShowDialog())
-        AddScreen(mnuHoSo, "ĐỢT TUYỂN SINH (sửa đợt theo mã đợt)", Sub() Call New frmTS_DotTuyenSinh(AskNumber("Mã đợt tuyển (ID_dot_tuyen):")).ShowDialog())
+        AddScreen(mnuHoSo, "ĐỢT TUYỂN SINH (thêm đợt mới)", Sub()
+                                                                Using frm As New frmTS_DotTuyenSinh(0)
+                                                                    frm.ShowDialog()
+                                                                End Using
+                                                            End Sub)
+        AddScreen(mnuHoSo, "ĐỢT TUYỂN SINH (sửa đợt theo mã đợt)", Sub()
+                                                                       Using frm As New frmTS_DotTuyenSinh(AskNumber("Mã đợt tuyển (ID_dot_tuyen):"))
+                                                                           frm.ShowDialog()
+                                                                       End Using
+                                                                   End Sub)
         AddScreen(mnuHoSo, "CẬP NHẬT HỒ SƠ THÍ SINH", Sub()
                                                           Dim dr As DataRow = HoSoThiSinh_TheoMa(InputBox("Mã hồ sơ thí sinh:", "Tuyển sinh"))
                                                           If dr Is Nothing Then
                                                               Thongbao("Không có hồ sơ thí sinh có mã này.")
                                                           Else
-                                                              Call New frmTS_HoSoTuyenSinh(dr).ShowDialog()
+                                                              Using frm As New frmTS_HoSoTuyenSinh(dr)
+                                                                  frm.ShowDialog()
+                                                              End Using
                                                           End If
                                                       End Sub)
         AddScreen(mnuXetTuyen, "XÉT DUYỆT PHƯƠNG ÁN TUYỂN SINH (ngành theo hình thức xét tuyển)", Sub() Call New frmESS_XetTuyenSinh_ThietLapNganh().Show())
-        AddScreen(mnuXetTuyen, "XÁC ĐỊNH NGÀNH KHÁC CHO THÍ SINH", Sub() Call New frmESS_DanhSachNganhTuyenSinhKhac_ThietLap().ShowDialog(AskNumber("Mã đợt tuyển (ID_dot_tuyen):")))
+        AddScreen(mnuXetTuyen, "XÁC ĐỊNH NGÀNH KHÁC CHO THÍ SINH", Sub()
+                                                                       Using frm As New frmESS_DanhSachNganhTuyenSinhKhac_ThietLap()
+                                                                           frm.ShowDialog(AskNumber("Mã đợt tuyển (ID_dot_tuyen):"))
+                                                                       End Using
+                                                                   End Sub)
         AddScreen(mnuXetTuyen, "CHỌN NGÀNH", Sub()
-                                                 Dim frm As New frmESS_ChonChuyenNganh()
-                                                 frm.ShowDialog()
-                                                 If frm.Tag IsNot Nothing Then Thongbao("Ngành đã chọn (ID_chuyen_nganh): " & frm.ID_chuyen_nganhs)
+                                                 Using frm As New frmESS_ChonChuyenNganh()
+                                                     frm.ShowDialog()
+                                                     If frm.Tag IsNot Nothing Then Thongbao("Ngành đã chọn (ID_chuyen_nganh): " & frm.ID_chuyen_nganhs)
+                                                 End Using
                                              End Sub)
         AddScreen(mnuXetTuyen, "THIẾT LẬP TỶ LỆ", Sub()
-                                                      Dim frm As New frmESS_ThietLapTyLe()
-                                                      frm.ShowDialog(AskNumber("Phần trăm điểm chuyên cần:"), AskNumber("Phần trăm điểm kiểm tra:"), AskNumber("Phần trăm điểm thành phần:"))
-                                                      If frm.Tag IsNot Nothing Then Thongbao("Chuyên cần " & frm.Phan_tram_diem_cc & "%, kiểm tra " & frm.Phan_tram_diem_kt & "%, thành phần " & frm.Phan_tram_tp & "%")
+                                                      Using frm As New frmESS_ThietLapTyLe()
+                                                          frm.ShowDialog(AskNumber("Phần trăm điểm chuyên cần:"), AskNumber("Phần trăm điểm kiểm tra:"), AskNumber("Phần trăm điểm thành phần:"))
+                                                          If frm.Tag IsNot Nothing Then Thongbao("Chuyên cần " & frm.Phan_tram_diem_cc & "%, kiểm tra " & frm.Phan_tram_diem_kt & "%, thành phần " & frm.Phan_tram_tp & "%")
+                                                      End Using
                                                   End Sub)
         AddScreen(mnuXetTuyen, "XÉT TUYỂN SINH", Sub() Call New frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen().Show())
         AddScreen(mnuBSKT, "KẾ HOẠCH CHI TIẾT MÔN THEO ĐỢT TS", Sub()

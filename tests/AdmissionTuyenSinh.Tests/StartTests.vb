@@ -22,13 +22,14 @@ Public Class StartTests
 
     ''' <summary>
     ''' Every menu entry opens its screen (or its dialog, or says why it can't) without an error:
-    ''' a timer closes each window the entry opens, as a user would.
+    ''' a timer closes each window the entry opens, as a user would; each is disposed once its entry is done.
     ''' </summary>
     <Fact>
     Public Sub MainMenu_EveryEntryOpensItsScreenWithoutError()
         Dim db = TestDatabase.ForRun
         LoadUser("admin")
         Dim opened As New List(Of String)
+        Dim closed As New List(Of Form)
         Dim errors As New List(Of String)
         Dim said As Integer = 0
         Dim askNumber = frmMain.AskNumber
@@ -43,6 +44,7 @@ Public Class StartTests
                 AddHandler tmr.Tick, Sub()
                                          For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot frm).ToList()
                                              opened.Add(f.GetType().Name)
+                                             closed.Add(f)
                                              f.Close()
                                          Next
                                      End Sub
@@ -65,6 +67,7 @@ Public Class StartTests
             frmMain.AskNumber = askNumber
         End Try
         Assert.Empty(errors)
+        Assert.All(closed, Sub(f) Assert.True(f.IsDisposed, f.GetType().Name))
         Assert.Contains("frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa", opened)
     End Sub
 
