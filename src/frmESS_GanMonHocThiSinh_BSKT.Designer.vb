@@ -68,9 +68,7 @@ Partial Class frmESS_GanMonHocThiSinh_BSKT
         '
         'SplitContainerControl1
         '
-        Me.SplitContainerControl1.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-            Or System.Windows.Forms.AnchorStyles.Left) _
-            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.SplitContainerControl1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SplitContainerControl1.Location = New System.Drawing.Point(296, 0)
         Me.SplitContainerControl1.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
         Me.SplitContainerControl1.Name = "SplitContainerControl1"
@@ -364,8 +362,7 @@ Partial Class frmESS_GanMonHocThiSinh_BSKT
         '
         'TreeView_TuyenSinh1
         '
-        Me.TreeView_TuyenSinh1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.TreeView_TuyenSinh1.Dock = System.Windows.Forms.DockStyle.Left
         Me.TreeView_TuyenSinh1.dt_tuyensinh = Nothing
         Me.TreeView_TuyenSinh1.Font = New System.Drawing.Font("Times New Roman", 10.2!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TreeView_TuyenSinh1.Location = New System.Drawing.Point(1, 0)
@@ -397,8 +394,8 @@ Partial Class frmESS_GanMonHocThiSinh_BSKT
         Me.AutoScaleDimensions = New System.Drawing.SizeF(11.0!, 22.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1612, 708)
-        Me.Controls.Add(Me.TreeView_TuyenSinh1)
         Me.Controls.Add(Me.SplitContainerControl1)
+        Me.Controls.Add(Me.TreeView_TuyenSinh1)
         Me.Font = New System.Drawing.Font("Times New Roman", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Margin = New System.Windows.Forms.Padding(4, 3, 4, 3)
         Me.Name = "frmESS_GanMonHocThiSinh_BSKT"

@@ -619,13 +619,12 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh
         Me.cmdTrung_THPTQG.Appearance.Options.UseFont = True
         Me.cmdTrung_THPTQG.Image = Global.Admission_TuyenSinh.My.Resources.Resources.Print
         Me.cmdTrung_THPTQG.ImageIndex = 0
-        Me.cmdTrung_THPTQG.Location = New System.Drawing.Point(884, 506)
+        Me.cmdTrung_THPTQG.Location = New System.Drawing.Point(130, -1)
         Me.cmdTrung_THPTQG.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cmdTrung_THPTQG.Name = "cmdTrung_THPTQG"
         Me.cmdTrung_THPTQG.Size = New System.Drawing.Size(183, 41)
         Me.cmdTrung_THPTQG.TabIndex = 247
         Me.cmdTrung_THPTQG.Text = "Trùng data THPT"
-        Me.cmdTrung_THPTQG.Visible = False
         '
         'cmdNhapHoc
         '

@@ -508,7 +508,7 @@ Partial Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
         Me.cmdNhapHoc.Appearance.Options.UseFont = True
         Me.cmdNhapHoc.Image = My.Resources.Resources.RaTruong
         Me.cmdNhapHoc.ImageIndex = 0
-        Me.cmdNhapHoc.Location = New System.Drawing.Point(541, 0)
+        Me.cmdNhapHoc.Location = New System.Drawing.Point(562, 80)
         Me.cmdNhapHoc.Name = "cmdNhapHoc"
         Me.cmdNhapHoc.Size = New System.Drawing.Size(129, 27)
         Me.cmdNhapHoc.TabIndex = 248

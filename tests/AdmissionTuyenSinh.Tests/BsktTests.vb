@@ -359,6 +359,12 @@ Public Class BsktTests
     End Sub
 
     <Fact>
+    Public Sub GanMon_CandidateGridLiesRightOfTheRoundTree()
+        Dim f = Open(New frmESS_GanMonHocThiSinh_BSKT())
+        Assert.True(f.SplitContainerControl1.Left >= f.TreeView_TuyenSinh1.Right, f.SplitContainerControl1.Left & " < " & f.TreeView_TuyenSinh1.Right)
+    End Sub
+
+    <Fact>
     Public Sub ThemSinhVien_Jobs_PickClass_MoveBothWays_SaveSortedByRecordCode()
         Connect.Execute("UPDATE TS_HoSoThiSinh SET Ma_ho_so = 'HS09' WHERE ID_thi_sinh = 1")
         Dim daChon As New DataTable

@@ -425,6 +425,15 @@ Public Class QuotaTests
         FocusMajor(frm, QTKD)
         Assert.Equal({"R01", "R04"}, Rows(frm, "grvDanhSachChonThiSinh").Cast(Of DataRowView).Select(Function(r) r("Ma_ho_so").ToString))
     End Sub
+
+    ''' <summary>Trùng data THPT here and the cutoff screen's Xác nhận nhập học lie where a mouse reaches them: shown, under no other shown control.</summary>
+    <Fact>
+    Public Sub Commands_AreShownAndUncovered()
+        For Each c In {Ctl(Of Control)(OpenScreen(), "cmdTrung_THPTQG"), Ctl(Of Control)(Open(New frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan()), "cmdNhapHoc")}
+            Assert.True(c.Visible, c.Name)
+            Assert.DoesNotContain(c.Parent.Controls.Cast(Of Control), Function(o) o IsNot c AndAlso o.Visible AndAlso o.Bounds.IntersectsWith(c.Bounds))
+        Next
+    End Sub
 End Class
 
 ''' <summary>frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan: cutoffs per major, the runs by cutoff, enrolment and the lists.</summary>
