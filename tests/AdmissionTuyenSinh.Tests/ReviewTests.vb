@@ -546,4 +546,16 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
         Assert.Equal(22.0, CDbl(hb3("Diem_chuan_NV3")))
     End Sub
 
+    <Fact>
+    Public Sub ConfirmEnrolment_WritesTheChosenPlansAdmittedOnly()
+        CutoffsType6()
+        mForm.btnXetTuyen.PerformClick()
+        Connect.Execute("INSERT INTO TS_PhuongAnTuyenSinh_LoaiTuyen (ID_chi_tieu, Ma_nganh, Phuong_an, ID_dot_tuyen, ID_hinh_thuc_tuyen_sinh) VALUES (90, '7480201', 2, 1, 6);" &
+                        " INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu, Ma_ho_so, Nguyen_vong, Tong_diem) VALUES (90, 'HB003', 3, 21)")
+        mForm.cmbPhuong_An.SelectedItem = "2"
+        ChooseType(6)
+        Click(mForm.cmdXacNhanDenNhapHoc)
+        Assert.Equal({"HB003/2/2/cuong@mail.vn"}, Q("SELECT Ma_ho_so, Phuong_an, ID_chuyen_nganh_ts, Email FROM STU_HoSoSinhVien").Rows.Cast(Of DataRow).Select(Function(r) String.Join("/", r.ItemArray)))
+    End Sub
+
 End Class
