@@ -32,10 +32,7 @@ Partial Public Class frmESS_ToChucThi_PhanPhong_BSKT
         If Not Loader Then Exit Sub
         Loader = False
         Try
-            Dim ID_he As Integer = If(cmbID_he.SelectedValue Is Nothing, 0, CInt(cmbID_he.SelectedValue))
-            Dim Nam As Integer = If(cmbNam_tuyen_sinh.SelectedValue IsNot Nothing, CInt(cmbNam_tuyen_sinh.SelectedValue), If(IsNumeric(cmbNam_tuyen_sinh.Text), CInt(cmbNam_tuyen_sinh.Text), 0))
-            FillCombo(cmbID_dot_tuyen, Connect.SelectTable("SELECT ID_dot_tuyen, Ten_dot FROM TS_DotTuyenSinh WHERE ID_he = @ID_he AND Nam_tuyen_sinh = @Nam_tuyen_sinh ORDER BY ID_dot_tuyen",
-                                                          New SqlParameter("@ID_he", ID_he), New SqlParameter("@Nam_tuyen_sinh", Nam)))
+            FillComboDotTuyen(cmbID_dot_tuyen, cmbID_he, cmbNam_tuyen_sinh)
         Finally
             Loader = True
         End Try

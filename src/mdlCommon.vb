@@ -56,6 +56,14 @@ Partial Public Module mdlCommon
         FillCombo(cmb, dt)
     End Sub
 
+    ''' <summary>Fills a combo with the rounds (TS_DotTuyenSinh) of the system and year the other two combos show.</summary>
+    Public Sub FillComboDotTuyen(ByVal cmb As ComboBox, ByVal cmbID_he As ComboBox, ByVal cmbNam_tuyen_sinh As ComboBox)
+        Dim ID_he As Integer = If(cmbID_he.SelectedValue Is Nothing, 0, CInt(cmbID_he.SelectedValue))
+        Dim Nam As Integer = If(cmbNam_tuyen_sinh.SelectedValue IsNot Nothing, CInt(cmbNam_tuyen_sinh.SelectedValue), If(IsNumeric(cmbNam_tuyen_sinh.Text), CInt(cmbNam_tuyen_sinh.Text), 0))
+        FillCombo(cmb, ESSConnect.Connect.SelectTable("SELECT ID_dot_tuyen, Ten_dot FROM TS_DotTuyenSinh WHERE ID_he = @ID_he AND Nam_tuyen_sinh = @Nam_tuyen_sinh ORDER BY ID_dot_tuyen",
+                                                      New SqlParameter("@ID_he", ID_he), New SqlParameter("@Nam_tuyen_sinh", Nam)))
+    End Sub
+
     ''' <summary>Empties the combo that has the focus (the screens call it on the Delete key).</summary>
     Public Sub HandleCombo_Delkey(ByVal frm As Form)
         Dim ctl As Control = frm.ActiveControl
