@@ -7,6 +7,7 @@
 -- Loaded after stubs/SqlServer/tsql_builtins.sql by create-db.sh.
 -- Phuong_an is left out of the applicant tables (TS_HS_Xettuyenhocba, TS_HoSoThiSinh): 22 queries join
 -- them with the plan tables and read Phuong_an unqualified, which both engines refuse as ambiguous.
+-- The enrolment transfer's three UPDATEs that named b.Phuong_an on them read the record's own (a.Phuong_an).
 set search_path = dbo;
 
 create table dbo.BSKT_DanhSachLop (
