@@ -49,7 +49,6 @@ Public Class rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_TheoMau_BGD
         Me.Diem_chuan.DataBindings.Add("Text", Me.DataSource, "Diem_chuan")
         Me.Muc_tieu_chi_phu.DataBindings.Add("Text", Me.DataSource, "Muc_tieu_chi_phu")
         Me.Thang_diem.DataBindings.Add("Text", Me.DataSource, "Thang_diem")
-        Me.To_hop_mon.DataBindings.Add("Text", Me.DataSource, "To_hop_mon")
         Me.NamTotNghiep_THPT.DataBindings.Add("Text", Me.DataSource, "NamTotNghiep_THPT")
         Me.Diem_nang_khieu1.DataBindings.Add("Text", Me.DataSource, "Diem_nang_khieu1")
         Me.Diem_nang_khieu2.DataBindings.Add("Text", Me.DataSource, "Diem_nang_khieu2")
