@@ -213,7 +213,7 @@ NOT_NAM:            trvLop.Nodes.Item(idxTrue).Nodes.Item(idxTrue_Nam).Nodes.Add
                         Case 1
                             str &= ", " & arr(1)
                         Case 2
-                            str &= ", Chuyên ngành: " & arr(2)
+                            str &= ", " & arr(2)
                         Case 3
                             str &= ", Lớp: " & arr(3)
                     End Select
@@ -257,7 +257,7 @@ NOT_NAM:            trvLop.Nodes.Item(idxTrue).Nodes.Item(idxTrue_Nam).Nodes.Add
                         Case 1
                             str &= ", " & arr(1)
                         Case 2
-                            str &= ", Chuyên ngành: " & arr(2)
+                            str &= ", " & arr(2)
                         Case 3
                             str &= ", Lớp: " & arr(3)
                     End Select
