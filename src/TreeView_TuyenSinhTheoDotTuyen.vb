@@ -239,7 +239,7 @@ Public Class TreeView_TuyenSinhTheoDotTuyen
                     ElseIf i = 1 Then
                         vtitle &= ", " & arrTitle(1)
                     ElseIf i = 2 Then
-                        vtitle &= ", Chuyên ngành: " & arrTitle(2)
+                        vtitle &= ", " & arrTitle(2)
                     ElseIf i = 3 Then
                         vtitle &= ", Lớp: " & arrTitle(3)
                     Else
@@ -292,7 +292,7 @@ Public Class TreeView_TuyenSinhTheoDotTuyen
                     ElseIf i = 1 Then
                         vtitle &= ", " & arrTitle(1)
                     ElseIf i = 2 Then
-                        vtitle &= ", Chuyên ngành: " & arrTitle(2)
+                        vtitle &= ", " & arrTitle(2)
                     ElseIf i = 3 Then
                         vtitle &= ", Lớp: " & arrTitle(3)
                     Else
