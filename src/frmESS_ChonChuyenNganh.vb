@@ -59,19 +59,22 @@ Public Class frmESS_ChonChuyenNganh
     Private Sub cmdChon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdChon.Click
         Try
             Dim dv As DataView = grvDanhSach.DataSource
+            Dim sIDs As String = Me.ID_chuyen_nganhs
             For i As Integer = 0 To dv.Count - 1
                 If dv(i)("Chon") Then
                     ' Builds a comma list in view order, e.g. "3,7"; a value set on the property
                     ' before clicking stays at the front.
-                    Me.ID_chuyen_nganhs = IIf(Me.ID_chuyen_nganhs <> "", Me.ID_chuyen_nganhs & ",", Me.ID_chuyen_nganhs) & dv(i)("ID_chuyen_nganh")
+                    sIDs = IIf(sIDs <> "", sIDs & ",", sIDs) & dv(i)("ID_chuyen_nganh")
                 End If
             Next
+            Me.ID_chuyen_nganhs = sIDs
 
             'lay nganh
             Me.Tag = 1
             ' Tag = 1 tells the caller a choice was made; Thoát leaves Tag unset.
             Me.Close()
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
