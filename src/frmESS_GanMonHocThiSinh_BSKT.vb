@@ -37,7 +37,9 @@ Public Class frmESS_GanMonHocThiSinh_BSKT
                 grcDanhSachMonChon.DataSource = dtMonHocThiSinh
             End If
         Catch ex As Exception
-
+            grcDanhSachMon.DataSource = Nothing
+            grcDanhSachMonChon.DataSource = Nothing
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
     Private Sub cmdThem_Click(sender As Object, e As EventArgs) Handles cmdThem.Click
