@@ -49,7 +49,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
             cmbID_chuyen_nganh_SelectedIndexChanged(sender, e)
             Thongbao("Cập nhật thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
     Private Sub cmdKhoaPhuongAn_Click(sender As Object, e As EventArgs) Handles cmdKhoaPhuongAn.Click
@@ -72,9 +72,9 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                     Dim dr As DataTable = mclsDM.LoadDanhMuc(strSQL)
                     If dr.Rows.Count > 0 Then
                         strSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET Lock=1 WHERE ID_chi_tieu=" & dv.Item(i)("ID_chi_tieu")
+                        mclsDM.Execute(strSQL)
+                        IsExistUpdate = True
                     End If
-                    mclsDM.Execute(strSQL)
-                    IsExistUpdate = True
                 End If
             Next
             If IsExistUpdate = True Then
@@ -84,7 +84,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                 Thongbao("Bạn tích chọn Mã ngành tuyển sinh cần khóa!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             End If
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
     Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton3.Click
@@ -119,7 +119,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                 Thongbao("Bạn tích chọn Mã ngành tuyển sinh cần mở khóa!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             End If
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
     Private Sub cmdXuatExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdXuatExcel.Click
@@ -154,7 +154,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
             Dim rpt As New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa(dv, ReportName)
             PrintXtraReport(rpt, False)
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -247,9 +247,9 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
             Dim strX As String = xlsFileName.Trim.ToLower.Substring(xlsFileName.Trim.Length - 3, 3)
             If strX = "xls" Then
                 Loader = False
+                Dim cn As ADODB.Connection = New ADODB.Connection()
                 Try
                     cmbChonFile.Items.Clear()
-                    Dim cn As ADODB.Connection = New ADODB.Connection()
                     Dim rs As ADODB.Recordset = New ADODB.Recordset()
                     cn.Open("Provider=Microsoft.Jet.OLEDB.4.0;" & "Data Source=" & xlsFileName & ";Extended Properties=""Excel 8.0;HDR=YES;""")
                     rs = cn.OpenSchema(ADODB.SchemaEnum.adSchemaTables)
@@ -266,6 +266,9 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                     Loader = True
                     If cmbChonFile.Items.Count > 0 Then cmbChonFile.SelectedIndex = 0
                 Catch ex As Exception
+                    Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Finally
+                    If cn.State = ADODB.ObjectStateEnum.adStateOpen Then cn.Close()
                 End Try
 
             End If

@@ -13,6 +13,11 @@ Namespace ADODB
         adSchemaTables = 20
     End Enum
 
+    Public Enum ObjectStateEnum
+        adStateClosed = 0
+        adStateOpen = 1
+    End Enum
+
     ''' <summary>A connection to an Excel workbook, read when opened.</summary>
     Public Class Connection
         Private mWorkbook As IWorkbook
@@ -23,6 +28,12 @@ Namespace ADODB
             If ConnectionString <> "" Then Me.ConnectionString = ConnectionString
             mWorkbook = ExcelSheetReader.OpenWorkbook(ExcelSheetReader.DataSourceOf(Me.ConnectionString))
         End Sub
+
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(mWorkbook Is Nothing, ObjectStateEnum.adStateClosed, ObjectStateEnum.adStateOpen)
+            End Get
+        End Property
 
         Public Sub Close()
             If mWorkbook IsNot Nothing Then mWorkbook.Close()
