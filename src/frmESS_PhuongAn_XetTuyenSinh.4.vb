@@ -24,7 +24,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
             Dim rpt As New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full(dv, Title)
             PrintXtraReport(rpt, False)
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
 
     End Sub
@@ -71,7 +71,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                 grcNganh_PhuongAn.DataSource = dt.DefaultView
             End If
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
