@@ -63,6 +63,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
             Next
             grcNganh_PhuongAn.DataSource = dtb.DefaultView
         Catch ex As Exception
+            grcNganh_PhuongAn.DataSource = Nothing
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -99,6 +101,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
             Next
             grcDanhSachChonThiSinh.DataSource = dtb.DefaultView
         Catch ex As Exception
+            grcDanhSachChonThiSinh.DataSource = Nothing
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -146,6 +150,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                 Thongbao("Bạn tích chọn Mã ngành tuyển sinh cần mở khóa!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             End If
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -276,6 +281,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                 ' Keeps the SelectedIndexChanged handlers quiet while the sheet list is cleared
                 ' and refilled.
                 Loader = False
+                Dim cnn As New ADODB.Connection
                 Try
                     cmbChonFile.Items.Clear()
 
@@ -286,7 +292,6 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                     Dim cnstr As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & database & ";Extended Properties=""Excel 8.0;HDR=YES;"""
 
                     'Criando a Conexão
-                    Dim cnn As New ADODB.Connection
                     Dim rs As New ADODB.Recordset
 
                     'Abrindo a conexão
@@ -315,7 +320,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                         cmbChonFile.SelectedIndex = 0
                     End If
                 Catch ex As Exception
-
+                    Loader = True
+                    Me.Cursor = Cursors.Default
+                    Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Finally
+                    If cnn.State = ADODB.ObjectStateEnum.adStateOpen Then cnn.Close()
                 End Try
             End If
             Me.Cursor = Cursors.Default
