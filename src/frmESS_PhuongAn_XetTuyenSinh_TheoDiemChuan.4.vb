@@ -39,8 +39,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
             End If
 
 #Region "Nguyện vọng 1"
-            ' Each choice has its own Try, so an exception stops the rest of that pass but the
-            ' next choice still runs. Rows already inserted stay in place.
+            ' Each choice has its own Try, so an exception stops the rest of that pass. The error
+            ' is shown and the run ends there. Rows already inserted stay in place.
             Try
                 ' Quota list: only unlocked rows (Lock=0) for the year, plan and round. Hoc_ba is
                 ' 0 when optXetTheo_TrungHocPTQG is checked and 1 otherwise. Every pass repeats
@@ -80,7 +80,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                             ' below 6.5. An ID_hoc_luc of 1 or 2, or a score of 6.5 or more, lets
                             ' the applicant through to the cut-off check.
                             If (dtChiTieu(i)("Ma_nganh").ToString.Trim = "7720601" Or dtChiTieu(i)("Ma_nganh").ToString.Trim = "7720603") And optCheckNganh.Checked = True Then
-                                If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 2 And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 1 And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
+                                If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "2" And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "1" And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
                                     boolCheckDiem = True
                                 End If
                             End If
@@ -131,7 +131,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
 
                                 ' Nguyen_vong is 1 here, and Tong_diem is stored rounded to 2
                                 ' decimals.
-                                strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtChiTieu(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",1," & dtTS_1.Rows(d)("Diem") & "," & dtTS_1.Rows(d)("Diem_uu_tien_khuvuc") & "," & dtTS_1.Rows(d)("Diem_uu_tien_doituong") & "," & Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2) & "," & dtTS_1.Rows(d)("Diem_chenh_to_hop") & "," & dtTS_1.Rows(d)("To_hop_mon_1") & ",'" & Diem_trung_binh & "')"
+                                strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtChiTieu(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",1," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_1") & ",'" & Diem_trung_binh & "')"
 
                                 mclsDM.Execute(strSql)
                                 'Cập nhật số thí sinh trúng tuyển
@@ -147,7 +147,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                     End If
                 Next
             Catch ex As Exception
-
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
 #End Region
 
@@ -182,7 +183,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                     For d As Integer = 0 To dtTS_1.Rows.Count - 1
                         Dim boolCheckDiem As Boolean = False
                         If (dtXetTuyen(i)("Ma_nganh").ToString.Trim = "7720601" Or dtXetTuyen(i)("Ma_nganh").ToString.Trim = "7720603") And optCheckNganh.Checked = True Then
-                            If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 2 And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 1 And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
+                            If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "2" And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "1" And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
                                 boolCheckDiem = True
                             End If
                         End If
@@ -199,7 +200,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                                 ' The applicant is skipped when the quota's cut-off is not above
                                 ' 0. This mirrors the choice-1 pass, which skips empty or zero
                                 ' cut-offs.
-                                If dtChi_tieu.Rows(0)("Diem_chuan") > 0 Then
+                                If Not IsDBNull(dtChi_tieu.Rows(0)("Diem_chuan")) AndAlso dtChi_tieu.Rows(0)("Diem_chuan") > 0 Then
                                     dblDiem_chuan = dtChi_tieu.Rows(0)("Diem_chuan")
                                     ' The count restarts from the stored value for each admission,
                                     ' so each UPDATE writes the stored count + 1. The reset to 0
@@ -236,7 +237,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                                         Next
                                         ' Nguyen_vong is 2 here. Later passes read this value in
                                         ' their Nguyen_vong<=k exclusions.
-                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",2," & dtTS_1.Rows(d)("Diem") & "," & dtTS_1.Rows(d)("Diem_uu_tien_khuvuc") & "," & dtTS_1.Rows(d)("Diem_uu_tien_doituong") & "," & Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2) & "," & dtTS_1.Rows(d)("Diem_chenh_to_hop") & "," & dtTS_1.Rows(d)("To_hop_mon_2") & ",'" & Diem_trung_binh & "')"
+                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",2," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_2") & ",'" & Diem_trung_binh & "')"
                                         mclsDM.Execute(strSql)
                                         'Cập nhật số thí sinh trúng tuyển
                                         strSql = "UPDATE TS_PhuongAnTuyenSinh SET So_thi_sinh_trung_tuyen=" & intSo_thi_sinh_trung_tuyen & " WHERE ID_chi_tieu=" & dtXetTuyen(i)("ID_chi_tieu")
@@ -248,7 +249,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                     Next
                 Next
             Catch ex As Exception
-
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
 #End Region
 
@@ -280,7 +282,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                         strSql = "SELECT * FROM TS_PhuongAnTuyenSinh WHERE Lock=0 AND Nam_tuyen_sinh=" & intNam_tuyen_sinh & " AND Phuong_an=" & intPhuong_An & "  AND ID_dot_tuyen=" & strDot_tuyen & " AND Hoc_ba=" & IIf(optXetTheo_TrungHocPTQG.Checked = True, 0, 1) & " AND Ma_nganh=N'" & SqlText(dtXetTuyen(i)("Ma_nganh")) & "'"
                         Dim dtChi_tieu As DataTable = mclsDM.LoadDanhMuc(strSql)
                         If (dtXetTuyen(i)("Ma_nganh").ToString.Trim = "7720601" Or dtXetTuyen(i)("Ma_nganh").ToString.Trim = "7720603") And optCheckNganh.Checked = True Then
-                            If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 2 And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 1 And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
+                            If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "2" And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "1" And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
                                 boolCheckDiem = True
                             End If
                         End If
@@ -288,7 +290,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
 
                         If boolCheckDiem = False Then
                             If dtChi_tieu.Rows.Count > 0 Then
-                                If dtChi_tieu.Rows(0)("Diem_chuan") > 0 Then
+                                If Not IsDBNull(dtChi_tieu.Rows(0)("Diem_chuan")) AndAlso dtChi_tieu.Rows(0)("Diem_chuan") > 0 Then
                                     dblDiem_chuan = dtChi_tieu.Rows(0)("Diem_chuan")
                                     intSo_thi_sinh_trung_tuyen = dtChi_tieu.Rows(0)("So_thi_sinh_trung_tuyen")
                                     If dblDiem_chuan <= dtTS_1.Rows(d)("Tong_diem") Then
@@ -320,7 +322,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
 
                                         ' Nguyen_vong is 3 here, and ID_to_hop_mon comes from
                                         ' To_hop_mon_3.
-                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",3," & dtTS_1.Rows(d)("Diem") & "," & dtTS_1.Rows(d)("Diem_uu_tien_khuvuc") & "," & dtTS_1.Rows(d)("Diem_uu_tien_doituong") & "," & Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2) & "," & dtTS_1.Rows(d)("Diem_chenh_to_hop") & "," & dtTS_1.Rows(d)("To_hop_mon_3") & ",'" & Diem_trung_binh & "')"
+                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",3," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_3") & ",'" & Diem_trung_binh & "')"
                                         mclsDM.Execute(strSql)
                                         'Cập nhật số thí sinh trúng tuyển
                                         strSql = "UPDATE TS_PhuongAnTuyenSinh SET So_thi_sinh_trung_tuyen=" & intSo_thi_sinh_trung_tuyen & " WHERE ID_chi_tieu=" & dtXetTuyen(i)("ID_chi_tieu")
@@ -332,7 +334,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                     Next
                 Next
             Catch ex As Exception
-
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
 #End Region
 
@@ -362,14 +365,14 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                         Dim boolCheckDiem As Boolean = False
 
                         If (dtXetTuyen(i)("Ma_nganh").ToString.Trim = "7720601" Or dtXetTuyen(i)("Ma_nganh").ToString.Trim = "7720603") And optCheckNganh.Checked = True Then
-                            If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 2 And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 1 And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
+                            If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "2" And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "1" And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
                                 boolCheckDiem = True
                             End If
                         End If
 
                         If boolCheckDiem = False Then
                             If dtChi_tieu.Rows.Count > 0 Then
-                                If dtChi_tieu.Rows(0)("Diem_chuan") > 0 Then
+                                If Not IsDBNull(dtChi_tieu.Rows(0)("Diem_chuan")) AndAlso dtChi_tieu.Rows(0)("Diem_chuan") > 0 Then
                                     dblDiem_chuan = dtChi_tieu.Rows(0)("Diem_chuan")
                                     intSo_thi_sinh_trung_tuyen = dtChi_tieu.Rows(0)("So_thi_sinh_trung_tuyen")
                                     If dblDiem_chuan <= dtTS_1.Rows(d)("Tong_diem") Then
@@ -400,7 +403,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                                         Next
                                         ' Nguyen_vong is 4 here, and ID_to_hop_mon comes from
                                         ' To_hop_mon_4.
-                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",4," & dtTS_1.Rows(d)("Diem") & "," & dtTS_1.Rows(d)("Diem_uu_tien_khuvuc") & "," & dtTS_1.Rows(d)("Diem_uu_tien_doituong") & "," & Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2) & "," & dtTS_1.Rows(d)("Diem_chenh_to_hop") & "," & dtTS_1.Rows(d)("To_hop_mon_4") & ",'" & Diem_trung_binh & "')"
+                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",4," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_4") & ",'" & Diem_trung_binh & "')"
                                         mclsDM.Execute(strSql)
                                         'Cập nhật số thí sinh trúng tuyển
                                         strSql = "UPDATE TS_PhuongAnTuyenSinh SET So_thi_sinh_trung_tuyen=" & intSo_thi_sinh_trung_tuyen & "  WHERE ID_chi_tieu=" & dtXetTuyen(i)("ID_chi_tieu")
@@ -414,7 +417,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                 Next
 
             Catch ex As Exception
-
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
 #End Region
 
@@ -446,14 +450,14 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                         Dim boolCheckDiem As Boolean = False
 
                         If (dtXetTuyen(i)("Ma_nganh").ToString.Trim = "7720601" Or dtXetTuyen(i)("Ma_nganh").ToString.Trim = "7720603") And optCheckNganh.Checked = True Then
-                            If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 2 And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 1 And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
+                            If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "2" And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "1" And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
                                 boolCheckDiem = True
                             End If
                         End If
 
                         If boolCheckDiem = False Then
                             If dtChi_tieu.Rows.Count > 0 Then
-                                If dtChi_tieu.Rows(0)("Diem_chuan") > 0 Then
+                                If Not IsDBNull(dtChi_tieu.Rows(0)("Diem_chuan")) AndAlso dtChi_tieu.Rows(0)("Diem_chuan") > 0 Then
                                     dblDiem_chuan = dtChi_tieu.Rows(0)("Diem_chuan")
                                     intSo_thi_sinh_trung_tuyen = dtChi_tieu.Rows(0)("So_thi_sinh_trung_tuyen")
                                     If dblDiem_chuan <= dtTS_1.Rows(d)("Tong_diem") Then
@@ -485,7 +489,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
 
                                         ' Nguyen_vong is 5 here, and ID_to_hop_mon comes from
                                         ' To_hop_mon_5.
-                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",5," & dtTS_1.Rows(d)("Diem") & "," & dtTS_1.Rows(d)("Diem_uu_tien_khuvuc") & "," & dtTS_1.Rows(d)("Diem_uu_tien_doituong") & "," & Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2) & "," & dtTS_1.Rows(d)("Diem_chenh_to_hop") & "," & dtTS_1.Rows(d)("To_hop_mon_5") & ",'" & Diem_trung_binh & "')"
+                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",5," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_5") & ",'" & Diem_trung_binh & "')"
                                         mclsDM.Execute(strSql)
                                         'Cập nhật số thí sinh trúng tuyển
                                         strSql = "UPDATE TS_PhuongAnTuyenSinh SET So_thi_sinh_trung_tuyen=" & intSo_thi_sinh_trung_tuyen & " WHERE ID_chi_tieu=" & dtXetTuyen(i)("ID_chi_tieu")
@@ -497,7 +501,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                     Next
                 Next
             Catch ex As Exception
-
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
 #End Region
 
@@ -527,14 +532,14 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                         Dim dtChi_tieu As DataTable = mclsDM.LoadDanhMuc(strSql)
                         Dim boolCheckDiem As Boolean = False
                         If (dtXetTuyen(i)("Ma_nganh").ToString.Trim = "7720601" Or dtXetTuyen(i)("Ma_nganh").ToString.Trim = "7720603") And optCheckNganh.Checked = True Then
-                            If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 2 And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> 1 And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
+                            If dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "2" And dtTS_1.Rows(d)("ID_hoc_luc").ToString.Trim <> "1" And dtTS_1.Rows(d)("Diem_xettotnghiep_THPT") < 6.5 Then
                                 boolCheckDiem = True
                             End If
                         End If
 
                         If boolCheckDiem = False Then
                             If dtChi_tieu.Rows.Count > 0 Then
-                                If dtChi_tieu.Rows(0)("Diem_chuan") > 0 Then
+                                If Not IsDBNull(dtChi_tieu.Rows(0)("Diem_chuan")) AndAlso dtChi_tieu.Rows(0)("Diem_chuan") > 0 Then
                                     dblDiem_chuan = dtChi_tieu.Rows(0)("Diem_chuan")
                                     intSo_thi_sinh_trung_tuyen = dtChi_tieu.Rows(0)("So_thi_sinh_trung_tuyen")
                                     If dblDiem_chuan <= dtTS_1.Rows(d)("Tong_diem") Then
@@ -567,7 +572,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
 
                                         ' Nguyen_vong is 6 here, and ID_to_hop_mon comes from
                                         ' To_hop_mon_6.
-                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",6," & dtTS_1.Rows(d)("Diem") & "," & dtTS_1.Rows(d)("Diem_uu_tien_khuvuc") & "," & dtTS_1.Rows(d)("Diem_uu_tien_doituong") & "," & Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2) & "," & dtTS_1.Rows(d)("Diem_chenh_to_hop") & "," & dtTS_1.Rows(d)("To_hop_mon_6") & ",'" & Diem_trung_binh & "')"
+                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",6," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_6") & ",'" & Diem_trung_binh & "')"
                                         mclsDM.Execute(strSql)
                                         'Cập nhật số thí sinh trúng tuyển
                                         strSql = "UPDATE TS_PhuongAnTuyenSinh SET So_thi_sinh_trung_tuyen=" & intSo_thi_sinh_trung_tuyen & " WHERE ID_chi_tieu=" & dtXetTuyen(i)("ID_chi_tieu")
@@ -579,11 +584,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                     Next
                 Next
             Catch ex As Exception
-
+                mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
 #End Region
-            ' This message appears once all six passes finish, even when a pass stopped early,
-            ' because each pass catches its own exceptions.
+            ' This message appears once all six passes finish.
             mdlMsg.Thongbao("Bạn đã xét tuyển theo Điểm chuẩn xong!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             ' The cmbID_chuyen_nganh handler is called directly, passing this click's sender and
             ' arguments.
@@ -601,6 +606,14 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
     ''' </summary>
     Private Shared Function SqlText(value As Object) As String
         Return value.ToString.Trim.Replace("'", "''")
+    End Function
+
+    ''' <summary>
+    ''' Writes a numeric value for T-SQL with a period as the decimal separator, whatever the
+    ''' regional settings.
+    ''' </summary>
+    Private Shared Function SqlNumber(value As Object) As String
+        Return Convert.ToString(value, System.Globalization.CultureInfo.InvariantCulture)
     End Function
 #End Region
 
