@@ -40,6 +40,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
             ' The False argument is passed the same way for all three reports.
             mdlCommon.PrintXtraReport(rpt, False)
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
     Private Sub printDanhSachDo_Click(sender As Object, e As EventArgs) Handles printDanhSachDo.Click
@@ -68,7 +69,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
             Dim rpt As New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full(dv, strTitle)
             mdlCommon.PrintXtraReport(rpt, False)
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
     Private Sub printThiSinhTruot_Click(sender As Object, e As EventArgs) Handles printThiSinhTruot.Click
@@ -96,6 +97,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
             Dim rpt As New rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full_CaDoTruot(dv, strTitle_Report, strTitle)
             mdlCommon.PrintXtraReport(rpt, False)
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 End Class
