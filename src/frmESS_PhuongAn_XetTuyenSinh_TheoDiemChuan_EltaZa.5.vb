@@ -4,8 +4,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     Private Sub cmbLoai_Tuyen_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbLoai_Tuyen.SelectedIndexChanged
         Try
             If Loader Then
-                ' The grid is reloaded only when round, year and plan are all filled in.
-                If cmbDot_tuyen.Text.Trim = "" Or cmbNam_tuyen_sinh.Text.Trim = "" Or cmbPhuong_An.Text.Trim = "" Then Exit Sub
+                ' The grid is reloaded only when round, year, plan and admission type are all filled in.
+                If cmbDot_tuyen.Text.Trim = "" Or cmbNam_tuyen_sinh.Text.Trim = "" Or cmbPhuong_An.Text.Trim = "" Or cmbLoai_Tuyen.Text.Trim = "" Then Exit Sub
                 Dim nam As Integer = 0, Phuong_An As Integer = 0, Dot_tuyen As Integer = 0
                 Dot_tuyen = cmbDot_tuyen.SelectedValue
                 If cmbPhuong_An.Text.Trim <> "" Then
@@ -30,6 +30,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                 grcNganh_PhuongAn.DataSource = dtMon_Xet_Diem.DefaultView
             End If
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -53,6 +54,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                 Loader = True
             End If
         Catch ex As Exception
+            Loader = True
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
