@@ -20,6 +20,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             mclsDM.Execute(strSQL)
             Thongbao("Xóa thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
     Private Sub cmdXacNhanDenNhapHoc_Click(sender As System.Object, e As System.EventArgs) Handles cmdXacNhanDenNhapHoc.Click
@@ -36,7 +37,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                     strSQL = "SELECT ID_sv FROM STU_HOSOSINHVIEN WHERE Phuong_An=" & intPhuong_An & "  AND ID_dot_tuyen_sinh=" & intDot_tuyen & " AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND Ma_ho_so=N'" & tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "'"
                     Dim tbl_SV As DataTable = mclsDM.LoadDanhMuc(strSQL)
                     If tbl_SV.Rows.Count > 0 Then
-                        strSQL = "UPDATE STU_HOSOSINHVIEN SET ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & tblDanhSach.Rows(I)("ID_chuyen_nganh") & ",ID_doi_tuong_TS=" & tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID") & ", ID_khu_vuc_TS=" & tblDanhSach.Rows(I)("ID_khu_vuc") & ",Tong_diem=" & tblDanhSach.Rows(I)("Tong_diem") & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
+                        strSQL = "UPDATE STU_HOSOSINHVIEN SET ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & SqlNumber(tblDanhSach.Rows(I)("ID_chuyen_nganh")) & ",ID_doi_tuong_TS=" & SqlNumber(tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID")) & ", ID_khu_vuc_TS=" & SqlNumber(tblDanhSach.Rows(I)("ID_khu_vuc")) & ",Tong_diem=" & SqlNumber(tblDanhSach.Rows(I)("Tong_diem")) & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
                         mclsDM.Execute(strSQL)
                     Else
                         mclsDM.ThemMoi_TS_PhuongAn_STU_HoSoSinhVien(CType(cmbPhuong_An.Text.Trim, Integer), cmbNam_tuyen_sinh.Text.Trim, intDot_tuyen, cmbLoai_Tuyen.SelectedValue, tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim)
@@ -54,7 +55,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                     strSQL = "SELECT ID_sv FROM STU_HOSOSINHVIEN WHERE Phuong_An=" & intPhuong_An & "  AND ID_dot_tuyen_sinh=" & intDot_tuyen & " AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND CMND=N'" & tblDanhSach.Rows(I)("CMND").ToString.Trim.Replace("'", "''") & "'"
                     Dim tbl_SV As DataTable = mclsDM.LoadDanhMuc(strSQL)
                     If tbl_SV.Rows.Count > 0 Then
-                        strSQL = "UPDATE STU_HOSOSINHVIEN SET  ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & tblDanhSach.Rows(I)("ID_chuyen_nganh") & ",ID_doi_tuong_TS=" & tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID") & ", ID_khu_vuc_TS=" & tblDanhSach.Rows(I)("ID_khu_vuc") & ",Tong_diem=" & tblDanhSach.Rows(I)("Tong_diem") & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
+                        strSQL = "UPDATE STU_HOSOSINHVIEN SET  ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & SqlNumber(tblDanhSach.Rows(I)("ID_chuyen_nganh")) & ",ID_doi_tuong_TS=" & SqlNumber(tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID")) & ", ID_khu_vuc_TS=" & SqlNumber(tblDanhSach.Rows(I)("ID_khu_vuc")) & ",Tong_diem=" & SqlNumber(tblDanhSach.Rows(I)("Tong_diem")) & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
                         mclsDM.Execute(strSQL)
                     Else
                         mclsDM.ThemMoi_TS_PhuongAn_STU_HoSoSinhVien_THPT(CType(cmbPhuong_An.Text.Trim, Integer), cmbNam_tuyen_sinh.Text.Trim, intDot_tuyen, cmbLoai_Tuyen.SelectedValue, tblDanhSach.Rows(I)("CMND").ToString.Trim)
@@ -73,7 +74,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                     strSQL = "SELECT ID_sv FROM STU_HOSOSINHVIEN WHERE Phuong_An=" & intPhuong_An & "  AND ID_dot_tuyen_sinh=" & intDot_tuyen & " AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND Ma_ho_so=N'" & tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "'"
                     Dim tbl_SV As DataTable = mclsDM.LoadDanhMuc(strSQL)
                     If tbl_SV.Rows.Count > 0 Then
-                        strSQL = "UPDATE STU_HOSOSINHVIEN SET  ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & tblDanhSach.Rows(I)("ID_chuyen_nganh") & ",ID_doi_tuong_TS=" & tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID") & ", ID_khu_vuc_TS=" & tblDanhSach.Rows(I)("ID_khu_vuc") & ",Tong_diem=" & tblDanhSach.Rows(I)("Tong_diem") & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
+                        strSQL = "UPDATE STU_HOSOSINHVIEN SET  ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & SqlNumber(tblDanhSach.Rows(I)("ID_chuyen_nganh")) & ",ID_doi_tuong_TS=" & SqlNumber(tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID")) & ", ID_khu_vuc_TS=" & SqlNumber(tblDanhSach.Rows(I)("ID_khu_vuc")) & ",Tong_diem=" & SqlNumber(tblDanhSach.Rows(I)("Tong_diem")) & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
                         mclsDM.Execute(strSQL)
                     Else
                         mclsDM.ThemMoi_TS_PhuongAn_STU_HoSoSinhVien_NangKhieu(CType(cmbPhuong_An.Text.Trim, Integer), cmbNam_tuyen_sinh.Text.Trim, intDot_tuyen, cmbLoai_Tuyen.SelectedValue, tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim)
@@ -88,6 +89,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             End If
             Thongbao("Cập nhật dữ liệu sang Hồ sơ nhập học thành công!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
     Private Sub cmdBoXacNhanDenNhapHoc_Click(sender As System.Object, e As System.EventArgs) Handles cmdBoXacNhanDenNhapHoc.Click
@@ -103,6 +105,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             Next
             grvNganh_PhuongAn_SelectionChanged(sender, e)
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 #End Region
