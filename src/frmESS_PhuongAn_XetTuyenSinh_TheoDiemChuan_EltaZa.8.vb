@@ -68,9 +68,10 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                 ElseIf iID_Kieu_tuyen_sinh = 3 Then
                     Thongbao("Bạn hãy chọn Loại Xét tuyển học bạ kết hợp thi NK để in báo cáo này!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
                 End If
+                Exit Sub
             End If
             ' The user enters the plan as text; CInt throws on a non-numeric entry. The Catch
-            ' below then ends the click with nothing printed.
+            ' below then shows the error and nothing is printed.
             Dim dtsource As DataView = mclsDM.LoadDanhMuc(sSQL).DefaultView
             ' Decision text comes from the first row for this year and round. The query has no
             ' ORDER BY, so with several rows the one chosen is not fixed. With none, the
@@ -86,6 +87,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             Dim rpt As rpt_PRITERA_DanhSachThiSinh_TrungTuyen_HocLuc = New rpt_PRITERA_DanhSachThiSinh_TrungTuyen_HocLuc(dtsource, msHeader, msQuyetDinhsTrungTuyen)
             PrintXtraReport(rpt, False)
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
 
     End Sub
@@ -141,6 +143,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                 ElseIf iID_Kieu_tuyen_sinh = 3 Then
                     Thongbao("Bạn hãy chọn Loại Xét tuyển học bạ kết hợp thi NK để in báo cáo này!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
                 End If
+                Exit Sub
             End If
             Dim dtsource As DataView = mclsDM.LoadDanhMuc(sSQL).DefaultView
             ' As above, only the first decision row for the year and round is used, and its
@@ -154,6 +157,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             Dim rpt As rpt_PRITERA_DanhSachThiSinh_XetTuyen_HocLuc = New rpt_PRITERA_DanhSachThiSinh_XetTuyen_HocLuc(dtsource, msHeader, msQuyetDinhsTrungTuyen)
             PrintXtraReport(rpt, False)
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
@@ -226,6 +230,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             Dim rpt As rpt_PRITERA_DanhSachThiSinh_TrungTuyen_HocBa_ABC = New rpt_PRITERA_DanhSachThiSinh_TrungTuyen_HocBa_ABC(dtsource, msHeader, msQuyetDinhsTrungTuyen, msGhiChu)
             PrintXtraReport(rpt, False)
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 End Class
