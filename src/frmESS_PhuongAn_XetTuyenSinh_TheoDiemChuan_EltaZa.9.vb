@@ -77,7 +77,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                 ElseIf strHinh_thuc_TS_ID = 3 Then
                     mdlMsg.Thongbao("Bạn hãy chọn Loại Xét tuyển học bạ kết hợp thi NK để in báo cáo này!", vbInformation, "Thông báo", ContentAlignment.MiddleCenter)
                 End If
-
+                Exit Sub
             End If
             Dim dtView As DataView = mclsDM.LoadDanhMuc(strSQL).DefaultView
 
@@ -95,7 +95,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             mdlCommon.PrintXtraReport(rptTemp, False)
 
         Catch ex As Exception
-
+            mdlMsg.Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
 
     End Sub
