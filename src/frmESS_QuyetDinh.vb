@@ -32,6 +32,7 @@ Public Class frmESS_QuyetDinh
                 mclsDM.Execute(sSQL)
             End If
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
 
         End Try
     End Sub
