@@ -80,7 +80,7 @@ Public Class frmESS_ThietLapTyLe
             Me.Tag = 1
             Me.Close()
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 End Class
