@@ -1,3 +1,4 @@
+Imports System.Data.SqlClient
 Imports ESSData
 Imports ESSCommon
 Imports DevExpress.XtraBars
@@ -90,6 +91,7 @@ Partial Public Class frmESS_ToChucThi_PhanPhong_BSKT
                             ' Only successful inserts count toward the room's Si_so.
                             isobanghi = isobanghi + 1
                         Catch ex As Exception
+                            If i = dtPhongThi.Rows.Count - 1 Then Throw
                         End Try
                     End If
 
@@ -228,6 +230,7 @@ Partial Public Class frmESS_ToChucThi_PhanPhong_BSKT
     ''' per placed candidate. Returns False when a candidate has no SBD or when an error occurs.
     ''' </summary>
     Private Function GenToChuThi(ID_dot_tuyen As Integer, Dot_thi As Integer, ID_mon As Integer, [Group] As String) As Boolean
+        Dim ID_thi As Integer = 0
         Try
             Dim dtCheck As DataTable = Connect.SelectTable(" SELECT * FROM BSKT_DotThi_ThiSinh a JOIN 
  BSKT_DotThi_Phong b ON b.ID_dot_thi_phong = a.ID_dot_thi_phong 
@@ -247,7 +250,7 @@ WHERE a.ID_dot_tuyen = " & ID_dot_tuyen & " And a.Dot_thi = " & Dot_thi & " And 
  Select @@IDENTITY"
             ' The trailing SELECT @@IDENTITY returns the new exam's ID_thi, which links the room
             ' and detail rows.
-            Dim ID_thi As Integer = Connect.ExecuteScalar(sSQLInsert)
+            ID_thi = Connect.ExecuteScalar(sSQLInsert)
             For i As Integer = 0 To dtPhongThi.Rows.Count - 1
                 Dim ID_phongthi As Integer = 0
                 sSQLInsert = "INSERT INTO dbo.BSKT_ToChucThi_PhongThi (ID_phong,So_thi_sinh,Ten_phong,ID_thi,ID_dot_thi_phong, Ngay_thi, Gio_bat_dau_code, Gio_ket_thuc_code, ID_can_bo_coi_thi1, ID_can_bo_coi_thi2 ) 
@@ -261,6 +264,11 @@ SELECT ID_phong, Si_so, Ten_phong, " & ID_thi & ",ID_dot_thi_phong, Ngay_thi, Gi
             Next
             Return True
         Catch ex As Exception
+            If ID_thi > 0 Then
+                Connect.Execute(" DELETE BSKT_ToChucThiChiTiet WHERE ID_thi = @ID_thi", New SqlParameter("@ID_thi", ID_thi))
+                Connect.Execute(" DELETE BSKT_ToChucThi_PhongThi WHERE ID_thi = @ID_thi", New SqlParameter("@ID_thi", ID_thi))
+                Connect.Execute(" DELETE BSKT_ToChucThi WHERE ID_thi = @ID_thi", New SqlParameter("@ID_thi", ID_thi))
+            End If
             MessageBox.Show(ex.Message, "Lỗi phát sinh", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End Try
@@ -305,6 +313,7 @@ SELECT ID_phong, Si_so, Ten_phong, " & ID_thi & ",ID_dot_thi_phong, Ngay_thi, Gi
                 Connect.Execute(" DELETE BSKT_ToChucThi WHERE ID_thi = " & ID_thi)
                 Connect.Execute(" UPDATE BSKT_DotThi_DuKienMoPhong SET isGen = 0 WHERE ID_dot_thi_du_kien = " & dr("ID_dot_thi_du_kien"))
             Catch ex As Exception
+                Throw
             End Try
             SaveLog(160163, LoaiSuKien.Xoa, gobjUser.FullName & " thu hồi tổ chức thi " & dr("Ten_mon"))
             grvDanhSach.SetRowCellValue(grvDanhSach.FocusedRowHandle, "isGen", False)
