@@ -79,6 +79,7 @@ Partial Public Class frmESS_ToChucThi_PhanPhong_BSKT
             End If
 
         Catch ex As Exception
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
