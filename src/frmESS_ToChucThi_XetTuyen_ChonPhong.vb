@@ -29,7 +29,8 @@ Public Class frmESS_ToChucThi_XetTuyen_ChonPhong
 
     Private Sub GenPhong()
         Dim Tong_sinh_vien As Integer = mTong_sinh_vien
-        Dim So_TS_phong As Integer = txtMaxphong.Text
+        Dim So_TS_phong As Integer
+        If Not Integer.TryParse(txtMaxphong.Text, So_TS_phong) OrElse So_TS_phong <= 0 Then Exit Sub
         If Tong_sinh_vien > So_TS_phong Then
             ' Room count is the ceiling of candidates over the per-room maximum. For 50 candidates
             ' and 24 per room, Fix gives 2 and the remainder 2 adds a third room.
@@ -38,8 +39,8 @@ Public Class frmESS_ToChucThi_XetTuyen_ChonPhong
         Else
             So_phong = 1
         End If
-        ' CInt rounds, so 50 over 3 rooms gives 17 per room and the last room takes the rest, 16.
-        Dim So_thi_sinh As Integer = CInt(Tong_sinh_vien / So_phong)
+        ' Ceiling of the average, so 50 over 3 rooms gives 17 per room and the last room takes the rest, 16.
+        Dim So_thi_sinh As Integer = CInt(Math.Ceiling(Tong_sinh_vien / So_phong))
 
         Dim dt As New DataTable()
 
@@ -81,7 +82,7 @@ Public Class frmESS_ToChucThi_XetTuyen_ChonPhong
             Me.Tag = dt
             Me.Close()
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
     End Sub
 
