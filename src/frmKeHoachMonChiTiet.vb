@@ -189,8 +189,9 @@ Public Class frmKeHoachMonChiTietXepTiet
     End Sub
     Private Sub frmLapKeHoachNamCreate_Paint(sender As Object, e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         ' At angle 90 the gradient runs from gBgColor1 at the top to gBgColor2 at the bottom.
-        Dim backBrush As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90)
-        e.Graphics.FillRectangle(backBrush, 0, 0, Me.Width, Me.Height)
+        Using backBrush As Brush = New System.Drawing.Drawing2D.LinearGradientBrush(New Rectangle(0, 0, Me.Width, Me.Height), gBgColor1, gBgColor2, 90)
+            e.Graphics.FillRectangle(backBrush, 0, 0, Me.Width, Me.Height)
+        End Using
     End Sub
     Private Sub grdViewMonChiTiet_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles grdViewMonChiTiet.CellEndEdit
         Try
