@@ -1,4 +1,5 @@
 Imports C1.Win.C1FlexGrid
+Imports System.Globalization
 Imports TELVILIO_Utility.CDuLieu
 
 Partial Public Class frmESS_PhuongAn_XetTuyenSinh
@@ -47,9 +48,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
             ' and a major that admits nobody ends with Diem_chuan 0.
             sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set So_thi_sinh_trung_tuyen=0,Diem_chuan=0 WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" & LoaiTuyen & " And Phuong_An=" & phuong_an & " AND  ID_dot_tuyen=" & id_dot_tuyen
             mclsDM.Execute(sSQL)
-            ' Each preference pass has its own Try with an empty Catch. An exception silently
-            ' stops the rest of that pass, the next pass still runs, and the completion message
-            ' appears either way.
+            ' Each preference pass has its own Try. An exception shows its message and ends the
+            ' run, so the later passes and the completion message are skipped.
             Try
                 '-------1-----
                 sSQL = "Select * FROM TS_PhuongAnTuyenSinh_LoaiTuyen WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" & LoaiTuyen & " And Phuong_An=" & phuong_an & " AND  ID_dot_tuyen=" & id_dot_tuyen
@@ -162,7 +162,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         Diem_chuan = Math.Round(dt.Rows(J)("Tong_diem"), 2)
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                             & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                            & "VALUES (" & dt.Rows(J)("Diem") & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',1," & dt.Rows(J)("Diem") & "," & dt.Rows(J)("Diem_uu_tien_khuvuc") & "," & dt.Rows(J)("Diem_uu_tien_doituong") & "," & Math.Round(dt.Rows(J)("Tong_diem"), 2) & "," & dt.Rows(J)("Diem_chenh_to_hop") & "," & dt.Rows(J)("To_hop_mon_1") & ",'" & TBCM_1 & "')"
+                                            & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',1," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_1") & ",'" & TBCM_1 & "')"
                                         mclsDM.Execute(sSQL)
 
                                         ' The cut-off is the lowest Tong_diem among all seats of
@@ -183,7 +183,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         End If
                                         ' Writes the local running count together with the cut-off
                                         ' rounded to 2 places.
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & Math.Round(Diem_chuan, 2) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Math.Round(Diem_chuan, 2)) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
 
 
@@ -195,6 +195,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                     End If
                 Next
             Catch ex As Exception
+                Call Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
             '-------1-----
 
@@ -285,7 +287,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         ' To_hop_mon_2; otherwise the row is built as in pass 1.
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                                 & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                                & "VALUES (" & dt.Rows(J)("Diem") & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',2," & dt.Rows(J)("Diem") & "," & dt.Rows(J)("Diem_uu_tien_khuvuc") & "," & dt.Rows(J)("Diem_uu_tien_doituong") & "," & Math.Round(dt.Rows(J)("Tong_diem"), 2) & "," & dt.Rows(J)("Diem_chenh_to_hop") & "," & dt.Rows(J)("To_hop_mon_2") & ",'" & TBCM_1 & "')"
+                                                & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',2," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_2") & ",'" & TBCM_1 & "')"
                                         mclsDM.Execute(sSQL)
 
                                         Dim dtDC As DataView
@@ -300,7 +302,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                 Diem_chuan = Math.Round(dtDC(0)("Diem_chuan"), 2)
                                             End If
                                         End If
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & Diem_chuan & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
                                     Else
                                         ' Reached only when the quota row is already full. The
@@ -312,7 +314,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                             ' Finds the scores by this applicant's ID_Register and
                                             ' the preference-2 combination. TBCM is not wrapped in
                                             ' isnull here, so a NULL score makes Math.Round throw.
-                                            ' The empty Catch then ends the rest of pass 2.
+                                            ' The Catch of pass 2 then shows it and ends the run.
                                             sSQL = "SELECT TBCM FROM TS_DH_Diemthanhphan_monhoc a INNER JOIN TS_DH_Dangky_nguyenvong b ON a.ID_HSXT_Hocba=b.ID_HSXT_Hocba INNER JOIN TS_DH_Tohopmon c ON b.To_hop_mon_2=c.ID And a.ID_mon in (SELECT ID_ FROM dbo.SplitString(c.ID_tohopmon ,',')) WHERE a.ID_HSXT_Hocba=N'" & dt.Rows(J)("ID_Register").ToString().Trim().Replace("'", "''") & "' AND Ma_nganh_2= N'" & dtChiTieu(I)("Ma_nganh").ToString().Trim().Replace("'", "''") & "'"
 
                                             Dim dtDiem_TBCM_new As String = ""
@@ -342,6 +344,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                     Next
                 Next
             Catch ex As Exception
+                Call Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
             '-------2-----
 
@@ -422,7 +426,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         ' in this pass holds the preference-3 scores.
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                                 & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                                & "VALUES (" & dt.Rows(J)("Diem") & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',3," & dt.Rows(J)("Diem") & "," & dt.Rows(J)("Diem_uu_tien_khuvuc") & "," & dt.Rows(J)("Diem_uu_tien_doituong") & "," & Math.Round(dt.Rows(J)("Tong_diem"), 2) & "," & dt.Rows(J)("Diem_chenh_to_hop") & "," & dt.Rows(J)("To_hop_mon_3") & ",'" & TBCM_2 & "')"
+                                                & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',3," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_3") & ",'" & TBCM_2 & "')"
                                         mclsDM.Execute(sSQL)
 
                                         sSQL = "SELECT MIN(Tong_diem) AS Diem_Chuan FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
@@ -433,7 +437,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                 Diem_chuan = Math.Round(dtDC(0)("Diem_chuan"), 2)
                                             End If
                                         End If
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & Diem_chuan & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
                                     Else
                                         Dim dtDiem_New As DataTable
@@ -467,6 +471,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                     Next
                 Next
             Catch ex As Exception
+                Call Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
             '-------3-----
             '-------4-----
@@ -546,7 +552,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         ' Nguyen_vong is 4, with the scores from TBCM_4.
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                             & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                            & "VALUES (" & dt.Rows(J)("Diem") & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',4," & dt.Rows(J)("Diem") & "," & dt.Rows(J)("Diem_uu_tien_khuvuc") & "," & dt.Rows(J)("Diem_uu_tien_doituong") & "," & Math.Round(dt.Rows(J)("Tong_diem"), 2) & "," & dt.Rows(J)("Diem_chenh_to_hop") & "," & dt.Rows(J)("To_hop_mon_4") & ",'" & TBCM_4 & "')"
+                                            & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',4," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_4") & ",'" & TBCM_4 & "')"
                                         mclsDM.Execute(sSQL)
 
 
@@ -557,7 +563,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                 Diem_chuan = Math.Round(dtDC(0)("Diem_chuan"), 2)
                                             End If
                                         End If
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & Diem_chuan & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
                                     Else
                                         Dim dtDiem_New As DataTable
@@ -589,6 +595,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                     Next
                 Next
             Catch ex As Exception
+                Call Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
             '-------4-----
             '-------5-----
@@ -665,7 +673,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         ' Nguyen_vong is 5, with the scores from TBCM_5.
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                                 & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                                & "VALUES (" & dt.Rows(J)("Diem") & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',5," & dt.Rows(J)("Diem") & "," & dt.Rows(J)("Diem_uu_tien_khuvuc") & "," & dt.Rows(J)("Diem_uu_tien_doituong") & "," & Math.Round(dt.Rows(J)("Tong_diem"), 2) & "," & dt.Rows(J)("Diem_chenh_to_hop") & "," & dt.Rows(J)("To_hop_mon_5") & ",'" & TBCM_5 & "')"
+                                                & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',5," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_5") & ",'" & TBCM_5 & "')"
                                         mclsDM.Execute(sSQL)
 
                                         sSQL = "SELECT MIN(Tong_diem) AS Diem_Chuan FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
@@ -675,7 +683,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                 Diem_chuan = Math.Round(dtDC(0)("Diem_chuan"), 2)
                                             End If
                                         End If
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & Diem_chuan & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
                                     Else
                                         Dim dtDiem_New As DataTable
@@ -708,6 +716,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                     Next
                 Next
             Catch ex As Exception
+                Call Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
             '-------5-----
             '-------6-----
@@ -786,7 +796,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         ' Nguyen_vong is 6, with the scores from TBCM_6.
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                             & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                            & "VALUES (" & dt.Rows(J)("Diem") & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',6," & dt.Rows(J)("Diem") & "," & dt.Rows(J)("Diem_uu_tien_khuvuc") & "," & dt.Rows(J)("Diem_uu_tien_doituong") & "," & Math.Round(dt.Rows(J)("Tong_diem"), 2) & "," & dt.Rows(J)("Diem_chenh_to_hop") & "," & dt.Rows(J)("To_hop_mon_6") & ",'" & TBCM_6 & "')"
+                                            & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',6," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_6") & ",'" & TBCM_6 & "')"
                                         mclsDM.Execute(sSQL)
 
 
@@ -797,7 +807,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                 Diem_chuan = Math.Round(dtDC(0)("Diem_chuan"), 2)
                                             End If
                                         End If
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & Diem_chuan & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
                                     Else
                                         Dim dtDiem_New As DataTable
@@ -829,13 +839,18 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                     Next
                 Next
             Catch ex As Exception
+                Call Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
             '-------6-----
             Call Thongbao("Bạn đã xét tuyển xong!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
-            ' Reached after the completion message even when a pass stopped early, since every
-            ' pass swallows its own exceptions.
+            ' Reached after the completion message, once every pass has finished.
             cmbID_chuyen_nganh_SelectedIndexChanged(sender, e)
         Catch ex As Exception
         End Try
     End Sub
+
+    Private Shared Function SoSQL(ByVal giaTri As Object) As String
+        Return Convert.ToString(giaTri, CultureInfo.InvariantCulture)
+    End Function
 End Class
