@@ -128,7 +128,7 @@ Public Class frmTS_DanhSachThiSinh_DotThi_TongHop
                 cmbChonFile.Items.Clear()
                 ' HDR=YES makes the first sheet row the column names. Those headers are what the
                 ' mapping combos list.
-                Dim conn As New OleDb.OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & xlsFileName & ";Extended Properties=""Excel 12.0;HDR=YES;""")
+                Using conn As New OleDb.OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & xlsFileName & ";Extended Properties=""Excel 12.0;HDR=YES;""")
                 conn.Open()
                 ' Every table the workbook exposes becomes a choice, and its name is later used
                 ' as-is in SELECT FROM [name].
@@ -139,7 +139,9 @@ Public Class frmTS_DanhSachThiSinh_DotThi_TongHop
                 If cmbChonFile.Items.Count > 0 Then
                     cmbChonFile.SelectedIndex = 0
                 End If
+                End Using
             Catch ex As Exception
+                Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             End Try
             Me.Cursor = Cursors.Default
         End If
@@ -150,7 +152,7 @@ Public Class frmTS_DanhSachThiSinh_DotThi_TongHop
     ''' its Ma_ho_so. Rows with no match keep their current value.
     ''' </summary>
     Private Sub SimpleButton3_Click(sender As Object, e As EventArgs) Handles SimpleButton3.Click
-        If cmbMa_ho_so.Text.Trim = "" Or cmbCMND.Text.Trim = "" Or cmbHo_ten.Text.Trim = "" Then
+        If cmbMa_ho_so.Text.Trim = "" Or cmbCMND.Text.Trim = "" Or cmbHo_ten.Text.Trim = "" Or cmbDiem_thi.Text.Trim = "" Then
             Thongbao("Bạn hãy chọn đây đủ các trường thông tin!", MsgBoxStyle.Critical, "Thông báo", ContentAlignment.MiddleCenter)
             Exit Sub
         End If
@@ -202,7 +204,8 @@ Public Class frmTS_DanhSachThiSinh_DotThi_TongHop
                 FillCombo(cmbHo_ten, dt3.Copy())
                 FillCombo(cmbDiem_thi, dt3.Copy())
                 FillCombo(cmbMa_ho_so, dt3)
-            Catch
+            Catch ex As Exception
+                Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             End Try
         End If
         Me.Cursor = Cursors.Default
