@@ -35,7 +35,7 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
                 mID_he = TreeView_TuyenSinh1.ID_he
                 mDot_thi = TreeView_TuyenSinh1.Dot_thi
                 txtTieu_de_ten_bo.Text = "TRƯỜNG ĐẠI HỌC MẪU"
-                gTieu_de_ten_bo = "HỘI ĐỒNG TUYỂN SINH NĂM " & DateTime.Now.Year
+                gTieu_de_ten_bo = "TRƯỜNG ĐẠI HỌC MẪU"
                 ' Any other ID_he leaves the programme heading and gTieu_de_ten_truong as they
                 ' were from the previous selection.
                 Select Case TreeView_TuyenSinh1.ID_he

@@ -80,7 +80,7 @@ Public Class RankingTests
         Assert.Equal("XÉT TUYỂN SINH", frm.Text)
         ChonDotThi(frm)
         Assert.Equal("HỘI ĐỒNG TUYỂN SINH ĐẠI HỌC 2024", gTieu_de_ten_truong)
-        Assert.Equal("HỘI ĐỒNG TUYỂN SINH NĂM " & Date.Now.Year, gTieu_de_ten_bo)
+        Assert.Equal("TRƯỜNG ĐẠI HỌC MẪU", gTieu_de_ten_bo)
         Assert.Equal("HỘI ĐỒNG TUYỂN SINH ĐẠI HỌC 2024", Ctl(Of TextBox)(frm, "txtTieu_de_ten_truong").Text)
         ' the headings reach the reports
         TongHop(frm)
