@@ -82,7 +82,7 @@ Public Class frmTS_DotTuyenSinh
         Try 
             Dim nam_tuyen_sinh As Integer
             ' Saving needs a whole-number year, a non-blank name and both date boxes ticked.
-            If Not Integer.TryParse(txtNam_tuyen_sinh.Text.Trim, nam_tuyen_sinh) Or txtTen_dot_tuyen.Text = "" Or dtpTu_ngay.Checked = False Or dtpDen_ngay.Checked = False Then
+            If Not Integer.TryParse(txtNam_tuyen_sinh.Text.Trim, nam_tuyen_sinh) Or txtTen_dot_tuyen.Text.Trim = "" Or dtpTu_ngay.Checked = False Or dtpDen_ngay.Checked = False Then
                 mdlMsg.Thongbao("Bạn hãy nhập đẩy đủ thông tin của đợt tuyển sinh.", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
                 Exit Sub
             End If
