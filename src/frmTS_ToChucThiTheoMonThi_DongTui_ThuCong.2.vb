@@ -98,6 +98,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
                 mEdit = False
                 Me.grcDanhSachTuiThi.DataSource = Nothing
                 Me.grcDanhSachThiChon.DataSource = Nothing
+                Me.grcDanhSachThi.DataSource = Nothing
             End If
 
         End If
