@@ -64,7 +64,7 @@ Public Class rptGiayBaoDuThi_PRITERA_DH_T
                     s.Item("Ho_khau") = "Hộ khẩu: " & _
                                         ConvertToUper_Firt(dvSub(i).Item("Ho_khau").ToString.ToUpper)
                 Else
-                    s.Item("Ho_khau") = "Hộ khẩu: " & ":" & " "
+                    s.Item("Ho_khau") = "Hộ khẩu: " & ""
                 End If
 
                 If dvSub(i).Item("Gioi_tinh").ToString <> "" Then
