@@ -136,7 +136,7 @@ Public Class rptGiayBaoDuThi_TORSATRA_SDH
                 If dvSub(j)("Ho_khau").ToString <> "" Then
                     dr("Ho_khau") = "Hộ khẩu: " & ConvertToUper_Firt(dvSub(j)("Ho_khau").ToString.ToUpper)
                 Else
-                    dr("Ho_khau") = "Hộ khẩu: : "
+                    dr("Ho_khau") = "Hộ khẩu: "
                 End If
                 If dvSub(j)("Gioi_tinh").ToString <> "" Then
                     dr("Gioi_tinh") = "Giới tính: " & dvSub(j)("Gioi_tinh").ToString
