@@ -63,8 +63,12 @@ Public Class rpt_ALTELOR_DanhSachThiSinh_TuyenSinh_XetHocBa_Full_CaDoTruot
     End Sub
 
 
+    Private Sub Report_BeforePrint(sender As Object, e As PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
+
     Private Sub Detail_BeforePrint(sender As Object, e As PrintEventArgs) Handles Detail.BeforePrint
-        ' The count field is never reset, so the row number keeps running across programme groups
+        ' The count field is not reset per group, so the row number keeps running across programme groups
         ' instead of restarting in each one.
         count = count + 1
         TT.Text = count
