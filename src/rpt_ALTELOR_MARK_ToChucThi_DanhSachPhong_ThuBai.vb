@@ -35,9 +35,12 @@ Public Class rpt_ALTELOR_MARK_ToChucThi_DanhSachPhong_ThuBai
     End Sub
 
     Private Sub Detail_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
-        ' count is never reset, so rendering the same report instance again continues numbering
-        ' from the previous run.
+        ' count is reset when the report starts building its document, so each run numbers from one.
         count = count + 1
         Me.TT.Text = count
+    End Sub
+
+    Private Sub Report_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
     End Sub
 End Class
