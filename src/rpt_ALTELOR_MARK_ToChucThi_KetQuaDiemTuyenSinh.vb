@@ -269,7 +269,7 @@ Public Class rpt_ALTELOR_MARK_ToChucThi_KetQuaDiemTuyenSinh
                 _xdt = New XRLabel
                 _xdt.WidthF = cWidthDataRow
                 _xdt.HeightF = DataRow.HeightF
-                pos = New Point((iColumn - 1) * cWidthDataRow, 1)
+                pos = New Point((iColumn - 1) * cWidthDataRow, 0)
                 _xdt.LocationF = pos
                 _xdt.Borders = DevExpress.XtraPrinting.BorderSide.Right
                 If (iColumn - 1) = iColumnCount Then
@@ -301,9 +301,13 @@ Public Class rpt_ALTELOR_MARK_ToChucThi_KetQuaDiemTuyenSinh
     ''' </summary>
     Private Sub Detail_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
         count += 1
-        ' count is a field that is never reset, so the number keeps rising on every Detail print
-        ' of this report instance.
+        ' count is a field reset when the report starts printing, so the number rises on every
+        ' Detail print within one document.
         Me.TT.Text = count
+    End Sub
+
+    Private Sub Report_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
     End Sub
 
 End Class
