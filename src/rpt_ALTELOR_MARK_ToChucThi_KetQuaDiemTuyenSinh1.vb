@@ -94,6 +94,9 @@ Public Class rpt_ALTELOR_MARK_ToChucThi_KetQuaDiemTuyenSinh1
         End If
 
     End Sub
+    Private Sub Report_BeforePrint(sender As Object, e As Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
     Private Sub Detail_BeforePrint(sender As Object, e As Printing.PrintEventArgs) Handles Detail.BeforePrint
         ' Row numbers come from this instance's counter, starting at 1.
         count = count + 1
