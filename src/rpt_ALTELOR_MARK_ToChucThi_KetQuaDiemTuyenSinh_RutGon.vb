@@ -49,11 +49,12 @@ Public Class rpt_ALTELOR_MARK_ToChucThi_KetQuaDiemTuyenSinh_RutGon
         If dvMon IsNot Nothing Then
             Dim Column_count As Integer
             ' Column_count ends as the number of dynamic columns minus one: one per subject, plus
-            ' two more for each ID_mon=2 subject and two more for each major subject. Example:
+            ' two more for each ID_mon=2 subject that is not a major and two more for each major
+            ' subject. Example:
             ' three subjects, one with ID_mon=2 and one a major, gives 2 + 2 + 2 = 6, that is
             ' seven columns.
             Column_count = dvMon.Count - 1
-            dvMon.RowFilter = "ID_mon=" & 2
+            dvMon.RowFilter = "ID_mon=" & 2 & " AND NOT (Mon_chuyen_nganh=1)"
             If (dvMon.Count > 0) Then
                 Column_count = Column_count + dvMon.Count * 2
             End If
@@ -279,7 +280,7 @@ Public Class rpt_ALTELOR_MARK_ToChucThi_KetQuaDiemTuyenSinh_RutGon
                     Dim TXT_SBD_UT_TONG_TA As New DevExpress.XtraReports.UI.XRLabel
                     TXT_SBD_UT_TONG_TA.WidthF = column_width
                     TXT_SBD_UT_TONG_TA.HeightF = DataRow.HeightF
-                    Dim loca_UT_Tong_TA As Point = New Point((j - 1) * column_width, 1)
+                    Dim loca_UT_Tong_TA As Point = New Point((j - 1) * column_width, 0)
                     TXT_SBD_UT_TONG_TA.LocationF = loca_UT_Tong_TA
                     TXT_SBD_UT_TONG_TA.Borders = DevExpress.XtraPrinting.BorderSide.Right
                     If j - 1 = Column_count Then TXT_SBD_UT_TONG_TA.Borders = DevExpress.XtraPrinting.BorderSide.None
@@ -311,6 +312,13 @@ Public Class rpt_ALTELOR_MARK_ToChucThi_KetQuaDiemTuyenSinh_RutGon
 
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Runs when the report document is generated, so numbering starts again at 1.
+    ''' </summary>
+    Private Sub ResetRowCount_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
     End Sub
 
     ''' <summary>
