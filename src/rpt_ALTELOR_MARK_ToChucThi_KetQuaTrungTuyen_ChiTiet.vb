@@ -53,12 +53,13 @@ Public Class rpt_ALTELOR_MARK_ToChucThi_KetQuaTrungTuyen_ChiTiet
         If dvMon Is Nothing Then Exit Sub
 
         ' n ends as the number of score columns minus one. Each ordinary subject gets one column,
-        ' and the foreign-language subject (ID_mon 2) and every specialised subject get three
-        ' each. Example: four subjects, one with ID_mon 2 and one specialised, gives n = 3 + 2 + 2
-        ' = 7, so eight columns.
+        ' and the foreign-language subject (ID_mon 2) when not specialised, and every specialised
+        ' subject, get three each (the loops test the specialised flag first). Example: four
+        ' subjects, one with ID_mon 2 and one specialised, gives n = 3 + 2 + 2 = 7, so eight
+        ' columns.
         Dim n As Integer = dvMon.Count - 1
         'lay mon ngoai ngu
-        dvMon.RowFilter = "ID_mon=2"
+        dvMon.RowFilter = "ID_mon=2 AND NOT (Mon_chuyen_nganh=1)"
         If dvMon.Count > 0 Then
             n += 2
         End If
@@ -404,11 +405,15 @@ Public Class rpt_ALTELOR_MARK_ToChucThi_KetQuaTrungTuyen_ChiTiet
     End Sub
 
     ''' <summary>
-    ''' count is kept on the report instance and nothing here resets it. The number in TT therefore
-    ''' keeps rising across every detail band this instance prints.
+    ''' count is kept on the report instance and reset each time the report builds its document.
+    ''' The number in TT therefore rises across the detail bands of one document.
     ''' </summary>
     Private Sub Detail_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
         count += 1
         Me.TT.Text = count
+    End Sub
+
+    Private Sub Report_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
     End Sub
 End Class
