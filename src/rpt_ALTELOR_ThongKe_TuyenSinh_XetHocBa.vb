@@ -28,6 +28,9 @@ Public Class rpt_ALTELOR_ThongKe_TuyenSinh_XetHocBa
     End Sub
 
     Dim count As Integer = 0
+    Private Sub Report_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
     Private Sub Detail_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
         count += 1
         Me.TT.Text = count
