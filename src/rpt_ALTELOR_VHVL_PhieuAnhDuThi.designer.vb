@@ -135,7 +135,7 @@ Partial Class rpt_ALTELOR_VHVL_PhieuAnhDuThi
         '
         Me.XrPageInfo1.Dpi = 100.0!
         Me.XrPageInfo1.Font = New System.Drawing.Font("Times New Roman", 9.75!, System.Drawing.FontStyle.Bold)
-        Me.XrPageInfo1.LocationFloat = New DevExpress.Utils.PointFloat(1004.0!, 4.0!)
+        Me.XrPageInfo1.LocationFloat = New DevExpress.Utils.PointFloat(657.8334!, 4.0!)
         Me.XrPageInfo1.Name = "XrPageInfo1"
         Me.XrPageInfo1.Padding = New DevExpress.XtraPrinting.PaddingInfo(2, 2, 0, 0, 100.0!)
         Me.XrPageInfo1.SizeF = New System.Drawing.SizeF(100.0!, 18.0!)
