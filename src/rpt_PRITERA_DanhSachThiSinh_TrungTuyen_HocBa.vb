@@ -44,8 +44,12 @@ Public Class rpt_PRITERA_DanhSachThiSinh_TrungTuyen_HocBa
         Ma_nganh.DataBindings.Add("Text", DataSource, "Ma_nganh")
     End Sub
 
+    Private Sub Report_BeforePrint(sender As Object, e As PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
+
     Private Sub GroupHeader1_BeforePrint(sender As Object, e As PrintEventArgs) Handles GroupHeader1.BeforePrint
-        ' Numbers majors (1), (2)... in print order; count lasts for the report instance.
+        ' Numbers majors (1), (2)... in print order; count restarts each time the document is built.
         count = count + 1
         TT_G.Text = "(" + count.ToString + ")"
     End Sub
