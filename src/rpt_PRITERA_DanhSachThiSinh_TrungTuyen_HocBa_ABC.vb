@@ -49,4 +49,8 @@ Public Class rpt_PRITERA_DanhSachThiSinh_TrungTuyen_HocBa_ABC
         count += 1
         Me.TT_G.Text = "(" + count.ToString + ")"
     End Sub
+
+    Private Sub rpt_PRITERA_DanhSachThiSinh_TrungTuyen_HocBa_ABC_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
 End Class
