@@ -37,8 +37,12 @@ Public Class rpt_PRITERA_DanhSachThiSinh_TrungTuyen_HocLuc
 
     Private Sub GroupHeader1_BeforePrint(sender As Object, e As PrintEventArgs) Handles GroupHeader1.BeforePrint
         count = count + 1
-        ' Majors are numbered in print order, so the third group prints "(3)". The count is only
-        ' ever incremented, never reset.
+        ' Majors are numbered in print order, so the third group prints "(3)". The count is
+        ' reset each time the report document is generated.
         TT_G.Text = "(" + count.ToString + ")"
+    End Sub
+
+    Private Sub Report_BeforePrint(sender As Object, e As PrintEventArgs) Handles MyBase.BeforePrint
+        count = 0
     End Sub
 End Class
