@@ -51,6 +51,10 @@ Public Class rpt_PRITERA_DanhSachThiSinh_TrungTuyen_HocLuc_ABC
     End Sub
 
 
+    Private Sub Report_BeforePrint(sender As Object, e As PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
+
     Private Sub GroupHeader1_BeforePrint(sender As Object, e As PrintEventArgs) Handles GroupHeader1.BeforePrint
 
         ' Groups are numbered in print order, so the third major shows "(3)".
