@@ -45,4 +45,8 @@ Public Class rpt_PRITERA_DanhSachThiSinh_XetTuyen_HocBa
         count = count + 1
         TT_G.Text = "(" & count.ToString & ")"
     End Sub
+
+    Private Sub Report_BeforePrint(sender As Object, e As PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
 End Class
