@@ -35,8 +35,11 @@ Public Class rpt_PRITERA_DanhSachThiSinh_XetTuyen_HocLuc
 
     Dim count As Integer = 0
     Dim mTA As Boolean = False
+    Private Sub ResetGroupCount(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
     Private Sub GroupHeader1_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles GroupHeader1.BeforePrint
-        ' Heading numbers run (1), (2), ... per major in print order; count is never reset here.
+        ' Heading numbers run (1), (2), ... per major in print order; count restarts with each document run.
         count += 1
         TT_G.Text = "(" & count.ToString & ")"
     End Sub
