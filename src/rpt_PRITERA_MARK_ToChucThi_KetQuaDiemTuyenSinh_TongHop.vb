@@ -103,6 +103,10 @@ Public Class rpt_PRITERA_MARK_ToChucThi_KetQuaDiemTuyenSinh_TongHop
 
     End Sub
 
+    Private Sub Report_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
+
     Private Sub Detail_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
         count = count + 1
         ' Row numbers follow print order, not any data column.
