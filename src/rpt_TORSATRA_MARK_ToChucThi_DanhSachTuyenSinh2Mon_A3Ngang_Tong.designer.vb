@@ -513,7 +513,7 @@ Partial Class rpt_TORSATRA_MARK_ToChucThi_DanhSachTuyenSinh2Mon_A3Ngang_Tong
         Me.Tieu_de4.StylePriority.UseFont = False
         Me.Tieu_de4.StylePriority.UseTextAlignment = False
         XrSummary1.Func = DevExpress.XtraReports.UI.SummaryFunc.Count
-        XrSummary1.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary1.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.Tieu_de4.Summary = XrSummary1
         Me.Tieu_de4.Text = "40"
         Me.Tieu_de4.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter
