@@ -45,9 +45,13 @@ Public Class rpt_TORSATRA_MARK_ToChucThi_DanhSachTuyenSinh2Mon_A3Ngang_Tong
    
     Private Sub Detail_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
         count += 1
-        ' count is never reset here, so rows number 1, 2, 3 in print order, and printing this
-        ' instance again continues from the last number.
+        ' count is reset when the report starts building, so rows number 1, 2, 3 in print
+        ' order on every render of this instance.
         TT.Text = count
+    End Sub
+
+    Private Sub Report_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
     End Sub
 
 End Class
