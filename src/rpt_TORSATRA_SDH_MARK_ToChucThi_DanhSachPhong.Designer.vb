@@ -596,7 +596,7 @@ Partial Class rpt_TORSATRA_SDH_MARK_ToChucThi_DanhSachPhong
         Me.So_thi_sinh.StylePriority.UseFont = False
         Me.So_thi_sinh.StylePriority.UseTextAlignment = False
         XrSummary2.Func = DevExpress.XtraReports.UI.SummaryFunc.Count
-        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.So_thi_sinh.Summary = XrSummary2
         Me.So_thi_sinh.Text = "40"
         Me.So_thi_sinh.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter
