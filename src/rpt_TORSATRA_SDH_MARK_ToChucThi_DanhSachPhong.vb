@@ -37,10 +37,13 @@ Public Class rpt_TORSATRA_SDH_MARK_ToChucThi_DanhSachPhong
     End Sub
 
     Private Sub Detail_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
-        ' Count lives on the instance and is never reset, so printing this report again continues
-        ' numbering from where it stopped.
+        ' Count lives on the instance and is reset each time the report starts generating its document.
         count = count + 1
         TT.Text = count
+    End Sub
+
+    Private Sub Report_BeforePrint(sender As Object, e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
     End Sub
 
 End Class
