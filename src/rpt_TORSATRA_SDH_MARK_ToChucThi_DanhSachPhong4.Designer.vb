@@ -479,7 +479,7 @@ Partial Class rpt_TORSATRA_SDH_MARK_ToChucThi_DanhSachPhong4
         Me.So_thi_sinh.StylePriority.UseFont = False
         Me.So_thi_sinh.StylePriority.UseTextAlignment = False
         XrSummary3.Func = DevExpress.XtraReports.UI.SummaryFunc.Count
-        XrSummary3.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary3.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.So_thi_sinh.Summary = XrSummary3
         Me.So_thi_sinh.Text = "999"
         Me.So_thi_sinh.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter
