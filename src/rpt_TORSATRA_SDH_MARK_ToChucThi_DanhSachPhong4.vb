@@ -37,8 +37,12 @@ Public Class rpt_TORSATRA_SDH_MARK_ToChucThi_DanhSachPhong4
 
     End Sub
 
+    Private Sub Report_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
+
     Private Sub Detail_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
-        ' Never reset, so row numbers continue across pages.
+        ' Reset only when a run starts, so row numbers continue across pages.
         count += 1
         Me.TT.Text = count
     End Sub
