@@ -208,6 +208,17 @@ Public Module FormTestHelpers
         Return If(TypeOf src Is DataView, CType(src, DataView).ToTable, CType(src, DataTable))
     End Function
 
+    ''' <summary>Runs act as on a machine set to culture name (vi-VN writes 21.75 as "21,75").</summary>
+    Public Sub UnderCulture(name As String, act As Action)
+        Dim was = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(name)
+        Try
+            act()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = was
+        End Try
+    End Sub
+
     ''' <summary>The candidate numbers a report was given.</summary>
     Public Function SoBaoDanh(rpt As DevExpress.XtraReports.UI.XtraReport) As List(Of String)
         Return ReportRows(rpt).Rows.Cast(Of DataRow).Select(Function(r) r("So_bao_danh").ToString).ToList()

@@ -273,6 +273,13 @@ Public Class QuotaTests
     End Sub
 
     <Fact>
+    Public Sub Job5_OnAMachineWithADecimalComma_AdmitsTheSame()
+        UnderCulture("vi-VN", Sub() RunAdmission())
+        Assert.Equal("1/NV1/27;4/NV2/26", KetQua("TS_PhuongAnTuyenSinh_LoaiTuyen", QTKD))
+        Assert.Equal("2/NV2/24;3/NV1/22", KetQua("TS_PhuongAnTuyenSinh_LoaiTuyen", CNTT))
+    End Sub
+
+    <Fact>
     Public Sub Job5_LockedMajorKeepsItsResults_AndARerunGivesTheSameResult()
         Dim frm = RunAdmission()
         RowOf(Rows(frm, "grvNganh_PhuongAn"), "Ma_nganh", QTKD)("Chon") = True
@@ -495,6 +502,13 @@ Public Class QuotaCutoffTests
         Assert.Equal("2/NV2/24;3/NV1/22", KetQua("TS_PhuongAnTuyenSinh", CNTT))
         Dim dv = Rows(frm, "grvNganh_PhuongAn")
         Assert.Equal(2, CInt(RowOf(dv, "Ma_nganh", QTKD)("So_thi_sinh_trung_tuyen")))
+    End Sub
+
+    <Fact>
+    Public Sub Job4_OnAMachineWithADecimalComma_AdmitsTheSame()
+        UnderCulture("vi-VN", Sub() Click(Run(), "btnXetTuyen_BoSung"))
+        Assert.Equal("1/NV1/27;4/NV2/26", KetQua("TS_PhuongAnTuyenSinh", QTKD))
+        Assert.Equal("2/NV2/24;3/NV1/22", KetQua("TS_PhuongAnTuyenSinh", CNTT))
     End Sub
 
     <Fact>

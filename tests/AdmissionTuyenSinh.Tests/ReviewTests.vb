@@ -232,6 +232,23 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
     End Sub
 
     <Fact>
+    Public Sub Job3_OnAMachineWithADecimalComma_EachRunAdmitsTheSame()
+        UnderCulture("vi-VN", Sub()
+                                  CutoffsType6()
+                                  mForm.btnXetTuyen.PerformClick()
+                                  OpenScreen(7)
+                                  SaveCutoffs(QTKD, 7.0, 2.8, False)
+                                  Click(mForm.cmdXetPhiChinhQuy)
+                                  OpenScreen(5)
+                                  SaveCutoffs(QTKD, 20.0, Nothing, False)
+                                  Click(mForm.cmdCheck_Diem)
+                              End Sub)
+        Assert.Equal(New String() {"HB001/7340101/1/24.25", "HB002/7480201/2/22.5", "HB004/7480201/1/23.25", "HB005/7480201/2/22.5"}, Admitted(6).ToArray())
+        Assert.Equal(New String() {"PC001/7340101/1/7.5", "PC002/7340101/1/0"}, Admitted(7).ToArray())
+        Assert.Equal(New String() {"NK001/7340101/1/22"}, Admitted(5).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub Job4_LockTicked_DeletePlan_DeleteYear()
         CutoffsType6()
         mForm.btnXetTuyen.PerformClick()
