@@ -153,6 +153,32 @@ Public Class BsktTests
     End Sub
 
     <Fact>
+    Public Sub RoomDialog_KeepsEveryRoomWithinTheMaximum_AndIgnoresAnEmptyMaximum()
+        Dim sizes As Integer() = Nothing
+        Dim err As Exception = Nothing
+        OnDialog(Of frmESS_ToChucThi_XetTuyen_ChonPhong)(
+            Sub(d)
+                Dim leave = d.GetType().GetMethod("txtMaxphong_Leave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                Try
+                    d.txtMaxphong.Text = "10"
+                    leave.Invoke(d, {d.txtMaxphong, EventArgs.Empty})
+                    d.txtMaxphong.Text = ""
+                    leave.Invoke(d, {d.txtMaxphong, EventArgs.Empty})
+                Catch ex As Exception
+                    err = ex
+                End Try
+                sizes = CType(d.grcDanhSach.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("So_thi_sinh"))).ToArray()
+                d.Close()
+            End Sub)
+        Using dlg As New frmESS_ToChucThi_XetTuyen_ChonPhong()
+            dlg.ShowDialog(94, False)
+        End Using
+        Assert.Null(err)
+        Assert.Equal(94, sizes.Sum())
+        Assert.All(sizes, Sub(n) Assert.InRange(n, 1, 10))
+    End Sub
+
+    <Fact>
     Public Sub Job3_PlaceCandidatesAutomatically_WithSbd()
         Dim f = MoPhanPhong()
         ChiaPhong(f, "2")
