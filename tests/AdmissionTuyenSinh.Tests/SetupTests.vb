@@ -533,6 +533,14 @@ Public Class SetupTests
         Click(frm, "SimpleButton3")
         Assert.Equal("Bạn hãy chọn đây đủ các trường thông tin!", mMessages.Single())
         mMessages.Clear()
+        ' every column but the score: the same message
+        SelectText(frm, "cmbMa_ho_so", "Mã hồ sơ")
+        SelectText(frm, "cmbHo_ten", "Họ tên")
+        SelectText(frm, "cmbCMND", "CMND")
+        Ctl(Of ComboBox)(frm, "cmbDiem_thi").SelectedIndex = -1
+        Click(frm, "SimpleButton3")
+        Assert.Equal("Bạn hãy chọn đây đủ các trường thông tin!", mMessages.Single())
+        mMessages.Clear()
         ' map all four, copy in, save
         SelectText(frm, "cmbMa_ho_so", "Mã hồ sơ")
         SelectText(frm, "cmbHo_ten", "Họ tên")
