@@ -98,7 +98,7 @@ Public Class BsktTests
         Return String.Join(",", Q("SELECT p.Ten_phong, t.SBD, t.ID_thi_sinh FROM BSKT_DotThi_ThiSinh t JOIN BSKT_DotThi_Phong p ON p.ID_dot_thi_phong = t.ID_dot_thi_phong ORDER BY t.ID_thi_sinh").Rows.Cast(Of DataRow).Select(Function(r) r("ID_thi_sinh") & ":" & r("Ten_phong") & "=" & r("SBD")))
     End Function
 
-    ' ------------------------------------------------------------------ issue 15: rooms
+    ' ------------------------------------------------------------------ rooms
 
     <Fact>
     Public Sub Job1_ChooseRound_GroupsShow_FocusGroup_RoomsShow()
@@ -328,7 +328,7 @@ Public Class BsktTests
         Next
     End Sub
 
-    ' ------------------------------------------------------------------ issue 23: packets
+    ' ------------------------------------------------------------------ packets
 
     ''' <summary>
     ''' Group KTH generated on the room screen (left open; P 1: candidates 1, 2 with BS-1, BS-2; P 2: 3 with
@@ -454,7 +454,7 @@ Public Class BsktTests
         Assert.Equal("BS-1:001:Lê Văn:Cường,BS-2:002:Phạm Thị:Dung,BS-3:003:Hoàng Văn:Em", String.Join(",", ReportRows(rpt).Rows.Cast(Of DataRow).Select(Function(r) r("So_bao_danh") & ":" & r("So_phach") & ":" & r("Ho_dem") & ":" & r("Ten"))))
     End Sub
 
-    ' ------------------------------------------------------------------ issue 16: candidates and courses
+    ' ------------------------------------------------------------------ candidates and courses
 
     Private Shared Function Cot(dt As DataTable, col As String) As String
         Return String.Join(",", dt.Rows.Cast(Of DataRow).Select(Function(r) r(col).ToString))
@@ -581,7 +581,7 @@ Public Class BsktTests
         End Try
     End Sub
 
-    ' ------------------------------------------------------------------ issue 22: look-up cells
+    ' ------------------------------------------------------------------ look-up cells
 
     <Fact>
     Public Sub RoomDialog_LocationCell_DropsDownRooms_ChoiceWritesKey()

@@ -1,4 +1,4 @@
-' The class-opening screen frmMoLopVaPhanPhong (issue 18) and its log viewer frmESS_TraLog, through the
+' The class-opening screen frmMoLopVaPhanPhong and its log viewer frmESS_TraLog, through the
 ' form as the main window opens it, against a fresh database: one test per job, then the rules, branches
 ' and error paths the jobs rest on. Each test makes its own round (a year of its own) with two courses,
 ' one class with two sessions, two teachers and two rooms.

@@ -1,4 +1,4 @@
-' The admission review screen frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa (issue 9), with the
+' The admission review screen frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa, with the
 ' decision-text dialog frmESS_QuyetDinh and the priority-subject dialog
 ' frmESS_TuyenSinh_ThietLapMonUuTien: one test per job through the form as the main window opens it,
 ' then the rules the jobs rest on. Each test has a fresh database holding round 1 of 2024 (types 5, 6,
