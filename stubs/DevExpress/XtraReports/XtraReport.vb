@@ -1,10 +1,11 @@
 ' Stand-in for DevExpress XtraReports 15.1 (a renderer can't be had here): XtraReport builds its
 ' document the plain way. It walks its DataSource row by row (sorted and split by the group
-' fields), applies each control's DataBindings with their format strings, raises BeforePrint of
-' bands and controls once per row, computes XRSummary values per group, page or report, prints
-' subreports from their own DataSource each time their parent prints them, and pages the bands
-' between the page header and footer. The pages are drawn with System.Drawing in hundredths of an
-' inch and shown through a System.Drawing.Printing.PrintDocument in a print preview.
+' fields), applies each control's DataBindings with their format strings, raises the report's own
+' BeforePrint each time it builds its document, then BeforePrint of bands and controls once per
+' row, computes XRSummary values per group, page or report, prints subreports from their own
+' DataSource each time their parent prints them, and pages the bands between the page header and
+' footer. The pages are drawn with System.Drawing in hundredths of an inch and shown through a
+' System.Drawing.Printing.PrintDocument in a print preview.
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
@@ -928,6 +929,8 @@ Namespace DevExpress.XtraReports.UI
 
         ''' <summary>Builds the pages of the report from its current data.</summary>
         Public Sub CreateDocument()
+            ' As in XtraReports, the report's own BeforePrint comes first, each time the document is built.
+            RaiseBeforePrint(New PrintEventArgs())
             mPaginate = True
             mDocPages = New PageList
             mPage = Nothing
