@@ -44,4 +44,8 @@ Public Class rpt_ALTELOR_MARK_ToChucThi_DanhSachPhong_SuaChua
         count = count + 1
         TT.Text = count
     End Sub
+
+    Private Sub Report_BeforePrint(sender As Object, e As PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
 End Class

@@ -43,13 +43,14 @@ Public Class rpt_ALTELOR_MARK_ToChucThi_KetQuaDiemTuyenSinh
         ' blank.
         If dvMon Is Nothing Then Exit Sub
         ' The column count is the index of the last generated column. Each subject gets one
-        ' column. English (ID_mon 2) and each specialty subject get two more, for score, priority
-        ' and total. Example: 5 subjects, one of them English and one specialty, gives 4 + 2 + 2 =
-        ' 8, so 9 columns.
+        ' column. English (ID_mon 2) when not a specialty subject, and each specialty subject, get
+        ' two more, for score, priority and total (the loops test the specialty flag first).
+        ' Example: 5 subjects, one of them English and one specialty, gives 4 + 2 + 2 = 8, so 9
+        ' columns.
         Dim iColumnCount As Integer = dvMon.Count - 1
         ' RowFilter is set on the caller's own view, not a copy. It is left at "1=1" so the loops
         ' below see every subject row.
-        dvMon.RowFilter = "ID_mon=" & 2
+        dvMon.RowFilter = "ID_mon=" & 2 & " AND NOT (Mon_chuyen_nganh=1)"
         If dvMon.Count > 0 Then
             iColumnCount += (dvMon.Count * 2) 'hàm thêm môn tiếng anh
         End If

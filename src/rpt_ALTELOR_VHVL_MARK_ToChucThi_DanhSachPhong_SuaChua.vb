@@ -35,4 +35,8 @@ Public Class rpt_ALTELOR_VHVL_MARK_ToChucThi_DanhSachPhong_SuaChua
 
     End Sub
 
+    Private Sub Report_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
+
 End Class

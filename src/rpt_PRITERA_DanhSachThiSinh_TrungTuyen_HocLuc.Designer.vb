@@ -511,7 +511,7 @@ Partial Class rpt_PRITERA_DanhSachThiSinh_TrungTuyen_HocLuc
         Me.Tieu_de6.StylePriority.UseFont = False
         Me.Tieu_de6.StylePriority.UseTextAlignment = False
         XrSummary1.Func = DevExpress.XtraReports.UI.SummaryFunc.Count
-        XrSummary1.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary1.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.Tieu_de6.Summary = XrSummary1
         Me.Tieu_de6.Text = "1234"
         Me.Tieu_de6.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter

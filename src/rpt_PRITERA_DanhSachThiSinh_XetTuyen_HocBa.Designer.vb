@@ -502,7 +502,7 @@ Partial Class rpt_PRITERA_DanhSachThiSinh_XetTuyen_HocBa
         Me.Tieu_de6.StylePriority.UseFont = False
         Me.Tieu_de6.StylePriority.UseTextAlignment = False
         XrSummary2.Func = DevExpress.XtraReports.UI.SummaryFunc.Count
-        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Page
+        XrSummary2.Running = DevExpress.XtraReports.UI.SummaryRunning.Report
         Me.Tieu_de6.Summary = XrSummary2
         Me.Tieu_de6.Text = "1234"
         Me.Tieu_de6.TextAlignment = DevExpress.XtraPrinting.TextAlignment.MiddleCenter

@@ -48,8 +48,13 @@ Public Class rpt_TORSATRA_MARK_ToChucThi_DanhSachTuyenSinh2Mon_A3Ngang
     End Sub
 
     Private Sub Detail_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
-        ' Row number for TT; count is never reset, so it runs 1, 2, 3 across the whole report.
+        ' Row number for TT; count is reset when the report starts building, so it runs 1, 2, 3
+        ' across the whole report on every build.
         count = count + 1
         Me.TT.Text = count
+    End Sub
+
+    Private Sub Report_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
     End Sub
 End Class

@@ -34,9 +34,13 @@ Public Class rpt_TORSATRA_SDH_MARK_ToChucThi_DanhSachPhong1
     End Sub
 
     Private Sub Detail_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Detail.BeforePrint
-        ' count is never reset, so row numbers keep rising for as long as this instance is
-        ' printed.
+        ' count is reset when the report starts building its document, so each build numbers
+        ' from 1.
         count += 1
         TT.Text = CStr(count)
+    End Sub
+
+    Private Sub Report_BeforePrint(sender As Object, e As Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
     End Sub
 End Class

@@ -38,4 +38,8 @@ Public Class rpt_TORSATRA_SDH_MARK_ToChucThi_DanhSachPhong3
         count += 1
         TT.Text = count
     End Sub
+
+    Private Sub Report_BeforePrint(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintEventArgs) Handles Me.BeforePrint
+        count = 0
+    End Sub
 End Class
