@@ -27,15 +27,20 @@ Public Class ExamTests
             "INSERT INTO DM_Tinh (Ma_tinh, Ten_tinh) VALUES ('01', 'Hà Nội'), ('79', 'Hồ Chí Minh');" &
             "INSERT INTO TS_ToChucThi_PhongThi (ID_phong_thi, Nam_tuyen_sinh, ID_he, Dot_thi, Ten_phong, Dia_diem_thi) VALUES (1, 2024, 1, 1, 'P101', 'Nhà A'), (2, 2024, 1, 1, 'P102', 'Nhà A'), (3, 2024, 1, 1, 'P103', 'Nhà B');")
         For i = 1 To 12
-            Connect.Execute("INSERT INTO TS_HoSoThiSinh (ID_thi_sinh, Ma_ho_so, Ho_ten, Ngay_sinh, ID_gioi_tinh, CMND, Ma_tinh_tt, Ho_khau, ID_khu_vuc, TS_DotTuyenSinh_ID, Ten_co_so_dao_tao, Khoi_thi, Nhom_nganh, Url)" &
-                            " VALUES (@i, @Ma, @Ho_ten, @Ngay_sinh, @Gt, @CMND, '01', @Ho_khau, 1, 1, 'Trường THPT Mẫu', 'A00', '1', @Url);" &
-                            " INSERT INTO TS_HoSoThiSinh_ChuyenNganh (ID_chuyen_nganh, ID_thi_sinh) VALUES (@Nganh, @i);" &
-                            " INSERT INTO TS_ToChucThiChiTiet (ID_thi_TS_chi_tiet, Nam_tuyen_sinh, ID_he, Dot_thi, ID_thi_sinh, ID_phong_thi, So_bao_danh, ID_chuyen_nganh)" &
-                            " VALUES (@i, 2024, 1, 1, @i, @Phong, @SBD, @Nganh)",
-                            P("@i", i), P("@Ma", "HS" & i.ToString("000")), P("@Ho_ten", "Nguyễn Văn Thí Sinh" & i), P("@Ngay_sinh", New Date(2005, 1, 1).AddDays(i * 17)),
-                            P("@Gt", i Mod 2), P("@CMND", "00100000" & i.ToString("0000")), P("@Ho_khau", "Số " & i & " phố Mẫu"), P("@Url", Path.Combine(Folder, "ts" & i & ".png")),
-                            P("@Nganh", 1 + i Mod 2), P("@Phong", Phong(i)), P("@SBD", "SBD" & i.ToString("000")))
+            ThemThiSinh(i, Phong(i))
         Next
+    End Sub
+
+    ''' <summary>Candidate i of the sitting (HS/SBD number i, photo ts{i}.png), seated in the room ID_phong_thi.</summary>
+    Private Sub ThemThiSinh(i As Integer, ID_phong_thi As Integer)
+        Connect.Execute("INSERT INTO TS_HoSoThiSinh (ID_thi_sinh, Ma_ho_so, Ho_ten, Ngay_sinh, ID_gioi_tinh, CMND, Ma_tinh_tt, Ho_khau, ID_khu_vuc, TS_DotTuyenSinh_ID, Ten_co_so_dao_tao, Khoi_thi, Nhom_nganh, Url)" &
+                        " VALUES (@i, @Ma, @Ho_ten, @Ngay_sinh, @Gt, @CMND, '01', @Ho_khau, 1, 1, 'Trường THPT Mẫu', 'A00', '1', @Url);" &
+                        " INSERT INTO TS_HoSoThiSinh_ChuyenNganh (ID_chuyen_nganh, ID_thi_sinh) VALUES (@Nganh, @i);" &
+                        " INSERT INTO TS_ToChucThiChiTiet (ID_thi_TS_chi_tiet, Nam_tuyen_sinh, ID_he, Dot_thi, ID_thi_sinh, ID_phong_thi, So_bao_danh, ID_chuyen_nganh)" &
+                        " VALUES (@i, 2024, 1, 1, @i, @Phong, @SBD, @Nganh)",
+                        P("@i", i), P("@Ma", "HS" & i.ToString("000")), P("@Ho_ten", "Nguyễn Văn Thí Sinh" & i), P("@Ngay_sinh", New Date(2005, 1, 1).AddDays(i * 17)),
+                        P("@Gt", i Mod 2), P("@CMND", "00100000" & i.ToString("0000")), P("@Ho_khau", "Số " & i & " phố Mẫu"), P("@Url", Path.Combine(Folder, "ts" & i & ".png")),
+                        P("@Nganh", 1 + i Mod 2), P("@Phong", ID_phong_thi), P("@SBD", "SBD" & i.ToString("000")))
     End Sub
 
     ''' <summary>Candidates 1-5 sit in room 1 (P101), 6-9 in room 2 (P102), 10-12 in room 3 (P103).</summary>
@@ -261,6 +266,40 @@ Public Class ExamTests
         Click(frm, "cmdPrintPhongThi")
         Assert.Empty(Previews())
         Assert.Contains("Bạn hãy chọn phòng thi để In danh sách.", mMessages)
+    End Sub
+
+    ''' <summary>The texts of a page as printed: totals and page numbers worked out as the page shows them.</summary>
+    Private Shared Function PageTexts(rpt As DevExpress.XtraReports.UI.XtraReport, n As Integer) As List(Of Tuple(Of Drawing.RectangleF, String))
+        Dim lst As New List(Of Tuple(Of Drawing.RectangleF, String))
+        Dim pg = rpt.Pages(n)
+        For Each it In CType(pg.GetType().GetField("Items", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(pg), IEnumerable)
+            Dim text = CStr(it.GetType().GetField("Text").GetValue(it))
+            Dim provider = CType(it.GetType().GetField("TextProvider").GetValue(it), Func(Of Integer, Integer, String))
+            If provider IsNot Nothing Then text = provider(n + 1, rpt.Pages.Count)
+            lst.Add(Tuple.Create(CType(it.GetType().GetField("Rect").GetValue(it), Drawing.RectangleF), text))
+        Next
+        Return lst
+    End Function
+
+    <Fact>
+    Public Sub ToChucThi_Job7_LongRoomList_FooterCountsTheWholeRoom()
+        ' 30 more candidates in room P101 (35 in all): its list runs over two pages
+        For i = 13 To 42
+            ThemThiSinh(i, 1)
+        Next
+        Dim frm = ToChucThi(1, 1)
+        View(frm, "grcDanhSachPhongThi").SetRowCellValue(0, "Chon", True)
+        Previews()
+        Click(frm, "cmdPrintPhongThi")
+        Dim rpt = Previews().Single()
+        Assert.Equal(35, SoBaoDanh(rpt).Count)
+        Assert.True(rpt.Pages.Count > 1)
+        ' the footer line on the last page: the number of candidates of the whole list
+        Dim last = PageTexts(rpt, rpt.Pages.Count - 1)
+        Dim label = last.Single(Function(t) t.Item2 = "* Tổng số thí sinh theo danh sách:")
+        Dim line = last.Where(Function(t) Math.Abs(t.Item1.Top - label.Item1.Top) < 1).OrderBy(Function(t) t.Item1.Left).Select(Function(t) t.Item2)
+        Assert.Equal("* Tổng số thí sinh theo danh sách: | 35 | thí sinh", String.Join(" | ", line))
+        Assert.Empty(Errors())
     End Sub
 
     <Fact>
