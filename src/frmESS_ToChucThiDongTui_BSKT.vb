@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The code-behind the designer of frmESS_ToChucThiDongTui_BSKT lacks: its controls and the
-''' constructor that builds them. Its jobs are in the .2.vb file.
+''' constructor that builds them. Its jobs are in the .Handlers.vb file.
 ''' </summary>
 Partial Class frmESS_ToChucThiDongTui_BSKT
     Inherits System.Windows.Forms.Form

@@ -8,7 +8,7 @@ Imports DevExpress.XtraReports.UI
 ''' </summary>
 Partial Public Class frmTS_ToChucThiTheoMonThi
 
-    ' Moved here from frmTS_ToChucThiTheoMonThi_DongTui_ThuCong.2.vb, whose form has no cmdAdd_TS:
+    ' Moved here from frmTS_ToChucThiTheoMonThi_DongTui_ThuCong.Load.vb, whose form has no cmdAdd_TS:
     ' the rooms and candidates of the sitting, to choose the rooms the subject is sat in.
     Private Sub cmdAdd_TS_Click(sender As Object, e As EventArgs) Handles cmdAdd_TS.Click
         If mLoader = False Then Exit Sub

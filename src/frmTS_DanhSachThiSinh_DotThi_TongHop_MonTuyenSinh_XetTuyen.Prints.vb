@@ -1,7 +1,7 @@
 Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
 
     ' The print buttons that had no code. Each prints the rows the grid shows after "Tổng hợp", in
-    ' the steps of the handlers in .3.vb: nothing without a list, a message for an empty one.
+    ' the steps of the handlers in .PrintsTrungTuyen.vb: nothing without a list, a message for an empty one.
 
     ''' <summary>
     ''' The grid's rows to print, or Nothing when there is nothing to print (no "Tổng hợp" yet, an
