@@ -1,4 +1,4 @@
-' The admission review screen frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa (issue 9), with the
+' The admission review screen frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa, with the
 ' decision-text dialog frmESS_QuyetDinh and the priority-subject dialog
 ' frmESS_TuyenSinh_ThietLapMonUuTien: one test per job through the form as the main window opens it,
 ' then the rules the jobs rest on. Each test has a fresh database holding round 1 of 2024 (types 5, 6,
@@ -229,6 +229,23 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
         Assert.Equal(New String() {"NK001/7340101/1/22"}, Admitted(5).ToArray())
         Assert.Equal(1, Count(QTKD, 5))
         Assert.Equal("8.00 | 7.00 | 6.00", Q("SELECT Diem_chi_tiet FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE Ma_ho_so = 'NK001'").Rows(0)(0))
+    End Sub
+
+    <Fact>
+    Public Sub Job3_OnAMachineWithADecimalComma_EachRunAdmitsTheSame()
+        UnderCulture("vi-VN", Sub()
+                                  CutoffsType6()
+                                  mForm.btnXetTuyen.PerformClick()
+                                  OpenScreen(7)
+                                  SaveCutoffs(QTKD, 7.0, 2.8, False)
+                                  Click(mForm.cmdXetPhiChinhQuy)
+                                  OpenScreen(5)
+                                  SaveCutoffs(QTKD, 20.0, Nothing, False)
+                                  Click(mForm.cmdCheck_Diem)
+                              End Sub)
+        Assert.Equal(New String() {"HB001/7340101/1/24.25", "HB002/7480201/2/22.5", "HB004/7480201/1/23.25", "HB005/7480201/2/22.5"}, Admitted(6).ToArray())
+        Assert.Equal(New String() {"PC001/7340101/1/7.5", "PC002/7340101/1/0"}, Admitted(7).ToArray())
+        Assert.Equal(New String() {"NK001/7340101/1/22"}, Admitted(5).ToArray())
     End Sub
 
     <Fact>
