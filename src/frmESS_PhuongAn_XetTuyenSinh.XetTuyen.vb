@@ -37,7 +37,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                 ' below add 1 to it.
                 sSQL = "DELETE TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu=" & ID_chi_tieu & " AND ID_thi_sinh=" & dt_Diem.Rows(dt_Diem.Rows.Count - 1)("ID_thi_sinh")
                 mclsDM.Execute(sSQL)
-                sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & ID_chi_tieu & "," & ID_thi_sinh & "," & mNguyen_vong & "," & SoSQL(mDiem) & "," & SoSQL(mDiem_uu_tien_khuvuc) & "," & SoSQL(mDiem_uu_tien_doituong) & "," & SoSQL(mTong_diem) & "," & SoSQL(mDiem_chenh_to_hop) & "," & mTo_hop_mon & ",'" & ChuoiSQL(mDiem_cac_mons) & "')"
+                sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & ID_chi_tieu & "," & ID_thi_sinh & "," & mNguyen_vong & "," & ConvertNumberSQL(mDiem) & "," & ConvertNumberSQL(mDiem_uu_tien_khuvuc) & "," & ConvertNumberSQL(mDiem_uu_tien_doituong) & "," & ConvertNumberSQL(mTong_diem) & "," & ConvertNumberSQL(mDiem_chenh_to_hop) & "," & mTo_hop_mon & ",'" & ChuoiSQL(mDiem_cac_mons) & "')"
                 mclsDM.Execute(sSQL)
                 'Cập nhật Điểm chuẩn theo thứ tự điểm...
                 Dim Diem_chuan As Double = mTong_diem
@@ -51,7 +51,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                 End If
                 ' Only the cutoff is written here; the admitted count is left as it was because
                 ' the swap kept the quota's size.
-                sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set Diem_chuan=" & SoSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & ID_chi_tieu
+                sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set Diem_chuan=" & ConvertNumberSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & ID_chi_tieu
                 mclsDM.Execute(sSQL)
                 'Lấy TBCM của thí sinh vừa bị tuột điểm từ Nguyện vọng 2 trở đi nếu diểm bị tuột rơi vào...
                 sSQL = "SELECT b.ID AS ID_thi_sinh,a.*,isnull(Diem_khu_vuc,0) Diem_khu_vuc,isnull(Diem_uu_tien,0) Diem_uu_tien FROM TS_DH_Dangky_nguyenvong a INNER JOIN TS_HS_Xettuyenhocba b ON a.ID_HSXT_HocBa=b.ID_Register LEFT JOIN STU_KhuVuc c On b.ID_khu_vuc=c.ID_kv LEFT JOIN TS_DH_DoiTuongUuTien d On b.TS_DoiTuongUuTien_ID=d.ID  WHERE b.ID=" & dt_Diem.Rows(dt_Diem.Rows.Count - 1)("ID_thi_sinh")
@@ -113,7 +113,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                             ' bonus, rounded to 2 places. For example, 24.5 + 0.75 + 1 = 26.25.
                             ' This is the value stored and compared against other entries.
                             mTong_diem_XT = Math.Round(mDiem_XT + Diem_KhuVuc + Diem_UuTien, 2)
-                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",1," & SoSQL(mDiem_XT) & "," & SoSQL(Diem_KhuVuc) & "," & SoSQL(Diem_UuTien) & "," & SoSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_1") & ",'" & mDiem_mon_hoc & "')"
+                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",1," & ConvertNumberSQL(mDiem_XT) & "," & ConvertNumberSQL(Diem_KhuVuc) & "," & ConvertNumberSQL(Diem_UuTien) & "," & ConvertNumberSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_1") & ",'" & mDiem_mon_hoc & "')"
                             mclsDM.Execute(sSQL)
                             sSQL = "SELECT MIN(Tong_diem) AS Diem_Chuan FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             dv_Diem = mclsDM.LoadDanhMuc(sSQL).DefaultView
@@ -123,7 +123,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                             ' A free seat was taken, so the admitted count rises by 1. The cutoff
                             ' becomes the quota's new minimum, or the applicant's own total if MIN
                             ' is NULL.
-                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & SoSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
+                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & ConvertNumberSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             mclsDM.Execute(sSQL)
                             ' Marks the displaced applicant as placed so that no later wish is
                             ' tried for them.
@@ -160,14 +160,14 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                         ' With a free seat the applicant is added directly. When the quota is
                         ' full, they can only get in by displacing its lowest entry.
                         If dt_NganhChiTieu.Rows(0)("Chi_tieu") > dt_NganhChiTieu.Rows(0)("So_thi_sinh_trung_tuyen") Then
-                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",2," & SoSQL(mDiem_XT) & "," & SoSQL(Diem_KhuVuc) & "," & SoSQL(Diem_UuTien) & "," & SoSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_2") & ",'" & mDiem_mon_hoc & "')"
+                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",2," & ConvertNumberSQL(mDiem_XT) & "," & ConvertNumberSQL(Diem_KhuVuc) & "," & ConvertNumberSQL(Diem_UuTien) & "," & ConvertNumberSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_2") & ",'" & mDiem_mon_hoc & "')"
                             mclsDM.Execute(sSQL)
                             sSQL = "SELECT MIN(Tong_diem) AS Diem_Chuan FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             dv_Diem = mclsDM.LoadDanhMuc(sSQL).DefaultView
                             If dv_Diem.Count > 0 Then
                                 If dv_Diem(0)("Diem_chuan").ToString.Trim <> "" Then mTong_diem_XT = Math.Round(dv_Diem(0)("Diem_chuan"), 2)
                             End If
-                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set  So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & SoSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
+                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set  So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & ConvertNumberSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             mclsDM.Execute(sSQL)
                             bRT = True
                         Else
@@ -221,14 +221,14 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                         If dt_ThiSinhBiTuot_NguyenVong.Rows(0)("Diem_3").ToString.Trim <> "" Then mDiem_XT = dt_ThiSinhBiTuot_NguyenVong.Rows(0)("Diem_3")
                         mTong_diem_XT = Math.Round(mDiem_XT + Diem_KhuVuc + Diem_UuTien, 2)
                         If dt_NganhChiTieu.Rows(0)("Chi_tieu") > dt_NganhChiTieu.Rows(0)("So_thi_sinh_trung_tuyen") Then
-                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",3," & SoSQL(mDiem_XT) & "," & SoSQL(Diem_KhuVuc) & "," & SoSQL(Diem_UuTien) & "," & SoSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_3") & ",'" & mDiem_mon_hoc & "')"
+                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",3," & ConvertNumberSQL(mDiem_XT) & "," & ConvertNumberSQL(Diem_KhuVuc) & "," & ConvertNumberSQL(Diem_UuTien) & "," & ConvertNumberSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_3") & ",'" & mDiem_mon_hoc & "')"
                             mclsDM.Execute(sSQL)
                             sSQL = "SELECT MIN(Tong_diem) AS Diem_Chuan FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             dv_Diem = mclsDM.LoadDanhMuc(sSQL).DefaultView
                             If dv_Diem.Count > 0 Then
                                 If dv_Diem(0)("Diem_chuan").ToString.Trim <> "" Then mTong_diem_XT = Math.Round(dv_Diem(0)("Diem_chuan"), 2)
                             End If
-                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set  So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & SoSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
+                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set  So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & ConvertNumberSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             mclsDM.Execute(sSQL)
                             bRT = True
                         Else
@@ -272,14 +272,14 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                         If dt_ThiSinhBiTuot_NguyenVong.Rows(0)("Diem_4").ToString.Trim <> "" Then mDiem_XT = dt_ThiSinhBiTuot_NguyenVong.Rows(0)("Diem_4")
                         mTong_diem_XT = Math.Round(mDiem_XT + Diem_KhuVuc + Diem_UuTien, 2)
                         If dt_NganhChiTieu.Rows(0)("Chi_tieu") > dt_NganhChiTieu.Rows(0)("So_thi_sinh_trung_tuyen") Then
-                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",4," & SoSQL(mDiem_XT) & "," & SoSQL(Diem_KhuVuc) & "," & SoSQL(Diem_UuTien) & "," & SoSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_4") & ",'" & mDiem_mon_hoc & "')"
+                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",4," & ConvertNumberSQL(mDiem_XT) & "," & ConvertNumberSQL(Diem_KhuVuc) & "," & ConvertNumberSQL(Diem_UuTien) & "," & ConvertNumberSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_4") & ",'" & mDiem_mon_hoc & "')"
                             mclsDM.Execute(sSQL)
                             sSQL = "SELECT MIN(Tong_diem) AS Diem_Chuan FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             dv_Diem = mclsDM.LoadDanhMuc(sSQL).DefaultView
                             If dv_Diem.Count > 0 Then
                                 If dv_Diem(0)("Diem_chuan").ToString.Trim <> "" Then mTong_diem_XT = Math.Round(dv_Diem(0)("Diem_chuan"), 2)
                             End If
-                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set  So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & SoSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
+                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set  So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & ConvertNumberSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             mclsDM.Execute(sSQL)
                             bRT = True
                         Else
@@ -323,14 +323,14 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                         If dt_ThiSinhBiTuot_NguyenVong.Rows(0)("Diem_5").ToString.Trim <> "" Then mDiem_XT = dt_ThiSinhBiTuot_NguyenVong.Rows(0)("Diem_5")
                         mTong_diem_XT = Math.Round(mDiem_XT + Diem_KhuVuc + Diem_UuTien, 2)
                         If dt_NganhChiTieu.Rows(0)("Chi_tieu") > dt_NganhChiTieu.Rows(0)("So_thi_sinh_trung_tuyen") Then
-                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",5," & SoSQL(mDiem_XT) & "," & SoSQL(Diem_KhuVuc) & "," & SoSQL(Diem_UuTien) & "," & SoSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_5") & ",'" & mDiem_mon_hoc & "')"
+                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",5," & ConvertNumberSQL(mDiem_XT) & "," & ConvertNumberSQL(Diem_KhuVuc) & "," & ConvertNumberSQL(Diem_UuTien) & "," & ConvertNumberSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_5") & ",'" & mDiem_mon_hoc & "')"
                             mclsDM.Execute(sSQL)
                             sSQL = "SELECT MIN(Tong_diem) AS Diem_Chuan FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             dv_Diem = mclsDM.LoadDanhMuc(sSQL).DefaultView
                             If dv_Diem.Count > 0 Then
                                 If dv_Diem(0)("Diem_chuan").ToString.Trim <> "" Then mTong_diem_XT = Math.Round(dv_Diem(0)("Diem_chuan"), 2)
                             End If
-                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set  So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & SoSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
+                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set  So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & ConvertNumberSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             mclsDM.Execute(sSQL)
                             bRT = True
                         Else
@@ -374,14 +374,14 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                         If dt_ThiSinhBiTuot_NguyenVong.Rows(0)("Diem_6").ToString.Trim <> "" Then mDiem_XT = dt_ThiSinhBiTuot_NguyenVong.Rows(0)("Diem_6")
                         mTong_diem_XT = Math.Round(mDiem_XT + Diem_KhuVuc + Diem_UuTien, 2)
                         If dt_NganhChiTieu.Rows(0)("Chi_tieu") > dt_NganhChiTieu.Rows(0)("So_thi_sinh_trung_tuyen") Then
-                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",6," & SoSQL(mDiem_XT) & "," & SoSQL(Diem_KhuVuc) & "," & SoSQL(Diem_UuTien) & "," & SoSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_6") & ",'" & mDiem_mon_hoc & "')"
+                            sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu") & "," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("ID_thi_sinh") & ",6," & ConvertNumberSQL(mDiem_XT) & "," & ConvertNumberSQL(Diem_KhuVuc) & "," & ConvertNumberSQL(Diem_UuTien) & "," & ConvertNumberSQL(mTong_diem_XT) & ",0," & dt_ThiSinhBiTuot_NguyenVong.Rows(0)("To_hop_mon_6") & ",'" & mDiem_mon_hoc & "')"
                             mclsDM.Execute(sSQL)
                             sSQL = "SELECT MIN(Tong_diem) AS Diem_Chuan FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             dv_Diem = mclsDM.LoadDanhMuc(sSQL).DefaultView
                             If dv_Diem.Count > 0 Then
                                 If dv_Diem(0)("Diem_chuan").ToString.Trim <> "" Then mTong_diem_XT = Math.Round(dv_Diem(0)("Diem_chuan"), 2)
                             End If
-                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set  So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & SoSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
+                            sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set  So_thi_sinh_trung_tuyen=So_thi_sinh_trung_tuyen+1,Diem_chuan=" & ConvertNumberSQL(mTong_diem_XT) & " WHERE ID_chi_tieu=" & dt_NganhChiTieu.Rows(0)("ID_chi_tieu")
                             mclsDM.Execute(sSQL)
                             bRT = True
                         Else

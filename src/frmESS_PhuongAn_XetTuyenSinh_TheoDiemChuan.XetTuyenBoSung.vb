@@ -131,7 +131,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
 
                                 ' Nguyen_vong is 1 here, and Tong_diem is stored rounded to 2
                                 ' decimals.
-                                strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtChiTieu(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",1," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_1") & ",'" & Diem_trung_binh & "')"
+                                strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtChiTieu(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",1," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_1") & ",'" & Diem_trung_binh & "')"
 
                                 mclsDM.Execute(strSql)
                                 'Cập nhật số thí sinh trúng tuyển
@@ -237,7 +237,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                                         Next
                                         ' Nguyen_vong is 2 here. Later passes read this value in
                                         ' their Nguyen_vong<=k exclusions.
-                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",2," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_2") & ",'" & Diem_trung_binh & "')"
+                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",2," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_2") & ",'" & Diem_trung_binh & "')"
                                         mclsDM.Execute(strSql)
                                         'Cập nhật số thí sinh trúng tuyển
                                         strSql = "UPDATE TS_PhuongAnTuyenSinh SET So_thi_sinh_trung_tuyen=" & intSo_thi_sinh_trung_tuyen & " WHERE ID_chi_tieu=" & dtXetTuyen(i)("ID_chi_tieu")
@@ -322,7 +322,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
 
                                         ' Nguyen_vong is 3 here, and ID_to_hop_mon comes from
                                         ' To_hop_mon_3.
-                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",3," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_3") & ",'" & Diem_trung_binh & "')"
+                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",3," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_3") & ",'" & Diem_trung_binh & "')"
                                         mclsDM.Execute(strSql)
                                         'Cập nhật số thí sinh trúng tuyển
                                         strSql = "UPDATE TS_PhuongAnTuyenSinh SET So_thi_sinh_trung_tuyen=" & intSo_thi_sinh_trung_tuyen & " WHERE ID_chi_tieu=" & dtXetTuyen(i)("ID_chi_tieu")
@@ -403,7 +403,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                                         Next
                                         ' Nguyen_vong is 4 here, and ID_to_hop_mon comes from
                                         ' To_hop_mon_4.
-                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",4," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_4") & ",'" & Diem_trung_binh & "')"
+                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",4," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_4") & ",'" & Diem_trung_binh & "')"
                                         mclsDM.Execute(strSql)
                                         'Cập nhật số thí sinh trúng tuyển
                                         strSql = "UPDATE TS_PhuongAnTuyenSinh SET So_thi_sinh_trung_tuyen=" & intSo_thi_sinh_trung_tuyen & "  WHERE ID_chi_tieu=" & dtXetTuyen(i)("ID_chi_tieu")
@@ -489,7 +489,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
 
                                         ' Nguyen_vong is 5 here, and ID_to_hop_mon comes from
                                         ' To_hop_mon_5.
-                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",5," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_5") & ",'" & Diem_trung_binh & "')"
+                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",5," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_5") & ",'" & Diem_trung_binh & "')"
                                         mclsDM.Execute(strSql)
                                         'Cập nhật số thí sinh trúng tuyển
                                         strSql = "UPDATE TS_PhuongAnTuyenSinh SET So_thi_sinh_trung_tuyen=" & intSo_thi_sinh_trung_tuyen & " WHERE ID_chi_tieu=" & dtXetTuyen(i)("ID_chi_tieu")
@@ -572,7 +572,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
 
                                         ' Nguyen_vong is 6 here, and ID_to_hop_mon comes from
                                         ' To_hop_mon_6.
-                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",6," & SqlNumber(dtTS_1.Rows(d)("Diem")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & SqlNumber(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_6") & ",'" & Diem_trung_binh & "')"
+                                        strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,ID_thi_sinh,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dtXetTuyen(i)("ID_chi_tieu") & "," & dtTS_1.Rows(d)("ID") & ",6," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dtTS_1.Rows(d)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dtTS_1.Rows(d)("Diem_chenh_to_hop")) & "," & dtTS_1.Rows(d)("To_hop_mon_6") & ",'" & Diem_trung_binh & "')"
                                         mclsDM.Execute(strSql)
                                         'Cập nhật số thí sinh trúng tuyển
                                         strSql = "UPDATE TS_PhuongAnTuyenSinh SET So_thi_sinh_trung_tuyen=" & intSo_thi_sinh_trung_tuyen & " WHERE ID_chi_tieu=" & dtXetTuyen(i)("ID_chi_tieu")
@@ -606,14 +606,6 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
     ''' </summary>
     Private Shared Function SqlText(value As Object) As String
         Return value.ToString.Trim.Replace("'", "''")
-    End Function
-
-    ''' <summary>
-    ''' Writes a numeric value for T-SQL with a period as the decimal separator, whatever the
-    ''' regional settings.
-    ''' </summary>
-    Private Shared Function SqlNumber(value As Object) As String
-        Return Convert.ToString(value, System.Globalization.CultureInfo.InvariantCulture)
     End Function
 #End Region
 

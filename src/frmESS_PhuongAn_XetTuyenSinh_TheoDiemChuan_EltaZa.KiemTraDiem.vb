@@ -130,11 +130,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                     ' decimal separator. Nguyen_vong is always 1 because only
                                     ' first choices are read.
                                     strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt(i)("ID_chi_tieu") & ",N'" & dt_Detail.Rows(j)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "',1," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
-                                    & SqlNumber(Math.Round((dt_Detail.Rows(j)("Tong_diem")), 2)) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
+                                    & ConvertNumberSQL(Math.Round((dt_Detail.Rows(j)("Tong_diem")), 2)) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & "," _
                                     & dt_Detail.Rows(j)("To_hop_mon_1") & ",'" _
                                     & str_Tbc_mon & "')"
                                     mclsDM.Execute(strSql)
@@ -193,11 +193,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                         End If
                                     Next
                                     strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt(i)("ID_chi_tieu") & ",N'" & dt_Detail.Rows(j)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "',1," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
-                                    & SqlNumber(Math.Round((dt_Detail.Rows(j)("Tong_diem")), 2)) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
+                                    & ConvertNumberSQL(Math.Round((dt_Detail.Rows(j)("Tong_diem")), 2)) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & "," _
                                     & dt_Detail.Rows(j)("To_hop_mon_1") & ",'" _
                                     & str_Tbc_mon & "')"
                                     mclsDM.Execute(strSql)
@@ -242,11 +242,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                     ' Tong_diem is stored as Diem_12 rounded to 2 decimals, and
                                     ' Diem_chi_tiet is left empty.
                                     strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt(i)("ID_chi_tieu") & ",N'" & dt_Detail.Rows(j)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "',1," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
-                                    & SqlNumber(Math.Round((dt_Detail.Rows(j)("Diem_12")), 2)) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
+                                    & ConvertNumberSQL(Math.Round((dt_Detail.Rows(j)("Diem_12")), 2)) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & "," _
                                     & dt_Detail.Rows(j)("To_hop_mon_1") & ",'')"
                                     mclsDM.Execute(strSql)
                                     strSql = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & intSTTTT & " WHERE ID_chi_tieu=" & dt(i)("ID_chi_tieu")
@@ -283,11 +283,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                 If inDiemChuan <= dt_Detail.Rows(j)("Diem_12") Then
                                     intSTTTT = intSTTTT + 1
                                     strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt(i)("ID_chi_tieu") & ",N'" & dt_Detail.Rows(j)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "',1," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
-                                    & SqlNumber(Math.Round((dt_Detail.Rows(j)("Diem_12")), 2)) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
+                                    & ConvertNumberSQL(Math.Round((dt_Detail.Rows(j)("Diem_12")), 2)) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & "," _
                                     & dt_Detail.Rows(j)("To_hop_mon_1") & ",'')"
                                     mclsDM.Execute(strSql)
                                     strSql = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & intSTTTT & " WHERE ID_chi_tieu=" & dt(i)("ID_chi_tieu")
@@ -389,11 +389,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                     ' whereas methods 1, 2, 6 and 7 write it unquoted.
                                     ' Diem_chi_tiet holds the weighted parts.
                                     strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt(i)("ID_chi_tieu") & ",N'" & dt_Detail.Rows(j)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "',1," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
-                                    & SqlNumber(Math.Round((dt_Detail.Rows(j)("Tong_diem")), 2)) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & ",N'" _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
+                                    & ConvertNumberSQL(Math.Round((dt_Detail.Rows(j)("Tong_diem")), 2)) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & ",N'" _
                                     & dt_Detail.Rows(j)("To_hop_mon_1") & "','" _
                                     & Str_Diem_thanh_phan & "')"
                                     mclsDM.Execute(strSql)
@@ -473,11 +473,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                 If inDiemChuan <= dt_Detail.Rows(j)("Tong_diem") Then
                                     intSTTTT = intSTTTT + 1
                                     strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt(i)("ID_chi_tieu") & ",N'" & dt_Detail.Rows(j)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "',1," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
-                                    & SqlNumber(Math.Round((dt_Detail.Rows(j)("Tong_diem")), 2)) & "," _
-                                    & SqlNumber(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & ",N'" _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_doituong")) & "," _
+                                    & ConvertNumberSQL(Math.Round((dt_Detail.Rows(j)("Tong_diem")), 2)) & "," _
+                                    & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_chenh_to_hop")) & ",N'" _
                                     & dt_Detail.Rows(j)("To_hop_mon_1") & "','" _
                                     & Str_Diem_thanh_phan & "')"
                                     mclsDM.Execute(strSql)

@@ -37,7 +37,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                     strSQL = "SELECT ID_sv FROM STU_HOSOSINHVIEN WHERE Phuong_An=" & intPhuong_An & "  AND ID_dot_tuyen_sinh=" & intDot_tuyen & " AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND Ma_ho_so=N'" & tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "'"
                     Dim tbl_SV As DataTable = mclsDM.LoadDanhMuc(strSQL)
                     If tbl_SV.Rows.Count > 0 Then
-                        strSQL = "UPDATE STU_HOSOSINHVIEN SET ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & SqlNumber(tblDanhSach.Rows(I)("ID_chuyen_nganh")) & ",ID_doi_tuong_TS=" & SqlNumber(tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID")) & ", ID_khu_vuc_TS=" & SqlNumber(tblDanhSach.Rows(I)("ID_khu_vuc")) & ",Tong_diem=" & SqlNumber(tblDanhSach.Rows(I)("Tong_diem")) & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
+                        strSQL = "UPDATE STU_HOSOSINHVIEN SET ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & ConvertNumberSQL(tblDanhSach.Rows(I)("ID_chuyen_nganh")) & ",ID_doi_tuong_TS=" & ConvertNumberSQL(tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID")) & ", ID_khu_vuc_TS=" & ConvertNumberSQL(tblDanhSach.Rows(I)("ID_khu_vuc")) & ",Tong_diem=" & ConvertNumberSQL(tblDanhSach.Rows(I)("Tong_diem")) & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
                         mclsDM.Execute(strSQL)
                     Else
                         mclsDM.ThemMoi_TS_PhuongAn_STU_HoSoSinhVien(CType(cmbPhuong_An.Text.Trim, Integer), cmbNam_tuyen_sinh.Text.Trim, intDot_tuyen, cmbLoai_Tuyen.SelectedValue, tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim)
@@ -55,7 +55,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                     strSQL = "SELECT ID_sv FROM STU_HOSOSINHVIEN WHERE Phuong_An=" & intPhuong_An & "  AND ID_dot_tuyen_sinh=" & intDot_tuyen & " AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND CMND=N'" & tblDanhSach.Rows(I)("CMND").ToString.Trim.Replace("'", "''") & "'"
                     Dim tbl_SV As DataTable = mclsDM.LoadDanhMuc(strSQL)
                     If tbl_SV.Rows.Count > 0 Then
-                        strSQL = "UPDATE STU_HOSOSINHVIEN SET  ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & SqlNumber(tblDanhSach.Rows(I)("ID_chuyen_nganh")) & ",ID_doi_tuong_TS=" & SqlNumber(tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID")) & ", ID_khu_vuc_TS=" & SqlNumber(tblDanhSach.Rows(I)("ID_khu_vuc")) & ",Tong_diem=" & SqlNumber(tblDanhSach.Rows(I)("Tong_diem")) & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
+                        strSQL = "UPDATE STU_HOSOSINHVIEN SET  ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & ConvertNumberSQL(tblDanhSach.Rows(I)("ID_chuyen_nganh")) & ",ID_doi_tuong_TS=" & ConvertNumberSQL(tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID")) & ", ID_khu_vuc_TS=" & ConvertNumberSQL(tblDanhSach.Rows(I)("ID_khu_vuc")) & ",Tong_diem=" & ConvertNumberSQL(tblDanhSach.Rows(I)("Tong_diem")) & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
                         mclsDM.Execute(strSQL)
                     Else
                         mclsDM.ThemMoi_TS_PhuongAn_STU_HoSoSinhVien_THPT(CType(cmbPhuong_An.Text.Trim, Integer), cmbNam_tuyen_sinh.Text.Trim, intDot_tuyen, cmbLoai_Tuyen.SelectedValue, tblDanhSach.Rows(I)("CMND").ToString.Trim)
@@ -74,7 +74,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                     strSQL = "SELECT ID_sv FROM STU_HOSOSINHVIEN WHERE Phuong_An=" & intPhuong_An & "  AND ID_dot_tuyen_sinh=" & intDot_tuyen & " AND ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " AND Ma_ho_so=N'" & tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "'"
                     Dim tbl_SV As DataTable = mclsDM.LoadDanhMuc(strSQL)
                     If tbl_SV.Rows.Count > 0 Then
-                        strSQL = "UPDATE STU_HOSOSINHVIEN SET  ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & SqlNumber(tblDanhSach.Rows(I)("ID_chuyen_nganh")) & ",ID_doi_tuong_TS=" & SqlNumber(tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID")) & ", ID_khu_vuc_TS=" & SqlNumber(tblDanhSach.Rows(I)("ID_khu_vuc")) & ",Tong_diem=" & SqlNumber(tblDanhSach.Rows(I)("Tong_diem")) & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
+                        strSQL = "UPDATE STU_HOSOSINHVIEN SET  ID_dot_tuyen_sinh=" & cmbDot_tuyen.SelectedValue & ", ID_chuyen_nganh_ts=" & ConvertNumberSQL(tblDanhSach.Rows(I)("ID_chuyen_nganh")) & ",ID_doi_tuong_TS=" & ConvertNumberSQL(tblDanhSach.Rows(I)("TS_DoiTuongUuTien_ID")) & ", ID_khu_vuc_TS=" & ConvertNumberSQL(tblDanhSach.Rows(I)("ID_khu_vuc")) & ",Tong_diem=" & ConvertNumberSQL(tblDanhSach.Rows(I)("Tong_diem")) & " WHERE ID_sv=" & tbl_SV.Rows(0)("ID_sv")
                         mclsDM.Execute(strSQL)
                     Else
                         mclsDM.ThemMoi_TS_PhuongAn_STU_HoSoSinhVien_NangKhieu(CType(cmbPhuong_An.Text.Trim, Integer), cmbNam_tuyen_sinh.Text.Trim, intDot_tuyen, cmbLoai_Tuyen.SelectedValue, tblDanhSach.Rows(I)("Ma_ho_so").ToString.Trim)

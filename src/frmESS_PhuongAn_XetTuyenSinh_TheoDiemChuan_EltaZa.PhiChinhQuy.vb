@@ -136,7 +136,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                                                                  "TS_PhuongAnTuyenSinh_LoaiTuyen b ON a.ID_chi_tieu=b.ID_chi_tieu " &
                                                                                  "INNER JOIN TS_DotTuyenSinh c ON b.ID_dot_tuyen=c.ID_dot_tuyen " &
                                                                                  "WHERE b.ID_dot_tuyen=" & cmbDot_tuyen.SelectedValue & " AND  Phuong_An=" & CInt(cmbPhuong_An.Text.Trim) & " AND Nam_tuyen_sinh=" & CInt(cmbNam_tuyen_sinh.Text.Trim) & " )) a " &
-                                                      "WHERE  ((Diem_he10>0 AND Tong_diem>=" & SqlNumber(Diem_chuan) & ") or (Diem_he4>0 AND Tong_diem_he4>=" & SqlNumber(Diem_chuan_thang4) & "))  " &
+                                                      "WHERE  ((Diem_he10>0 AND Tong_diem>=" & ConvertNumberSQL(Diem_chuan) & ") or (Diem_he4>0 AND Tong_diem_he4>=" & ConvertNumberSQL(Diem_chuan_thang4) & "))  " &
                                                       "ORDER BY Tong_diem DESC"
                                 Else
                                     'Xét điểm chuẩn SP THANG CỬ NHÂN NGÀNHHHH.
@@ -158,7 +158,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                                                                  "TS_PhuongAnTuyenSinh_LoaiTuyen b ON a.ID_chi_tieu=b.ID_chi_tieu " &
                                                                                  "INNER JOIN TS_DotTuyenSinh c ON b.ID_dot_tuyen=c.ID_dot_tuyen " &
                                                                                  "WHERE b.ID_dot_tuyen=" & cmbDot_tuyen.SelectedValue & " AND  Phuong_An=" & CInt(cmbPhuong_An.Text.Trim) & " AND Nam_tuyen_sinh=" & CInt(cmbNam_tuyen_sinh.Text.Trim) & " )) a " &
-                                                      "WHERE ((Diem_he10>0 AND Tong_diem>=" & SqlNumber(Diem_chuan_thang4) & ") or (Diem_he4>0 AND Tong_diem_he4>=" & SqlNumber(Diem_chuan_thang4) & ")) " &
+                                                      "WHERE ((Diem_he10>0 AND Tong_diem>=" & ConvertNumberSQL(Diem_chuan_thang4) & ") or (Diem_he4>0 AND Tong_diem_he4>=" & ConvertNumberSQL(Diem_chuan_thang4) & ")) " &
                                                       "ORDER BY Tong_diem DESC"
                                 End If
 
@@ -179,15 +179,15 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                     ' is rounded to 2 places (3.4 + 0.25 + 0.5 + 0.125 gives
                                     ' 4.28).
                                     strSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" &
-                            SqlNumber(dtSoLieu.Rows(j)("Diem")) & "," &
+                            ConvertNumberSQL(dtSoLieu.Rows(j)("Diem")) & "," &
                             dtSoLieu.Rows(j)("ID_thi_sinh").ToString.Trim & "," &
                             dv_Nganh(i)("ID_chi_tieu") & ",N'" &
                             dtSoLieu.Rows(j)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "',1," &
-                            SqlNumber(dtSoLieu.Rows(j)("Diem")) & "," &
-                            SqlNumber(dtSoLieu.Rows(j)("Diem_uu_tien_khuvuc")) & "," &
-                            SqlNumber(dtSoLieu.Rows(j)("Diem_uu_tien_doituong")) & "," &
-                            SqlNumber(Math.Round(dtSoLieu.Rows(j)("Tong_diem"), 2)) & "," &
-                            SqlNumber(dtSoLieu.Rows(j)("Diem_chenh_to_hop")) & "," &
+                            ConvertNumberSQL(dtSoLieu.Rows(j)("Diem")) & "," &
+                            ConvertNumberSQL(dtSoLieu.Rows(j)("Diem_uu_tien_khuvuc")) & "," &
+                            ConvertNumberSQL(dtSoLieu.Rows(j)("Diem_uu_tien_doituong")) & "," &
+                            ConvertNumberSQL(Math.Round(dtSoLieu.Rows(j)("Tong_diem"), 2)) & "," &
+                            ConvertNumberSQL(dtSoLieu.Rows(j)("Diem_chenh_to_hop")) & "," &
                             dtSoLieu.Rows(j)("To_hop_mon_1") & ",'')"
                                     mclsDM.Execute(strSQL)
 

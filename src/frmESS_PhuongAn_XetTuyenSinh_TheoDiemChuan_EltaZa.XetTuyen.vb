@@ -243,7 +243,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                         ' Diem_to_hop and Diem, and Tong_diem is rounded to two
                                         ' places.
                                         strSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                                & "VALUES (" & SqlNumber(_Data_select.Rows(j)("Diem")) & "," & _Data_select.Rows(j)("ID_thi_sinh").ToString.Trim & "," & dv(i)("ID_chi_tieu") & ",N'" & SqlLiteral(_Data_select.Rows(j)("Ma_ho_so").ToString.Trim) & "',1," & SqlNumber(_Data_select.Rows(j)("Diem")) & "," & SqlNumber(_Data_select.Rows(j)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(_Data_select.Rows(j)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(_Data_select.Rows(j)("Tong_diem"), 2)) & "," & SqlNumber(_Data_select.Rows(j)("Diem_chenh_to_hop")) & "," & _Data_select.Rows(j)("To_hop_mon_1") & ",'" & SqlLiteral(_Diem_chi_tiet) & "')"
+                                                & "VALUES (" & ConvertNumberSQL(_Data_select.Rows(j)("Diem")) & "," & _Data_select.Rows(j)("ID_thi_sinh").ToString.Trim & "," & dv(i)("ID_chi_tieu") & ",N'" & SqlLiteral(_Data_select.Rows(j)("Ma_ho_so").ToString.Trim) & "',1," & ConvertNumberSQL(_Data_select.Rows(j)("Diem")) & "," & ConvertNumberSQL(_Data_select.Rows(j)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(_Data_select.Rows(j)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(_Data_select.Rows(j)("Tong_diem"), 2)) & "," & ConvertNumberSQL(_Data_select.Rows(j)("Diem_chenh_to_hop")) & "," & _Data_select.Rows(j)("To_hop_mon_1") & ",'" & SqlLiteral(_Diem_chi_tiet) & "')"
                                         mclsDM.Execute(strSQL)
                                         _So_Thi_Sinh_Da_Trung_Tuyen += 1
                                         ' The count is stored after each insert so that it stays
@@ -420,7 +420,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                         ' Nguyen_vong 2 is matched by the Nguyen_vong<=3 filter in
                                         ' the third pass.
                                         strSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                                & "VALUES (" & SqlNumber(_Data_select.Rows(j)("Diem")) & "," & _Data_select.Rows(j)("ID_thi_sinh").ToString.Trim & "," & dv(i)("ID_chi_tieu") & ",N'" & SqlLiteral(_Data_select.Rows(j)("Ma_ho_so").ToString.Trim) & "',2," & SqlNumber(_Data_select.Rows(j)("Diem")) & "," & SqlNumber(_Data_select.Rows(j)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(_Data_select.Rows(j)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(_Data_select.Rows(j)("Tong_diem"), 2)) & "," & SqlNumber(_Data_select.Rows(j)("Diem_chenh_to_hop")) & "," & _Data_select.Rows(j)("To_hop_mon_2") & ",'" & SqlLiteral(_Diem_chi_tiet) & "')"
+                                                & "VALUES (" & ConvertNumberSQL(_Data_select.Rows(j)("Diem")) & "," & _Data_select.Rows(j)("ID_thi_sinh").ToString.Trim & "," & dv(i)("ID_chi_tieu") & ",N'" & SqlLiteral(_Data_select.Rows(j)("Ma_ho_so").ToString.Trim) & "',2," & ConvertNumberSQL(_Data_select.Rows(j)("Diem")) & "," & ConvertNumberSQL(_Data_select.Rows(j)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(_Data_select.Rows(j)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(_Data_select.Rows(j)("Tong_diem"), 2)) & "," & ConvertNumberSQL(_Data_select.Rows(j)("Diem_chenh_to_hop")) & "," & _Data_select.Rows(j)("To_hop_mon_2") & ",'" & SqlLiteral(_Diem_chi_tiet) & "')"
                                         mclsDM.Execute(strSQL)
                                         _So_Thi_Sinh_Da_Trung_Tuyen += 1
                                         strSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & _So_Thi_Sinh_Da_Trung_Tuyen & " WHERE ID_chi_tieu=" & dv(i)("ID_chi_tieu")
@@ -589,7 +589,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
 
                                         ' Nguyen_vong 3 records a third-choice admission.
                                         strSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                                & "VALUES (" & SqlNumber(_Data_select.Rows(j)("Diem")) & "," & _Data_select.Rows(j)("ID_thi_sinh").ToString.Trim & "," & dv(i)("ID_chi_tieu") & ",N'" & SqlLiteral(_Data_select.Rows(j)("Ma_ho_so").ToString.Trim) & "',3," & SqlNumber(_Data_select.Rows(j)("Diem")) & "," & SqlNumber(_Data_select.Rows(j)("Diem_uu_tien_khuvuc")) & "," & SqlNumber(_Data_select.Rows(j)("Diem_uu_tien_doituong")) & "," & SqlNumber(Math.Round(_Data_select.Rows(j)("Tong_diem"), 2)) & "," & SqlNumber(_Data_select.Rows(j)("Diem_chenh_to_hop")) & "," & _Data_select.Rows(j)("To_hop_mon_3") & ",'" & SqlLiteral(_Diem_chi_tiet) & "')"
+                                                & "VALUES (" & ConvertNumberSQL(_Data_select.Rows(j)("Diem")) & "," & _Data_select.Rows(j)("ID_thi_sinh").ToString.Trim & "," & dv(i)("ID_chi_tieu") & ",N'" & SqlLiteral(_Data_select.Rows(j)("Ma_ho_so").ToString.Trim) & "',3," & ConvertNumberSQL(_Data_select.Rows(j)("Diem")) & "," & ConvertNumberSQL(_Data_select.Rows(j)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(_Data_select.Rows(j)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(_Data_select.Rows(j)("Tong_diem"), 2)) & "," & ConvertNumberSQL(_Data_select.Rows(j)("Diem_chenh_to_hop")) & "," & _Data_select.Rows(j)("To_hop_mon_3") & ",'" & SqlLiteral(_Diem_chi_tiet) & "')"
                                         mclsDM.Execute(strSQL)
                                         _So_Thi_Sinh_Da_Trung_Tuyen += 1
                                         strSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & _So_Thi_Sinh_Da_Trung_Tuyen & " WHERE ID_chi_tieu=" & dv(i)("ID_chi_tieu")
@@ -619,15 +619,6 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
     Private Shared Function SqlLiteral(value As String) As String
         If value Is Nothing Then Return ""
         Return value.Replace("'", "''")
-    End Function
-
-    ''' <summary>
-    ''' Writes a numeric value for T-SQL with a period as the decimal separator, whatever the
-    ''' regional settings; an empty value becomes NULL.
-    ''' </summary>
-    Private Shared Function SqlNumber(value As Object) As String
-        If value Is Nothing OrElse IsDBNull(value) Then Return "NULL"
-        Return Convert.ToString(value, System.Globalization.CultureInfo.InvariantCulture)
     End Function
 
 End Class

@@ -1,5 +1,4 @@
 Imports C1.Win.C1FlexGrid
-Imports System.Globalization
 Imports TELVILIO_Utility.CDuLieu
 
 Partial Public Class frmESS_PhuongAn_XetTuyenSinh
@@ -162,7 +161,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         Diem_chuan = Math.Round(dt.Rows(J)("Tong_diem"), 2)
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                             & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                            & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',1," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_1") & ",'" & TBCM_1 & "')"
+                                            & "VALUES (" & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',1," & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_1") & ",'" & TBCM_1 & "')"
                                         mclsDM.Execute(sSQL)
 
                                         ' The cut-off is the lowest Tong_diem among all seats of
@@ -183,7 +182,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         End If
                                         ' Writes the local running count together with the cut-off
                                         ' rounded to 2 places.
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Math.Round(Diem_chuan, 2)) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & ConvertNumberSQL(Math.Round(Diem_chuan, 2)) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
 
 
@@ -287,7 +286,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         ' To_hop_mon_2; otherwise the row is built as in pass 1.
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                                 & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                                & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',2," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_2") & ",'" & TBCM_1 & "')"
+                                                & "VALUES (" & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',2," & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_2") & ",'" & TBCM_1 & "')"
                                         mclsDM.Execute(sSQL)
 
                                         Dim dtDC As DataView
@@ -302,7 +301,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                 Diem_chuan = Math.Round(dtDC(0)("Diem_chuan"), 2)
                                             End If
                                         End If
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & ConvertNumberSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
                                     Else
                                         ' Reached only when the quota row is already full. The
@@ -426,7 +425,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         ' in this pass holds the preference-3 scores.
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                                 & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                                & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',3," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_3") & ",'" & TBCM_2 & "')"
+                                                & "VALUES (" & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',3," & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_3") & ",'" & TBCM_2 & "')"
                                         mclsDM.Execute(sSQL)
 
                                         sSQL = "SELECT MIN(Tong_diem) AS Diem_Chuan FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
@@ -437,7 +436,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                 Diem_chuan = Math.Round(dtDC(0)("Diem_chuan"), 2)
                                             End If
                                         End If
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & ConvertNumberSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
                                     Else
                                         Dim dtDiem_New As DataTable
@@ -552,7 +551,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         ' Nguyen_vong is 4, with the scores from TBCM_4.
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                             & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                            & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',4," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_4") & ",'" & TBCM_4 & "')"
+                                            & "VALUES (" & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',4," & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_4") & ",'" & TBCM_4 & "')"
                                         mclsDM.Execute(sSQL)
 
 
@@ -563,7 +562,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                 Diem_chuan = Math.Round(dtDC(0)("Diem_chuan"), 2)
                                             End If
                                         End If
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & ConvertNumberSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
                                     Else
                                         Dim dtDiem_New As DataTable
@@ -673,7 +672,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         ' Nguyen_vong is 5, with the scores from TBCM_5.
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                                 & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                                & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',5," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_5") & ",'" & TBCM_5 & "')"
+                                                & "VALUES (" & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',5," & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_5") & ",'" & TBCM_5 & "')"
                                         mclsDM.Execute(sSQL)
 
                                         sSQL = "SELECT MIN(Tong_diem) AS Diem_Chuan FROM TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
@@ -683,7 +682,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                 Diem_chuan = Math.Round(dtDC(0)("Diem_chuan"), 2)
                                             End If
                                         End If
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & ConvertNumberSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
                                     Else
                                         Dim dtDiem_New As DataTable
@@ -796,7 +795,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                         ' Nguyen_vong is 6, with the scores from TBCM_6.
                                         sSQL = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet " _
                                             & "(Diem_to_hop,ID_thi_sinh_PA,ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) " _
-                                            & "VALUES (" & SoSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',6," & SoSQL(dt.Rows(J)("Diem")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & SoSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & SoSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & SoSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_6") & ",'" & TBCM_6 & "')"
+                                            & "VALUES (" & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & dt.Rows(J)("ID_thi_sinh").ToString().Trim() & "," & dtChiTieu(I)("ID_chi_tieu") & ",N'" & dt.Rows(J)("Ma_ho_so").ToString().Trim().Replace("'", "''") & "',6," & ConvertNumberSQL(dt.Rows(J)("Diem")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_khuvuc")) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_uu_tien_doituong")) & "," & ConvertNumberSQL(Math.Round(dt.Rows(J)("Tong_diem"), 2)) & "," & ConvertNumberSQL(dt.Rows(J)("Diem_chenh_to_hop")) & "," & dt.Rows(J)("To_hop_mon_6") & ",'" & TBCM_6 & "')"
                                         mclsDM.Execute(sSQL)
 
 
@@ -807,7 +806,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
                                                 Diem_chuan = Math.Round(dtDC(0)("Diem_chuan"), 2)
                                             End If
                                         End If
-                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & SoSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
+                                        sSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & So_thi_sinh_trung_tuyen & ",Diem_chuan=" & ConvertNumberSQL(Diem_chuan) & " WHERE ID_chi_tieu=" & dtChiTieu(I)("ID_chi_tieu")
                                         mclsDM.Execute(sSQL)
                                     Else
                                         Dim dtDiem_New As DataTable
@@ -849,8 +848,4 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh
         Catch ex As Exception
         End Try
     End Sub
-
-    Private Shared Function SoSQL(ByVal giaTri As Object) As String
-        Return Convert.ToString(giaTri, CultureInfo.InvariantCulture)
-    End Function
 End Class

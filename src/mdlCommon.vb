@@ -102,6 +102,12 @@ Partial Public Module mdlCommon
         Return CDate(strDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
     End Function
 
+    ''' <summary>A number for the SQL the screens build, with a period as decimal separator whatever the regional settings; an empty value is NULL.</summary>
+    Public Function ConvertNumberSQL(ByVal value As Object) As String
+        If value Is Nothing OrElse IsDBNull(value) Then Return "NULL"
+        Return Convert.ToString(value, Globalization.CultureInfo.InvariantCulture)
+    End Function
+
     ''' <summary>The rows a grid shows, with its filter and order.</summary>
     Public Function GetFilteredDataView(ByVal grc As DevExpress.XtraGrid.GridControl) As DataView
         Dim dv As DataView = TryCast(grc.DataSource, DataView)
