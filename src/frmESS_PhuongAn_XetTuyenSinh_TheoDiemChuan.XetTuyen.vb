@@ -23,11 +23,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
             mclsDM.Execute(strSQL)
             ' The admitted count is zeroed here because the plans reloaded below start counting
             ' from the stored value.
-            strSQL = "UPDATE TS_PhuongAnTuyenSinh Set So_thi_sinh_trung_tuyen=0,Chi_tieu=0 WHERE Lock=0 And Nam_tuyen_sinh=" & intNam_tuyen_sinh & " And Phuong_An=" & intPhuong_An & " AND  ID_dot_tuyen=" & intDot_Tuyen & " AND Hoc_ba=" & IIf(optXetTheo_TrungHocPTQG.Checked = True, 0, 1)
+            strSQL = "UPDATE TS_PhuongAnTuyenSinh Set So_thi_sinh_trung_tuyen=0 WHERE Lock=0 And Nam_tuyen_sinh=" & intNam_tuyen_sinh & " And Phuong_An=" & intPhuong_An & " AND  ID_dot_tuyen=" & intDot_Tuyen & " AND Hoc_ba=" & IIf(optXetTheo_TrungHocPTQG.Checked = True, 0, 1)
             mclsDM.Execute(strSQL)
 
-            ' Errors in this block are swallowed. The completion message below still appears even
-            ' if only some programmes were processed.
+            ' An error in this block is shown and ends the run, so the completion message below
+            ' appears only when every programme was processed.
             Try
                 strSQL = "Select * FROM TS_PhuongAnTuyenSinh WHERE Lock=0 And Nam_tuyen_sinh=" & intNam_tuyen_sinh & " And Phuong_An=" & intPhuong_An & " AND  ID_dot_tuyen=" & intDot_Tuyen & " AND Hoc_ba=" & IIf(optXetTheo_TrungHocPTQG.Checked = True, 0, 1)
                 Dim dtvPhuong_an As DataView = mclsDM.LoadDanhMuc(strSQL).DefaultView
@@ -105,7 +105,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan
                     End If
                 Next
             Catch ex As Exception
-
+                ThongBao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                Exit Sub
             End Try
             ThongBao("Bạn đã xét tuyển theo Điểm chuẩn xong!", MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
             cmbID_chuyen_nganh_SelectedIndexChanged(sender, e)

@@ -40,7 +40,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             ' Resets the counts for the same unlocked allocations. The recount after the loop only
             ' touches majors that received at least one candidate, so a major with none keeps 0
             ' from this step.
-            sql = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set So_thi_sinh_trung_tuyen=0,Chi_tieu=0 WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " And Phuong_An=" & Phuong_An.ToString & " AND  ID_dot_tuyen=" & cmbDot_tuyen.SelectedValue
+            sql = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set So_thi_sinh_trung_tuyen=0 WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" & cmbLoai_Tuyen.SelectedValue & " And Phuong_An=" & Phuong_An.ToString & " AND  ID_dot_tuyen=" & cmbDot_tuyen.SelectedValue
 
             mclsDM.Execute(sql)
             For i As Integer = 0 To dv_Exell.Count - 1 'Phương án trung tuyển

@@ -44,13 +44,12 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         strSql = "DELETE TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu In (Select ID_chi_tieu FROM TS_PhuongAnTuyenSinh_LoaiTuyen WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" & intID_HinhThuc_Tuyen_sinh & " And Phuong_An=" & intPhuongAn & " AND  ID_dot_tuyen=" & intID_Dot_Tuyen_sinh & ")"
         mclsDM.Execute(strSql)
         ' Resetting So_thi_sinh_trung_tuyen to 0 is what lets each quota's counter start from
-        ' zero, because the SELECT below reads the rows after this update. Chi_tieu is zeroed here
-        ' too and is not set again in this method.
-        strSql = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set So_thi_sinh_trung_tuyen=0,Chi_tieu=0 WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" & intID_HinhThuc_Tuyen_sinh & " And Phuong_An=" & intPhuongAn & " AND  ID_dot_tuyen=" & intID_Dot_Tuyen_sinh
+        ' zero, because the SELECT below reads the rows after this update. Chi_tieu, the quota,
+        ' keeps its value.
+        strSql = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set So_thi_sinh_trung_tuyen=0 WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" & intID_HinhThuc_Tuyen_sinh & " And Phuong_An=" & intPhuongAn & " AND  ID_dot_tuyen=" & intID_Dot_Tuyen_sinh
         mclsDM.Execute(strSql)
         ' The delete and reset above run outside this Try, so their exceptions reach the caller.
-        ' Any exception after this point ends the remaining majors and is caught by the empty
-        ' Catch, with no message shown.
+        ' Any exception after this point ends the remaining majors and is shown by the Catch.
         Try
             strSql = "Select * FROM TS_PhuongAnTuyenSinh_LoaiTuyen WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" & intID_HinhThuc_Tuyen_sinh & " And Phuong_An=" & intPhuongAn & " AND  ID_dot_tuyen=" & intID_Dot_Tuyen_sinh
             ' dt is a DataView, so dt(i) returns a DataRowView over the quota rows as re-read
@@ -125,10 +124,9 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                             str_Tbc_mon = str_Tbc_mon & " | " & str_Diem
                                         End If
                                     Next
-                                    ' Numeric values are joined into the SQL text in their default
-                                    ' string form, so each literal follows the current culture's
-                                    ' decimal separator. Nguyen_vong is always 1 because only
-                                    ' first choices are read.
+                                    ' Numeric values go into the SQL text through ConvertNumberSQL,
+                                    ' with a period as decimal separator. Nguyen_vong is always 1
+                                    ' because only first choices are read.
                                     strSql = "INSERT INTO TS_PhuongAn_TuyenSinh_ChiTiet (ID_chi_tieu,Ma_ho_so,Nguyen_vong,Diem,Diem_Uu_tien_khuvuc,Diem_Uu_tien_doituong,Tong_diem,Diem_chenh_to_hop,ID_to_hop_mon,Diem_chi_tiet) VALUES (" & dt(i)("ID_chi_tieu") & ",N'" & dt_Detail.Rows(j)("Ma_ho_so").ToString.Trim.Replace("'", "''") & "',1," _
                                     & ConvertNumberSQL(dt_Detail.Rows(j)("Diem")) & "," _
                                     & ConvertNumberSQL(dt_Detail.Rows(j)("Diem_uu_tien_khuvuc")) & "," _
@@ -564,7 +562,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                 Next
             End If
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         End Try
 
     End Sub

@@ -85,7 +85,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
 
             ' Counts are zeroed before the plan rows are reloaded below, so each major's counter
             ' starts from 0 on every run.
-            strSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set So_thi_sinh_trung_tuyen=0,Chi_tieu=0 WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" & ID_hinh_thuc & " And Phuong_An=" & Phuong_An & " AND  ID_dot_tuyen=" & ID_dot_tuyen
+            strSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set So_thi_sinh_trung_tuyen=0 WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" & ID_hinh_thuc & " And Phuong_An=" & Phuong_An & " AND  ID_dot_tuyen=" & ID_dot_tuyen
             mclsDM.Execute(strSQL)
 
             Try

@@ -31,12 +31,11 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
         ' candidate query treats any existing detail row as an admission.
         strSQL = "DELETE TS_PhuongAn_TuyenSinh_ChiTiet WHERE ID_chi_tieu In (Select ID_chi_tieu FROM TS_PhuongAnTuyenSinh_LoaiTuyen WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" + nType.ToString + " And Phuong_An=" + nPhuong_an.ToString + " AND  ID_dot_tuyen=" & nDot_tuyen.ToString & ")"
         mclsDM.Execute(strSQL)
-        ' Zeroes the admitted count and Chi_tieu on the same unlocked rows whose details were just
-        ' deleted.
-        strSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set So_thi_sinh_trung_tuyen=0,Chi_tieu=0 WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" + nType.ToString + " And Phuong_An=" + nPhuong_an.ToString + " AND  ID_dot_tuyen=" & nDot_tuyen.ToString
+        ' Zeroes the admitted count on the same unlocked rows whose details were just deleted; their
+        ' quota (Chi_tieu) stays.
+        strSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen Set So_thi_sinh_trung_tuyen=0 WHERE Lock=0 And ID_hinh_thuc_tuyen_sinh=" + nType.ToString + " And Phuong_An=" + nPhuong_an.ToString + " AND  ID_dot_tuyen=" & nDot_tuyen.ToString
         mclsDM.Execute(strSQL)
-        ' A failure that escapes the per-major handling ends only the first pass; the second and
-        ' third passes still run.
+        ' An error in any pass is shown and ends the run, without the completion message.
         Try
             ' Loaded after the reset, so So_thi_sinh_trung_tuyen is 0 on every row here and the
             ' first-pass counters start from zero.
@@ -50,15 +49,14 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                 If dv(i)("Diem_chuan").ToString.Trim <> "" Then
                     If dv(i)("Ma_nganh").ToString.Trim = "7340401" Then dv(i)("Ma_nganh") = "7340401"
                     If dv(i)("Diem_chuan").ToString.Trim <> "0" Then
-                        ' Diem_chuan must convert to Double. This conversion sits outside the
-                        ' per-major Try, so a failure here ends the whole first pass, not just
-                        ' this major.
+                        ' Diem_chuan must convert to Double; a failure here is shown and ends the
+                        ' run.
                         Dim _Diem_trung_tuyen As Double = CDbl(dv(i)("Diem_chuan"))
-                        ' An error while querying or admitting for one major skips that major, and
-                        ' the loop moves on to the next quota row.
+                        ' An error while querying or admitting for one major is shown and ends the
+                        ' run.
                         Try
-                            ' A null Fix_MonUuTien makes CBool throw, and the Try above then skips
-                            ' this major.
+                            ' A null Fix_MonUuTien makes CBool throw; the error is shown and the run
+                            ' ends.
                             If CBool(dv(i)("Fix_MonUuTien")) = True Then
                                 ' Type 0 takes transcript admission types 5 and 6 together. Any
                                 ' other value must equal IDLoaiXetTuyenHocBa exactly. The four
@@ -178,8 +176,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                 ' Chi_tieu is not consulted, so every applicant at or above the
                                 ' cutoff is taken.
                                 If _Diem_trung_tuyen <= _Data_select.Rows(j)("Tong_diem") Then
-                                    ' Errors are caught per applicant, and the loop continues with
-                                    ' the next candidate.
+                                    ' An error for one applicant is shown and ends the run.
                                     Try
                                         ' Builds the applicant's per-subject scores for the
                                         ' first-choice combination. ID_tohopmon holds
@@ -191,8 +188,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                         ' by it. The scalar subquery fed to SplitString must
                                         ' return a single row. If the applicant has more than one
                                         ' first-choice registration for this round and major, SQL
-                                        ' Server raises an error, the Try above catches it, and
-                                        ' this applicant gets no insert.
+                                        ' Server raises an error, which is shown and ends the run.
                                         strSQL = "" _
                                                 & "select  a.* from " _
                                                 & "(select DISTINCT f.ID_mon,isMonNK,isnull(TBCM,0) AS TBCM,Ten_mon from TS_DH_Dangky_nguyenvong a " _
@@ -252,16 +248,22 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                         strSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & _So_Thi_Sinh_Da_Trung_Tuyen & " WHERE ID_chi_tieu=" & dv(i)("ID_chi_tieu")
                                         mclsDM.Execute(strSQL)
                                     Catch ex As Exception
+                                        ThongBao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                                        Exit Sub
                                     End Try
                                 End If
                             Next
                         Catch ex As Exception
+                            ThongBao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                            Exit Sub
                         End Try
                     End If
                 End If
             Next
             frm.Close()
         Catch ex As Exception
+            ThongBao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+            Exit Sub
         End Try
         Try
             ' The quota rows are reloaded instead of reusing the first pass's view, so
@@ -273,8 +275,8 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             For i As Integer = 0 To dv.Count - 1
                 If dv(i)("Diem_chuan").ToString.Trim <> "" Then
                     If dv(i)("Diem_chuan").ToString.Trim <> "0" Then
-                        ' As in the first pass, a failing conversion here ends the whole second
-                        ' pass.
+                        ' As in the first pass, a failing conversion here is shown and ends the
+                        ' run.
                         Dim _Diem_trung_tuyen As Double = CDbl(dv(i)("Diem_chuan"))
                         Try
                             If CBool(dv(i)("Fix_MonUuTien")) = True Then
@@ -426,15 +428,21 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                         strSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & _So_Thi_Sinh_Da_Trung_Tuyen & " WHERE ID_chi_tieu=" & dv(i)("ID_chi_tieu")
                                         mclsDM.Execute(strSQL)
                                     Catch ex As Exception
+                                        ThongBao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                                        Exit Sub
                                     End Try
                                 End If
                             Next
                         Catch ex As Exception
+                            ThongBao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                            Exit Sub
                         End Try
                     End If
                 End If
             Next
         Catch ex As Exception
+            ThongBao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+            Exit Sub
         End Try
         Try
             ' Reloaded again, so the counts include both earlier passes.
@@ -446,7 +454,7 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
             For i As Integer = 0 To dv.Count - 1
                 If dv(i)("Diem_chuan").ToString.Trim <> "" Then
                     If dv(i)("Diem_chuan").ToString.Trim <> "0" Then
-                        ' A failing conversion here ends the whole third pass.
+                        ' A failing conversion here is shown and ends the run.
                         Dim _Diem_trung_tuyen As Double = CDbl(dv(i)("Diem_chuan"))
                         Try
                             If CBool(dv(i)("Fix_MonUuTien")) = True Then
@@ -595,18 +603,24 @@ Partial Public Class frmESS_PhuongAn_XetTuyenSinh_TheoDiemChuan_EltaZa
                                         strSQL = "UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET So_thi_sinh_trung_tuyen=" & _So_Thi_Sinh_Da_Trung_Tuyen & " WHERE ID_chi_tieu=" & dv(i)("ID_chi_tieu")
                                         mclsDM.Execute(strSQL)
                                     Catch ex As Exception
+                                        ThongBao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                                        Exit Sub
                                     End Try
                                 End If
                             Next
                         Catch ex As Exception
+                            ThongBao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+                            Exit Sub
                         End Try
                     End If
                 End If
             Next
             frm.Close()
         Catch ex As Exception
+            ThongBao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
+            Exit Sub
         End Try
-        ' Shown once, after all three passes, whatever each pass admitted.
+        ' Shown once, after all three passes have run without an error.
         Call ThongBao("Bạn đã xét tuyển theo Điểm chuẩn xong!", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Thông báo", ContentAlignment.MiddleCenter)
         ' Clearing the type means the next click stops at the guard until a type is chosen again.
         cmbLoai_Tuyen.SelectedIndex = -1

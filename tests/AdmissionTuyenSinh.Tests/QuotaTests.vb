@@ -512,6 +512,20 @@ Public Class QuotaCutoffTests
     End Sub
 
     <Fact>
+    Public Sub Job4_RunKeepsTheQuota_AndAMissingMarkStopsItWithTheError()
+        Dim frm = SaveCutoffs()
+        Connect.Execute("UPDATE TS_PhuongAnTuyenSinh SET Chi_tieu = 4")
+        Click(frm, "btnXetTuyen")
+        Assert.Equal({4, 4}, Q("SELECT Chi_tieu FROM TS_PhuongAnTuyenSinh").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+        ' a combination subject without a mark for R01
+        Connect.Execute("UPDATE TS_DH_Diemthanhphan_monhoc SET TBCM = NULL WHERE ID_thi_sinh = 1 AND ID_mon = 2")
+        mMessages.Clear()
+        Click(frm, "btnXetTuyen")
+        Assert.DoesNotContain("Bạn đã xét tuyển theo Điểm chuẩn xong!", mMessages)
+        Assert.NotEmpty(mMessages)
+    End Sub
+
+    <Fact>
     Public Sub Job2_FocusedMajor_ShowsItsAdmittedCandidates()
         Dim frm = Run()
         Click(frm, "btnXetTuyen_BoSung")

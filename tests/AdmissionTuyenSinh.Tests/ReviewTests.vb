@@ -512,6 +512,48 @@ select setval(pg_get_serial_sequence('dbo.ts_dottuyensinh', 'id_dot_tuyen'), 10)
     End Sub
 
     <Fact>
+    Public Sub RunsAndImport_KeepTheQuotaOfEachMajor()
+        CutoffsType6()
+        ChooseType(7)
+        SaveCutoffs(QTKD, 7.0, 2.8, False)
+        ChooseType(5)
+        SaveCutoffs(QTKD, 20.0, Nothing, False)
+        ChooseType(18)
+        SaveCutoffs(QTKD, 20.0, Nothing, False, CNTT, 20.0, Nothing, False)
+        ' the quotas as the quota screen saves them on the same plan rows
+        Connect.Execute("UPDATE TS_PhuongAnTuyenSinh_LoaiTuyen SET Chi_tieu = 5")
+        ChooseType(6)
+        Click(mForm.btnXetTuyen)
+        ChooseType(7)
+        Click(mForm.cmdXetPhiChinhQuy)
+        ChooseType(5)
+        Click(mForm.cmdCheck_Diem)
+        ChooseType(18)
+        OpenWorkbook(ExamFile(ThiSinh1, ThiSinh2), "KetQua")
+        mForm.optXetTheo_TrungHocPTQG.Checked = True
+        Click(mForm.cmdCapNhatExell)
+        Assert.All({6, 7, 5, 18}, Sub(t) Assert.NotEmpty(Admitted(t)))
+        Assert.Equal({5}, Q("SELECT DISTINCT Chi_tieu FROM TS_PhuongAnTuyenSinh_LoaiTuyen").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub Runs_ThatFail_ShowTheErrorInsteadOfCompleting()
+        ' a quota row saved on the quota screen: a cutoff, no priority-subject flag
+        Connect.Execute("INSERT INTO TS_PhuongAnTuyenSinh_LoaiTuyen (ID_hinh_thuc_tuyen_sinh, Phuong_an, Ma_nganh, Chi_tieu, Diem_chuan, Lock, ID_dot_tuyen) VALUES (6, 1, '7480201', 3, 22, false, 1)")
+        OpenScreen(6)
+        Click(mForm.btnXetTuyen)
+        Assert.DoesNotContain("Bạn đã xét tuyển theo Điểm chuẩn xong!", mMessages)
+        Assert.NotEmpty(mMessages)
+        ' a subject weight left empty stops the per-method run with its error
+        Connect.Execute("UPDATE TS_DH_GroupTohopmon_HeSoMon SET He_so = NULL WHERE ID_he_so_mon = 2")
+        ChooseType(5)
+        SaveCutoffs(QTKD, 20.0, Nothing, False)
+        mMessages.Clear()
+        Click(mForm.cmdCheck_Diem)
+        Assert.NotEmpty(mMessages)
+    End Sub
+
+    <Fact>
     Public Sub SaveCutoffs_LeavesLockedRowsAsTheyAre()
         OpenScreen(6)
         SaveCutoffs(QTKD, 24.0, Nothing, False)
