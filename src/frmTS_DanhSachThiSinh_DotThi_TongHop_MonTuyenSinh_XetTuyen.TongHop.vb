@@ -561,17 +561,16 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
                                     dt.DefaultView(0)("Mon_thi" & dvMon(iMon)("ID_mon")) = Math.Round(CDbl(dvDanhSach(mt)("Diem_thi")), 0)
                                     dt.DefaultView(0)("Mon_thi_in" & dvMon(iMon)("ID_mon")) = Format(CDbl(dvDanhSach(mt)("Diem_thi")), "##,##0.00")
                                     If dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString).ToString <> "" Then
-                                        ' Here the priority is rounded to a whole number before
-                                        ' the ×10. With half-to-even rounding, 1.5 gives 20 and
-                                        ' 0.5 gives 0.
-                                        dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10)
+                                        ' The priority counts ten times, as on a new row, so
+                                        ' 0.5 gives 5.
+                                        dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10)
                                     Else
-                                        dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10)
+                                        dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10)
                                     End If
                                     If dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString).ToString <> "" Then
-                                        dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) + Math.Round(CDbl(dvDanhSach(mt)("Diem_thi")), 0) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10)
+                                        dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) + Math.Round(CDbl(dvDanhSach(mt)("Diem_thi")), 0) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10)
                                     Else
-                                        dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_thi")), 0) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10)
+                                        dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_thi")), 0) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10)
                                     End If
                                 End If
 
@@ -595,8 +594,8 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
                                 Else
                                     dt.DefaultView(0)("Mon_thi" & dvMon(iMon)("ID_mon")) = DBNull.Value
                                     dt.DefaultView(0)("Mon_thi_in" & dvMon(iMon)("ID_mon")) = "X"
-                                    dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10
-                                    dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10
+                                    dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10
+                                    dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10
                                 End If
 
                             End If
