@@ -580,11 +580,11 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
                                 dt.DefaultView(0)("Mon_thi" & dvMon(iMon)("ID_mon")) = DBNull.Value
                                 dt.DefaultView(0)("Mon_thi_in" & dvMon(iMon)("ID_mon")) = "X"
                                 If CBool(dvMon(iMon)("Mon_chuyen_nganh")) Then
-                                    ' Without a mark the priority is stored rounded to a whole
-                                    ' number, and it replaces any earlier value instead of adding
+                                    ' Without a mark the priority is stored rounded to two
+                                    ' decimals, and it replaces any earlier value instead of adding
                                     ' to it.
-                                    dt.DefaultView(0)("Mon_thi_cn_ut" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0)
-                                    dt.DefaultView(0)("Mon_thi_cn" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0)
+                                    dt.DefaultView(0)("Mon_thi_cn_ut" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2)
+                                    dt.DefaultView(0)("Mon_thi_cn" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2)
                                 End If
                             Else
                                 If CBool(dvDanhSach(mt)("isMienThiNN")) = True Then

@@ -223,6 +223,19 @@ Public Class RankingTests
     End Sub
 
     <Fact>
+    Public Sub TongHop_SpecialtyWithoutMark_KeepsHalfPriority()
+        Connect.Execute("UPDATE TS_HoSoThiSinh SET TS_DoiTuongUuTien_ID = 9 WHERE ID_thi_sinh = 6")
+        Dim frm = Open()
+        ChonDotThi(frm)
+        TongHop(frm)
+        ' SBD006 has no specialty mark: the subject shows the half point alone
+        Assert.Equal("SBD006", Sbd(frm)(5))
+        Assert.Equal(0.5, CDbl(Col(frm, "Mon_thi_cn_ut3")(5)))
+        Assert.Equal(0.5, CDbl(Col(frm, "Mon_thi_cn3")(5)))
+        Assert.Empty(Errors())
+    End Sub
+
+    <Fact>
     Public Sub Print_EmptyList_TellsAndPrintsNothing()
         Dim frm = Open()
         ChonDotThi(frm)
