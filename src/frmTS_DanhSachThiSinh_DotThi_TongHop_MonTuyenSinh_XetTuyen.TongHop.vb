@@ -552,8 +552,8 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
                                 End If
                             Else
                                 ' In this branch the exemption flag is taken from the current
-                                ' subject result, not from the stored row.
-                                If CBool(dvDanhSach(mt)("isMienThiNN")) = True Then
+                                ' subject result, not from the stored row. Empty counts as False.
+                                If dvDanhSach(mt)("isMienThiNN").ToString <> "" AndAlso CBool(dvDanhSach(mt)("isMienThiNN")) = True Then
                                     dt.DefaultView(0)("Mon_thi" & dvMon(iMon)("ID_mon")) = "MT"
                                     dt.DefaultView(0)("Mon_thi_in" & dvMon(iMon)("ID_mon")) = "MT"
                                     dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = "MT"
@@ -587,7 +587,7 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
                                     dt.DefaultView(0)("Mon_thi_cn" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2)
                                 End If
                             Else
-                                If CBool(dvDanhSach(mt)("isMienThiNN")) = True Then
+                                If dvDanhSach(mt)("isMienThiNN").ToString <> "" AndAlso CBool(dvDanhSach(mt)("isMienThiNN")) = True Then
                                     dt.DefaultView(0)("Mon_thi" & dvMon(iMon)("ID_mon")) = "MT"
                                     dt.DefaultView(0)("Mon_thi_in" & dvMon(iMon)("ID_mon")) = "MT"
                                     dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = "MT"
