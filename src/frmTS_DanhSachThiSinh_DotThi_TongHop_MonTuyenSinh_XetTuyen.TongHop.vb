@@ -552,8 +552,8 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
                                 End If
                             Else
                                 ' In this branch the exemption flag is taken from the current
-                                ' subject result, not from the stored row.
-                                If CBool(dvDanhSach(mt)("isMienThiNN")) = True Then
+                                ' subject result, not from the stored row. Empty counts as False.
+                                If dvDanhSach(mt)("isMienThiNN").ToString <> "" AndAlso CBool(dvDanhSach(mt)("isMienThiNN")) = True Then
                                     dt.DefaultView(0)("Mon_thi" & dvMon(iMon)("ID_mon")) = "MT"
                                     dt.DefaultView(0)("Mon_thi_in" & dvMon(iMon)("ID_mon")) = "MT"
                                     dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = "MT"
@@ -561,17 +561,16 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
                                     dt.DefaultView(0)("Mon_thi" & dvMon(iMon)("ID_mon")) = Math.Round(CDbl(dvDanhSach(mt)("Diem_thi")), 0)
                                     dt.DefaultView(0)("Mon_thi_in" & dvMon(iMon)("ID_mon")) = Format(CDbl(dvDanhSach(mt)("Diem_thi")), "##,##0.00")
                                     If dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString).ToString <> "" Then
-                                        ' Here the priority is rounded to a whole number before
-                                        ' the ×10. With half-to-even rounding, 1.5 gives 20 and
-                                        ' 0.5 gives 0.
-                                        dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10)
+                                        ' The priority counts ten times, as on a new row, so
+                                        ' 0.5 gives 5.
+                                        dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10)
                                     Else
-                                        dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10)
+                                        dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10)
                                     End If
                                     If dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString).ToString <> "" Then
-                                        dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) + Math.Round(CDbl(dvDanhSach(mt)("Diem_thi")), 0) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10)
+                                        dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) + Math.Round(CDbl(dvDanhSach(mt)("Diem_thi")), 0) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10)
                                     Else
-                                        dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_thi")), 0) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10)
+                                        dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_thi")), 0) + (Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10)
                                     End If
                                 End If
 
@@ -581,22 +580,22 @@ Partial Public Class frmTS_DanhSachThiSinh_DotThi_TongHop_MonTuyenSinh_XetTuyen
                                 dt.DefaultView(0)("Mon_thi" & dvMon(iMon)("ID_mon")) = DBNull.Value
                                 dt.DefaultView(0)("Mon_thi_in" & dvMon(iMon)("ID_mon")) = "X"
                                 If CBool(dvMon(iMon)("Mon_chuyen_nganh")) Then
-                                    ' Without a mark the priority is stored rounded to a whole
-                                    ' number, and it replaces any earlier value instead of adding
+                                    ' Without a mark the priority is stored rounded to two
+                                    ' decimals, and it replaces any earlier value instead of adding
                                     ' to it.
-                                    dt.DefaultView(0)("Mon_thi_cn_ut" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0)
-                                    dt.DefaultView(0)("Mon_thi_cn" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0)
+                                    dt.DefaultView(0)("Mon_thi_cn_ut" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2)
+                                    dt.DefaultView(0)("Mon_thi_cn" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2)
                                 End If
                             Else
-                                If CBool(dvDanhSach(mt)("isMienThiNN")) = True Then
+                                If dvDanhSach(mt)("isMienThiNN").ToString <> "" AndAlso CBool(dvDanhSach(mt)("isMienThiNN")) = True Then
                                     dt.DefaultView(0)("Mon_thi" & dvMon(iMon)("ID_mon")) = "MT"
                                     dt.DefaultView(0)("Mon_thi_in" & dvMon(iMon)("ID_mon")) = "MT"
                                     dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = "MT"
                                 Else
                                     dt.DefaultView(0)("Mon_thi" & dvMon(iMon)("ID_mon")) = DBNull.Value
                                     dt.DefaultView(0)("Mon_thi_in" & dvMon(iMon)("ID_mon")) = "X"
-                                    dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10
-                                    dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 0) * 10
+                                    dt.DefaultView(0)("Mon_thi_ta_ut" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10
+                                    dt.DefaultView(0)("Mon_thi_TA" & dvMon(iMon)("ID_mon").ToString) = Math.Round(CDbl(dvDanhSach(mt)("Diem_uu_tien")), 2) * 10
                                 End If
 
                             End If
