@@ -111,9 +111,9 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
                         ' divide evenly; every other bag targets SoSvMotTui_Max.
                         SoSVMot_Tui_temp = so_du
                     End If
-                    ' The view counts rows already marked with this bag; a bag over its target is
+                    ' The view counts rows already marked with this bag; a bag at its target is
                     ' skipped for this room.
-                    If dt_dsthi.DefaultView.Count > SoSVMot_Tui_temp Then
+                    If dt_dsthi.DefaultView.Count >= SoSVMot_Tui_temp Then
                         Continue For
                     End If
                     ' sTuisoThi starts at 0, the default of an uninitialized Integer local.
