@@ -208,7 +208,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
 
             'Tinh so phach thi
             Dim SoKitu_Tui As Integer = lst_dstrong_tui.DefaultView.Count.ToString.Length
-            Dim SoKitu_SoPhachTu As Integer = So_phach_tu.ToString.Length
+            Dim SoKitu_SoPhachTu As Integer = IIf(So_phach_tu > lst_dstrong_tui.DefaultView.Count, So_phach_tu + lst_dstrong_tui.DefaultView.Count - 1, So_phach_tu).ToString.Length
             'Set so ky tu
             If SoKitu_SoPhachTu > SoKitu_Tui Then
                 SoKitu_Tui = SoKitu_SoPhachTu
@@ -219,8 +219,8 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
                 Dim So_phach_thi As String = ""
                 ' Adding 100000 makes the number six digits, and Substring(6 - SoKitu_Tui) keeps
                 ' its last SoKitu_Tui digits as zero padding. With So_phach_tu 1, m 0 and width 3,
-                ' 100001 becomes "001", so prefix "A" gives "A001". Values of 10^width or more
-                ' lose their leading digits, and a width above 6 makes Substring throw.
+                ' 100001 becomes "001", so prefix "A" gives "A001". The width fits the highest
+                ' code, and a width above 6 makes Substring throw.
                 So_phach_thi = Tien_to & (100000 + (m + So_phach_tu)).ToString.Substring(6 - SoKitu_Tui)
                 ' Rows are taken in the view's Tui_so, So_bao_danh order, so codes ascend through
                 ' bag 1 first.
@@ -467,7 +467,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
 
             'Tinh so phach thi
             Dim SoKitu_Tui As Integer = lst_dstrong_tui.DefaultView.Count.ToString.Length
-            Dim SoKitu_SoPhachTu As Integer = So_phach_tu.ToString.Length
+            Dim SoKitu_SoPhachTu As Integer = IIf(So_phach_tu > lst_dstrong_tui.DefaultView.Count, So_phach_tu + lst_dstrong_tui.DefaultView.Count - 1, So_phach_tu).ToString.Length
             'Set so ky tu
             If SoKitu_SoPhachTu > SoKitu_Tui Then
                 SoKitu_Tui = SoKitu_SoPhachTu
@@ -706,7 +706,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
 
             'Tinh so phach thi
             Dim SoKitu_Tui As Integer = 3
-            Dim SoKitu_SoPhachTu As Integer = So_phach_tu.ToString.Length
+            Dim SoKitu_SoPhachTu As Integer = (So_phach_tu + lst_dstrong_tui.DefaultView.Count - 1).ToString.Length
             'Set so ky tu
             If SoKitu_SoPhachTu > SoKitu_Tui Then
                 SoKitu_Tui = SoKitu_SoPhachTu
@@ -798,7 +798,7 @@ Partial Public Class frmTS_ToChucThiTheoMonThi_DongTui_ThuCong
 
             'Tinh so phach thi
             Dim SoKitu_Tui As Integer = 3
-            Dim SoKitu_SoPhachTu As Integer = So_phach_tu.ToString.Length
+            Dim SoKitu_SoPhachTu As Integer = (So_phach_tu + lst_dstrong_tui.DefaultView.Count - 1).ToString.Length
             'Set so ky tu
             If SoKitu_SoPhachTu > SoKitu_Tui Then
                 SoKitu_Tui = SoKitu_SoPhachTu

@@ -318,8 +318,8 @@ Public Class ExamTests
         Return frm
     End Function
 
-    Private Shared Function Packets() As DataTable
-        Return Q("SELECT g.ID_thi_TS_chi_tiet, g.Tui_so, g.So_phach FROM TS_ToChucThiChiTiet_GanPhong g JOIN TS_ToChucThi t ON t.ID_thi_TS = g.ID_thi_TS WHERE t.ID_mon = 1")
+    Private Shared Function Packets(Optional ID_mon As Integer = 1) As DataTable
+        Return Q("SELECT g.ID_thi_TS_chi_tiet, g.Tui_so, g.So_phach FROM TS_ToChucThiChiTiet_GanPhong g JOIN TS_ToChucThi t ON t.ID_thi_TS = g.ID_thi_TS WHERE t.ID_mon = @ID_mon", P("@ID_mon", ID_mon))
     End Function
 
     <Fact>
@@ -373,6 +373,22 @@ Public Class ExamTests
         Assert.Equal({3, 3, 3, 3, 3, 4, 4, 4, 4, 4, 5, 5}, bySbd.Select(Function(r) CInt(r("Tui_so"))).ToArray())
         Assert.Equal("K001", bySbd(0)("So_phach"))
         Assert.Equal("K012", bySbd(11)("So_phach"))
+    End Sub
+
+    <Fact>
+    Public Sub DongTui_Job2_CodesFrom995_GoOnPast999WithFourDigits()
+        ' in order (subject 1), then shuffled (subject 2): twelve codes K0995 to K1006, all four digits
+        For Each ID_mon In {1, 2}
+            ToChucThi(ID_mon, 1, 2, 3).Close()
+            Dim frm = OpenDongTui(ID_mon)
+            Ctl(Of TextBox)(frm, "txtSo_sinhvien_Max").Text = "5"
+            Ctl(Of TextBox)(frm, "txtSophach_tu").Text = "995"
+            Ctl(Of TextBox)(frm, "txtTien_to").Text = "K"
+            Ctl(Of CheckBox)(frm, "chkRondom_SP").Checked = (ID_mon = 2)
+            Click(frm, "cmdSave")
+            Dim codes = Packets(ID_mon).Rows.Cast(Of DataRow).Select(Function(r) r("So_phach").ToString).OrderBy(Function(c) CInt(c.Substring(1))).ToArray()
+            Assert.Equal(Enumerable.Range(995, 12).Select(Function(n) "K" & n.ToString("0000")).ToArray(), codes)
+        Next
     End Sub
 
     <Fact>
