@@ -96,14 +96,16 @@ Partial Public Class frmESS_ToChucThi_PhanPhong_BSKT
                         Next
                         Connect.Execute("UPDATE BSKT_DotThi_DuKienMoPhong SET Si_so_max = " & ss_max_new & ", So_luong_phong = " & dtOld.Rows.Count & " WHERE ID_dot_thi_du_kien = " & CInt(r("ID_dot_thi_du_kien")))
                     Else
-                        ' When the counts match, every room, including the last, takes its own
-                        ' dialog count with no remainder, and Si_so_max is left unchanged.
+                        ' When the counts match, the last room also takes whatever Tong_so has
+                        ' left, and Si_so_max is left unchanged.
+                        Dim add_ss = 0
                         For i As Integer = 0 To dt.Rows.Count - 1
                             If i = dt.Rows.Count - 1 Then
-                                Connect.Execute("UPDATE BSKT_DotThi_Phong SET Ten_phong = N'" & dt.Rows(i)("Ten_phong_thi").ToString().Replace("'", "''") & "', Si_so = " & CInt(dt.Rows(i)("So_thi_sinh")) & ", ID_phong = " & CInt(dt.Rows(i)("ID_phong")) & " WHERE ID_dot_thi_phong = " & CInt(dtOld.Rows(i)("ID_dot_thi_phong")))
+                                Connect.Execute("UPDATE BSKT_DotThi_Phong SET Ten_phong = N'" & dt.Rows(i)("Ten_phong_thi").ToString().Replace("'", "''") & "', Si_so = " & (CInt(r("Tong_so")) - add_ss) & ", ID_phong = " & CInt(dt.Rows(i)("ID_phong")) & " WHERE ID_dot_thi_phong = " & CInt(dtOld.Rows(i)("ID_dot_thi_phong")))
                             Else
                                 Connect.Execute("UPDATE BSKT_DotThi_Phong SET Ten_phong = N'" & dt.Rows(i)("Ten_phong_thi").ToString().Replace("'", "''") & "', Si_so = " & CInt(dt.Rows(i)("So_thi_sinh")) & ", ID_phong = " & CInt(dt.Rows(i)("ID_phong")) & " WHERE ID_dot_thi_phong = " & CInt(dtOld.Rows(i)("ID_dot_thi_phong")))
                             End If
+                            add_ss += dt.Rows(i)("So_thi_sinh")
                         Next
                         Connect.Execute("UPDATE BSKT_DotThi_DuKienMoPhong SET So_luong_phong = " & dtOld.Rows.Count & " WHERE ID_dot_thi_du_kien = " & CInt(r("ID_dot_thi_du_kien")))
                     End If

@@ -68,8 +68,8 @@ Public Class BsktTests
         Return f
     End Function
 
-    ''' <summary>Splits the focused group into rooms through the dialog: maximum per room, then P101, P202.</summary>
-    Private Sub ChiaPhong(f As frmESS_ToChucThi_PhanPhong_BSKT, Max As String)
+    ''' <summary>Splits the focused group into rooms through the dialog: maximum per room, then P101, P202 (and the counts typed, if given).</summary>
+    Private Sub ChiaPhong(f As frmESS_ToChucThi_PhanPhong_BSKT, Max As String, ParamArray SoThiSinh() As Integer)
         OnDialog(Of frmESS_ToChucThi_XetTuyen_ChonPhong)(
             Sub(d)
                 d.txtMaxphong.Text = Max
@@ -77,6 +77,7 @@ Public Class BsktTests
                 d.cmdChon.PerformClick()
                 For i = 0 To d.grvDanhSach.RowCount - 1
                     d.grvDanhSach.SetRowCellValue(i, "ID_phong", 1 + i Mod 2)
+                    If SoThiSinh.Length > 0 Then d.grvDanhSach.SetRowCellValue(i, "So_thi_sinh", SoThiSinh(i))
                 Next
                 d.cmdChon.PerformClick()
             End Sub)
@@ -129,6 +130,9 @@ Public Class BsktTests
         Dim du = Q("SELECT So_luong_phong, Si_so_max FROM BSKT_DotThi_DuKienMoPhong WHERE ID_dot_thi_du_kien = 1").Rows(0)
         Assert.Equal("2:2", du(0) & ":" & du(1))
         Assert.Equal(2, f.grvDanhSachPhong.RowCount)
+        ' Split again into as many rooms, typed counts short of the group: the last room takes the rest.
+        ChiaPhong(f, "2", 1, 1)
+        Assert.Equal("P 1:1:1;P 2:2:2", String.Join(";", PhongCua(1).Rows.Cast(Of DataRow).Select(Function(r) r("Ten_phong") & ":" & r("Si_so") & ":" & r("ID_phong"))))
         ' Split again into one room: the surplus room is deleted and the other takes the whole group.
         ChiaPhong(f, "24")
         Assert.Equal("P 1:3:1", String.Join(";", PhongCua(1).Rows.Cast(Of DataRow).Select(Function(r) r("Ten_phong") & ":" & r("Si_so") & ":" & r("ID_phong"))))
