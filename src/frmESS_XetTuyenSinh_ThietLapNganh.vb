@@ -44,6 +44,7 @@ Public Class frmESS_XetTuyenSinh_ThietLapNganh
                 Loader = True
             End If
         Catch ex As Exception
+            Loader = True
         End Try
     End Sub
     Private Sub frmESS_PhuongAn_XetTuyenSinh_Load(sender As Object, e As EventArgs) Handles Me.Load

@@ -108,6 +108,21 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub ThietLapNganh_Job1_AfterTheRoundQueryFailed_PickingARoundStillListsItsMethods()
+        Dim frm = OpenThietLapNganh()
+        ' the connection is lost while round 2 is picked, then comes back
+        Connect.ConnectionString = mDb.ConnectionString.Replace(mDb.Name, mDb.Name & "_lost")
+        Try
+            Pick(frm, "cmbDot_tuyen", 2)
+        Finally
+            Connect.ConnectionString = mDb.ConnectionString
+        End Try
+        Pick(frm, "cmbDot_tuyen", 1)
+        Pick(frm, "cmbDot_tuyen", 2)
+        Assert.Equal(New String() {"Xét học bạ"}, Column(View(frm, "grcNganh_PhuongAn"), "Ten_hinh_thuc").ToArray())
+    End Sub
+
+    <Fact>
     Public Sub ThietLapNganh_Job2_LinkAndUnlinkTickedMajors()
         Dim frm = OpenThietLapNganh()
         Dim grvHT = View(frm, "grcNganh_PhuongAn")
