@@ -35,13 +35,14 @@ Public Class frmESS_XetTuyenSinh_ThietLapNganh
                 End If
                 ' Loader is cleared while the method grid is rebound, so its SelectionChanged does
                 ' not run Load_DuLieu during the bind; it is set back once the DataSource is
-                ' assigned.
+                ' assigned, and the major lists are then loaded for the focused method.
                 Loader = False
                 Dim iID_dot_tuyen As Integer = CInt(Me.cmbDot_tuyen.SelectedValue)
                 Dim StrSql As String = "SELECT * FROM TS_HinhThuc_TuyenSinh a INNER JOIN TS_HinhThuc_TuyenSinh_DotTuyen b ON a.ID_hinh_thuc_tuyen_sinh=b.ID_hinh_thuc_tuyen_sinh  WHERE ID_dot_tuyen=" & iID_dot_tuyen
                 Dim dt_Data = mclsDM.LoadDanhMuc(StrSql)
                 Me.grcNganh_PhuongAn.DataSource = dt_Data.DefaultView
                 Loader = True
+                Load_DuLieu()
             End If
         Catch ex As Exception
             Loader = True

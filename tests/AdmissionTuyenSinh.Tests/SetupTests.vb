@@ -123,6 +123,24 @@ Public Class SetupTests
     End Sub
 
     <Fact>
+    Public Sub ThietLapNganh_Job2_OtherRound_ListsAndLinksTheMajorsOfItsFocusedMethod()
+        Dim frm = OpenThietLapNganh()
+        Dim grvHT = View(frm, "grcNganh_PhuongAn")
+        FocusRow(grvHT, Row(grvHT, "Ten_hinh_thuc", "Xét điểm thi THPT"))
+        Dim grvLinked = View(frm, "grcNganh")
+        Dim grvFree = View(frm, "grcDanhSachNganhGoc")
+        Assert.Equal(0, grvLinked.RowCount)
+        ' round 2 has only "Xét học bạ": the lists follow it
+        Pick(frm, "cmbDot_tuyen", 2)
+        Assert.Equal(New String() {"7340101"}, Column(grvLinked, "Ma_nganh").ToArray())
+        Assert.Equal(New String() {"7380101", "7480201"}, Column(grvFree, "Ma_nganh").ToArray())
+        grvFree.SetRowCellValue(Row(grvFree, "Ma_nganh", "7480201"), "Chon", True)
+        Click(frm, "btnAdd")
+        Assert.Equal(New String() {"7340101", "7480201"}, Q("SELECT Ma_nganh FROM TS_NganhXetTuyen_TheoLoaiXet WHERE ID_hinh_thuc_tuyen_sinh = 1 ORDER BY Ma_nganh").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).ToArray())
+        Assert.Equal(0L, CLng(Scalar("SELECT COUNT(*) FROM TS_NganhXetTuyen_TheoLoaiXet WHERE ID_hinh_thuc_tuyen_sinh = 2")))
+    End Sub
+
+    <Fact>
     Public Sub ThietLapNganh_Job2_LinkAndUnlinkTickedMajors()
         Dim frm = OpenThietLapNganh()
         Dim grvHT = View(frm, "grcNganh_PhuongAn")
