@@ -105,7 +105,7 @@ Public Class frmXepThoiKhoaBieu
 
     Private Sub btnLuu_Click(sender As Object, e As EventArgs) Handles btnLuu.Click
 
-        ' Save errors are discarded silently; the wait form still closes.
+        ' Save errors are shown in a message; the wait form still closes.
         Try
             SplashScreenManager.ShowForm(Me, GetType(waitForm), True, True, False)
             SplashScreenManager.Default.SetWaitFormDescription("Đang lưu...")
@@ -113,7 +113,7 @@ Public Class frmXepThoiKhoaBieu
             ReloadSource()
 
         Catch ex As Exception
-
+            Thongbao(ex.Message, MsgBoxStyle.Information, "Thông báo", ContentAlignment.MiddleCenter)
         Finally
             SplashScreenManager.CloseForm(False)
         End Try
