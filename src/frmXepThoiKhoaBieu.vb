@@ -258,14 +258,14 @@ Public Class frmXepThoiKhoaBieu
         Try
             ' Each row is one scheduled session of a class that is not cancelled and has Thu >= 0
             ' and Tiet >= 0. Tiet is returned one-based as text, so a stored 2 prints as "3". When
-            ' Tu_tuan > Den_tuan the range wraps, and So_tuan counts weeks from Tu_tuan onward
-            ' plus Den_tuan. The major filter wraps both sides in commas: with ID_chuyen_nganhs
-            ' "3,12", ",3,12," matches '%,12,%' but not '%,2,%'.
+            ' Tu_tuan > Den_tuan the range wraps, and So_tuan counts the round plan's weeks from
+            ' Tu_tuan onward plus Den_tuan. The major filter wraps both sides in commas: with
+            ' ID_chuyen_nganhs "3,12", ",3,12," matches '%,12,%' but not '%,2,%'.
             sSQL = " SELECT 0 AS TT, a.ID, a.ID_lop_bskt, " & vbNewLine &
 "d.Ky_hieu, d.Ten_mon, ISNULL(e.Ma_cb,'') AS Ma_cb, ISNULL(e.Ho_ten,'') AS Ho_ten, ISNULL(dbo.getName(e.Ho_ten),'') As Ten, ISNULL(f.So_phong,'') AS So_phong,  " & vbNewLine &
 "a.Thu,  CASE CONVERT(NVARCHAR(50),(a.Tiet +1)) WHEN '0' THEN '' ELSE CONVERT(NVARCHAR(50),(a.Tiet +1)) END AS Tiet,  " & vbNewLine &
 "a.So_tiet, a.Tu_ngay, a.Den_ngay, a.Tu_tuan, a.Den_tuan, CONCAT(Convert(NVARCHAR(10), a.Tu_ngay, 103),'-',CONVERT(NVARCHAR(10),a.Den_ngay,103)) AS Thoi_gian,  " & vbNewLine &
-"IIF(a.Tu_tuan > a.Den_tuan, (SELECT COUNT(*) FROM dbo.BSKT_KeHoachTuan aa JOIN dbo.BSKT_KeHoachNam bb ON aa.ID_kh = bb.ID_kh WHERE aa.Tuan_thu >= a.Tu_tuan AND aa.Tu_ngay >= A.Tu_ngay) + a.Den_tuan, a.Den_tuan - a.Tu_tuan + 1) AS So_tuan,b.Ten_lop_hp, " & vbNewLine &
+"IIF(a.Tu_tuan > a.Den_tuan, (SELECT COUNT(*) FROM dbo.BSKT_KeHoachTuan aa JOIN dbo.BSKT_KeHoachNam bb ON aa.ID_kh = bb.ID_kh WHERE aa.Tuan_thu >= a.Tu_tuan AND aa.Tu_ngay >= A.Tu_ngay AND bb.ID_dot_tuyen = c.ID_dot_tuyen) + a.Den_tuan, a.Den_tuan - a.Tu_tuan + 1) AS So_tuan,b.Ten_lop_hp, " & vbNewLine &
 "(SELECT COUNT(ID_thi_sinh) FROM dbo.BSKT_DanhSachLop WHERE ID_lop_bskt = b.ID_lop_bskt And Huy_dang_ky = 0 And Rut_bot_hoc_phan = 0) As So_sv, c.So_tin_chi, " & vbNewLine &
 "CASE WHEN a.Thu < 0 THEN 999 ELSE a.Thu END AS [INDEX], " & vbNewLine &
 "CONCAT(CONVERT(NVARCHAR(10), a.Tu_ngay, 103),'-',CONVERT(NVARCHAR(10),a.Den_ngay,103),'-',a.ID_lop_bskt) AS GroupThoiGian, dot.Ten_dot  " & vbNewLine &

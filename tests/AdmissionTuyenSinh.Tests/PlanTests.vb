@@ -446,6 +446,26 @@ Public Class PlanTests
     End Sub
 
     <Fact>
+    Public Sub Timetable_Job5_PrintCountsTheWeeksOfAWrappingSessionInItsRoundsPlanOnly()
+        Dim frm = OpenTimetable()
+        Dim d0 = Today.AddDays(-7)
+        ' round 1: a session from week 5 wrapping to week 2; round 2 has a plan over the same weeks
+        Connect.Execute("INSERT INTO BSKT_Sukiens (ID_lop_bskt, Tu_tuan, Den_tuan, Tu_ngay, Den_ngay, Thu, Tiet, So_tiet, ID_cb, ID_phong) VALUES " &
+                        "(1, 5, 2, '" & d0.AddDays(28).ToString("yyyy-MM-dd") & "', '" & d0.AddDays(41).ToString("yyyy-MM-dd") & "', 1, 0, 2, 1, 1)")
+        Connect.Execute("INSERT INTO TS_DotTuyenSinh (ID_dot_tuyen, Ten_dot, ID_he, Nam_tuyen_sinh, Tu_ngay, Den_ngay, isActive) VALUES (2, N'Đợt 2', 2, 2026, '" & d0.ToString("yyyy-MM-dd") & "', '" & d0.AddDays(41).ToString("yyyy-MM-dd") & "', 1)")
+        Connect.Execute("INSERT INTO BSKT_KeHoachNam (ID_kh, ID_dot_tuyen, Nam_hoc, Tu_ngay, Den_ngay) VALUES (2, 2, '2026', '" & d0.ToString("yyyy-MM-dd") & "', '" & d0.AddDays(41).ToString("yyyy-MM-dd") & "')")
+        For w = 1 To 6
+            Connect.Execute("INSERT INTO BSKT_KeHoachTuan (ID_kh, Tuan_thu, Tu_ngay, Den_ngay) VALUES (2, " & w & ", '" & d0.AddDays(7 * (w - 1)).ToString("yyyy-MM-dd") & "', '" & d0.AddDays(7 * w - 1).ToString("yyyy-MM-dd") & "')")
+        Next
+        CType(Member(frm, "cmbID_chuyen_nganh"), ComboBox).SelectedValue = 1
+        CType(Member(frm, "printToanTruong"), ToolStripMenuItem).PerformClick()
+        Pump()
+        Dim r = ReportRows(Previews().Single()).Select("Tu_tuan = 5").Single()
+        ' weeks 5 and 6 of round 1's plan, then weeks 1 and 2
+        Assert.Equal(4, CInt(r("So_tuan")))
+    End Sub
+
+    <Fact>
     Public Sub Timetable_Job6_DeleteKeyClearsTheMajorAndExitCloses()
         Dim frm = OpenTimetable()
         Dim cmb As ComboBox = Member(frm, "cmbID_chuyen_nganh")
