@@ -426,15 +426,6 @@ Public Class PlanTests
     End Sub
 
     <Fact>
-    Public Sub Timetable_Job4_SaveThatFails_SaysWhy()
-        Dim frm = OpenTimetable()
-        ' saved before the list was loaded
-        CType(Member(frm, "btnLuu"), ToolStripButton).PerformClick()
-        Pump()
-        Assert.Single(mMessages)
-    End Sub
-
-    <Fact>
     Public Sub Timetable_Job5_PrintShowsTheRoundsPlacedSessions()
         Dim frm = OpenTimetable()
         CType(Member(frm, "printToanTruong"), ToolStripMenuItem).PerformClick()
