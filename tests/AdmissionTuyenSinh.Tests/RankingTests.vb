@@ -208,27 +208,18 @@ Public Class RankingTests
     ' ------------------------------------------------------------------ rules and error paths
 
     <Fact>
-    Public Sub TongHop_LanguageAfterToan_CountsHalfPriorityTenTimes()
-        ' SBD006 gets the half point and loses the language mark
+    Public Sub TongHop_LaterSubjects_KeepTheHalfPriorityPoint()
+        ' SBD006 gets the half point and loses the language mark; it has no specialty mark
         Connect.Execute("UPDATE TS_HoSoThiSinh SET TS_DoiTuongUuTien_ID = 9 WHERE ID_thi_sinh = 6;" &
                         " UPDATE TS_ToChucThiChiTiet_GanPhong SET Diem_thi = NULL WHERE ID_thi_TS = 2 AND ID_thi_TS_chi_tiet = 6")
         Dim frm = Open()
         ChonDotThi(frm)
         TongHop(frm)
-        ' SBD004: 40 + 0.5 × 10; SBD006 without a mark: the priority alone
+        ' language, SBD004: 40 + 0.5 × 10; SBD006 without a mark: the priority alone
         Assert.Equal(New String() {"60", "MT", "70", "45", "55", "5"}, Col(frm, "Mon_thi_TA2").Select(Function(v) v.ToString).ToArray())
         Assert.Equal(5.0, CDbl(Col(frm, "Mon_thi_ta_ut2")(3)))
         Assert.Equal(5.0, CDbl(Col(frm, "Mon_thi_ta_ut2")(5)))
-        Assert.Empty(Errors())
-    End Sub
-
-    <Fact>
-    Public Sub TongHop_SpecialtyWithoutMark_KeepsHalfPriority()
-        Connect.Execute("UPDATE TS_HoSoThiSinh SET TS_DoiTuongUuTien_ID = 9 WHERE ID_thi_sinh = 6")
-        Dim frm = Open()
-        ChonDotThi(frm)
-        TongHop(frm)
-        ' SBD006 has no specialty mark: the subject shows the half point alone
+        ' specialty without a mark: the half point alone
         Assert.Equal("SBD006", Sbd(frm)(5))
         Assert.Equal(0.5, CDbl(Col(frm, "Mon_thi_cn_ut3")(5)))
         Assert.Equal(0.5, CDbl(Col(frm, "Mon_thi_cn3")(5)))
